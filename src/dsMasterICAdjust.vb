@@ -1,0 +1,5 @@
+Partial Class dsMasterICAdjust
+    Partial Class PrintFormDataTable
+    End Class
+
+End Class

@@ -1,0 +1,3 @@
+Partial Class dsMasterICProduct
+
+End Class

@@ -1,0 +1,2 @@
+Partial Class tdsCMProductBarcode
+End Class

@@ -1,0 +1,7 @@
+Partial Class tdsCQTransfer
+
+    Partial Public Class TransDataTable
+
+    End Class
+
+End Class

@@ -1,0 +1,2 @@
+Partial Class tdsICProductDT
+End Class

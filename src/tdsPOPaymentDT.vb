@@ -1,0 +1,6 @@
+Partial Class tdsPOPaymentDT
+    Partial Class PaymentDTDataTable
+
+    End Class
+
+End Class

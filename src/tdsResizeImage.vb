@@ -1,0 +1,3 @@
+Partial Class tdsResizeImage
+
+End Class
