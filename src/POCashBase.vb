@@ -20,16 +20,16 @@ Public MustInherit Class POCashBase
 
     Private _DocID As String
     Private _DocCode As String
-    Private _DocDate As [Date]
+    Private _DocDate As Date
     Private _InvCode As String
-    Private _InvDate As [Date]
+    Private _InvDate As Date
     Private _TaxCode As String
-    Private _TaxDate As [Date]
+    Private _TaxDate As Date
     Private _DocIDRef As String
     Private _VendorID As String
     Private _ContactID As String
     Private _EmpID As String
-    Private _ShipDate As [Date]
+    Private _ShipDate As Date
     Private _ProductType As String
     Private _VatType As String
     Private _TransportID As String
@@ -57,9 +57,9 @@ Public MustInherit Class POCashBase
     Private _TotalTextEng As String
     Private _Remark As String
     Private _CreateBy As String
-    Private _CreateDate As [Date]
+    Private _CreateDate As Date
     Private _ModifyBy As String
-    Private _ModifyDate As [Date]
+    Private _ModifyDate As Date
     ''' <summary>
     ''' Decides whether Save inserts or updates. It is set only by the constructor (False) and by
     ''' callers; Load and Insert never change it.
@@ -86,11 +86,11 @@ Public MustInherit Class POCashBase
             _DocCode = Value
         End Set
     End Property
-    Public Property DocDate() As [Date]
+    Public Property DocDate() As Date
         Get
             Return _DocDate
         End Get
-        Set(ByVal Value As [Date])
+        Set(ByVal Value As Date)
             _DocDate = Value
         End Set
     End Property
@@ -102,11 +102,11 @@ Public MustInherit Class POCashBase
             _InvCode = Value
         End Set
     End Property
-    Public Property InvDate() As [Date]
+    Public Property InvDate() As Date
         Get
             Return _InvDate
         End Get
-        Set(ByVal Value As [Date])
+        Set(ByVal Value As Date)
             _InvDate = Value
         End Set
     End Property
@@ -118,11 +118,11 @@ Public MustInherit Class POCashBase
             _TaxCode = Value
         End Set
     End Property
-    Public Property TaxDate() As [Date]
+    Public Property TaxDate() As Date
         Get
             Return _TaxDate
         End Get
-        Set(ByVal Value As [Date])
+        Set(ByVal Value As Date)
             _TaxDate = Value
         End Set
     End Property
@@ -158,11 +158,11 @@ Public MustInherit Class POCashBase
             _EmpID = Value
         End Set
     End Property
-    Public Property ShipDate() As [Date]
+    Public Property ShipDate() As Date
         Get
             Return _ShipDate
         End Get
-        Set(ByVal Value As [Date])
+        Set(ByVal Value As Date)
             _ShipDate = Value
         End Set
     End Property
@@ -382,11 +382,11 @@ Public MustInherit Class POCashBase
             _CreateBy = Value
         End Set
     End Property
-    Public Property CreateDate() As [Date]
+    Public Property CreateDate() As Date
         Get
             Return _CreateDate
         End Get
-        Set(ByVal Value As [Date])
+        Set(ByVal Value As Date)
             _CreateDate = Value
         End Set
     End Property
@@ -398,11 +398,11 @@ Public MustInherit Class POCashBase
             _ModifyBy = Value
         End Set
     End Property
-    Public Property ModifyDate() As [Date]
+    Public Property ModifyDate() As Date
         Get
             Return _ModifyDate
         End Get
-        Set(ByVal Value As [Date])
+        Set(ByVal Value As Date)
             _ModifyDate = Value
         End Set
     End Property

@@ -1,0 +1,4 @@
+Public Class AMMenu
+    Inherits AMMenuBase
+
+End Class

@@ -1,0 +1,34 @@
+Imports System.IO
+Imports SqlServerStub
+
+''' <summary>
+''' Starts one SQL Server stand-in for the whole test run, in-process on a free loopback port, with
+''' every script of src/Database loaded, and points DatabaseUtilities.ConnectionString at it.
+''' A script that does not load fails every test that uses the fixture.
+''' </summary>
+Public Class DatabaseFixture
+
+    Private Shared ReadOnly Server As New Lazy(Of SqlServerStandIn)(AddressOf StartServer)
+
+    Public Sub New()
+        Dim unused = Server.Value
+    End Sub
+
+    Private Shared Function StartServer() As SqlServerStandIn
+        Dim dir = AppContext.BaseDirectory
+        While Not Directory.Exists(Path.Combine(dir, "src", "Database"))
+            dir = Path.GetDirectoryName(dir)
+        End While
+        Dim s As New SqlServerStandIn()
+        s.LoadScripts(Path.Combine(dir, "src", "Database"))
+        Dim port = s.Start(0)
+        DatabaseUtilities.ConnectionString = $"Server=127.0.0.1,{port};Database=LorbeDor;User ID=sa;Password=any;Encrypt=False"
+        Return s
+    End Function
+
+    ''' <summary>A fresh key for a test's own records.</summary>
+    Public Shared Function NewKey() As String
+        Return Guid.NewGuid.ToString()
+    End Function
+
+End Class
