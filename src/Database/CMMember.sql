@@ -1,0 +1,31 @@
+-- Members (CMMember / CMMemberBase). TypeID refers to CMMemberType; MemberImage is the photo.
+CREATE TABLE CMMember (
+    MemberID nvarchar(50) NOT NULL PRIMARY KEY,
+    MemberCode nvarchar(50) NULL,
+    MemberName nvarchar(150) NULL,
+    MemberNameEng nvarchar(150) NULL,
+    MemberShortName nvarchar(100) NULL,
+    MemberAddr1 nvarchar(250) NULL,
+    MemberAddr2 nvarchar(250) NULL,
+    MemberAddr3 nvarchar(250) NULL,
+    MemberAddr4 nvarchar(250) NULL,
+    MemberTel nvarchar(150) NULL,
+    MemberEmail nvarchar(150) NULL,
+    MemberCardID nvarchar(50) NULL,
+    MemberSex nvarchar(10) NULL,
+    MemberImage image NULL,
+    TypeID nvarchar(50) NULL,
+    CardCode nvarchar(50) NULL,
+    BirthDay datetime NULL,
+    IssueDate datetime NULL,
+    ExpireDate datetime NULL,
+    CreditAmt decimal(18,4) NULL,
+    CreditDay int NULL,
+    IsActive nvarchar(1) NULL,
+    Remark nvarchar(250) NULL,
+    CreateBy nvarchar(50) NULL,
+    CreateDate datetime NULL,
+    ModifyBy nvarchar(50) NULL,
+    ModifyDate datetime NULL
+);
+GO
