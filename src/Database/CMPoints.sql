@@ -20,3 +20,102 @@ CREATE TABLE CMPoints (
     ModifyDate datetime NULL
 );
 GO
+CREATE PROCEDURE CMExistsCMPoints
+    @ID nvarchar(50)
+AS
+BEGIN
+    SELECT COUNT(*) FROM CMPoints WHERE ID = @ID;
+END
+GO
+CREATE PROCEDURE CMGetAllCMPoints
+AS
+BEGIN
+    SELECT ID, BeginDate, EndDate, DayAvailable, AmountPerPoint, ValuePerPoint, IsMultiplyBirthday, IsMultiplyMonthBirth, MultiplyBirthday, MultiplyMonthBirth, ListNo, Remark, CreateBy, CreateDate, ModifyBy, ModifyDate
+    FROM CMPoints
+    ORDER BY ListNo, BeginDate;
+END
+GO
+CREATE PROCEDURE CMGetCMPoints
+    @ID nvarchar(50)
+AS
+BEGIN
+    SELECT ID, BeginDate, EndDate, DayAvailable, AmountPerPoint, ValuePerPoint, IsMultiplyBirthday, IsMultiplyMonthBirth, MultiplyBirthday, MultiplyMonthBirth, ListNo, Remark, CreateBy, CreateDate, ModifyBy, ModifyDate
+    FROM CMPoints
+    WHERE ID = @ID;
+END
+GO
+CREATE PROCEDURE CMAddCMPoints
+    @ID nvarchar(50),
+    @BeginDate datetime,
+    @EndDate datetime,
+    @DayAvailable nvarchar(100),
+    @AmountPerPoint decimal(18,4),
+    @ValuePerPoint decimal(18,4),
+    @IsMultiplyBirthday nvarchar(1),
+    @IsMultiplyMonthBirth nvarchar(1),
+    @MultiplyBirthday int,
+    @MultiplyMonthBirth int,
+    @ListNo int,
+    @Remark nvarchar(250),
+    @CreateBy nvarchar(50),
+    @CreateDate datetime,
+    @ModifyBy nvarchar(50),
+    @ModifyDate datetime
+AS
+BEGIN
+    INSERT INTO CMPoints (ID, BeginDate, EndDate, DayAvailable, AmountPerPoint, ValuePerPoint, IsMultiplyBirthday, IsMultiplyMonthBirth, MultiplyBirthday, MultiplyMonthBirth, ListNo, Remark, CreateBy, CreateDate, ModifyBy, ModifyDate)
+    VALUES (@ID, @BeginDate, @EndDate, @DayAvailable, @AmountPerPoint, @ValuePerPoint, @IsMultiplyBirthday, @IsMultiplyMonthBirth, @MultiplyBirthday, @MultiplyMonthBirth, @ListNo, @Remark, @CreateBy, @CreateDate, @ModifyBy, @ModifyDate);
+END
+GO
+CREATE PROCEDURE CMUpdateCMPoints
+    @ID nvarchar(50),
+    @BeginDate datetime,
+    @EndDate datetime,
+    @DayAvailable nvarchar(100),
+    @AmountPerPoint decimal(18,4),
+    @ValuePerPoint decimal(18,4),
+    @IsMultiplyBirthday nvarchar(1),
+    @IsMultiplyMonthBirth nvarchar(1),
+    @MultiplyBirthday int,
+    @MultiplyMonthBirth int,
+    @ListNo int,
+    @Remark nvarchar(250),
+    @CreateBy nvarchar(50),
+    @CreateDate datetime,
+    @ModifyBy nvarchar(50),
+    @ModifyDate datetime
+AS
+BEGIN
+    UPDATE CMPoints
+    SET BeginDate = @BeginDate,
+        EndDate = @EndDate,
+        DayAvailable = @DayAvailable,
+        AmountPerPoint = @AmountPerPoint,
+        ValuePerPoint = @ValuePerPoint,
+        IsMultiplyBirthday = @IsMultiplyBirthday,
+        IsMultiplyMonthBirth = @IsMultiplyMonthBirth,
+        MultiplyBirthday = @MultiplyBirthday,
+        MultiplyMonthBirth = @MultiplyMonthBirth,
+        ListNo = @ListNo,
+        Remark = @Remark,
+        CreateBy = @CreateBy,
+        CreateDate = @CreateDate,
+        ModifyBy = @ModifyBy,
+        ModifyDate = @ModifyDate
+    WHERE ID = @ID;
+END
+GO
+CREATE PROCEDURE CMDeleteCMPoints
+    @ID nvarchar(50)
+AS
+BEGIN
+    DELETE FROM CMPoints WHERE ID = @ID;
+END
+GO
+CREATE PROCEDURE CMDeleteCMPointsAll
+AS
+BEGIN
+    -- Removes every points rule.
+    DELETE FROM CMPoints;
+END
+GO
