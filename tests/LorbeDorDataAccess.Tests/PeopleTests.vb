@@ -37,8 +37,8 @@ Public Class PeopleTests
         t2.Load(id)
         Assert.Equal("second", t2.Remark)
 
-        Assert.Equal(code, CMCustType.GetAllCMCustType().Rows.Find(id)("TypeCode"))
-        Assert.Equal(name, CMCustType.GetAllCMCustTypeSearch().Rows.Find(id)("TypeName"))
+        Assert.Equal(code, CStr(CMCustType.GetAllCMCustType().Rows.Find(id)("TypeCode")))
+        Assert.Equal(name, CStr(CMCustType.GetAllCMCustTypeSearch().Rows.Find(id)("TypeName")))
         Assert.Equal(name, CMCustType.GetTypeNameByTypeID(id))
         Assert.Equal(id, CMCustType.ExisteByTypeCodeOnly(code))
         Assert.Equal("", CMCustType.ExisteByTypeCodeOnly(NewCode("none")))
@@ -102,10 +102,10 @@ Public Class PeopleTests
         Assert.Equal("029999999", l2.CustTel)
         Assert.Equal(Stamp.AddDays(1), l2.ModifyDate)
 
-        Assert.Equal(name, CMCustomer.GetAllCMCustomer().Rows.Find(id)("CustName"))
+        Assert.Equal(name, CStr(CMCustomer.GetAllCMCustomer().Rows.Find(id)("CustName")))
         Dim row = CMCustomer.GetAllCMCustomerSearch().Rows.Find(id)
-        Assert.Equal(code, row("CustCode"))
-        Assert.Equal(typeName, row("TypeName"))
+        Assert.Equal(code, CStr(row("CustCode")))
+        Assert.Equal(typeName, CStr(row("TypeName")))
         Assert.Equal(name, CMCustomer.GetCustNameByCustID(id))
         Assert.Equal(id, CMCustomer.ExisteByCustCodeOnly(code))
 
@@ -179,10 +179,10 @@ Public Class PeopleTests
         c2.Load(id)
         Assert.Equal("0822222222", c2.ContactTel)
 
-        Assert.Equal("Anna", CMCustomerContact.GetAllCMCustomerContact().Rows.Find(id)("ContactName"))
+        Assert.Equal("Anna", CStr(CMCustomerContact.GetAllCMCustomerContact().Rows.Find(id)("ContactName")))
         Dim row = CMCustomerContact.GetAllCMCustomerContactSearch().Rows.Find(id)
-        Assert.Equal("Anna", row("ContactName"))
-        Assert.Equal(custCode, row("CustCode"))
+        Assert.Equal("Anna", CStr(row("ContactName")))
+        Assert.Equal(custCode, CStr(row("CustCode")))
         ' No table of this database refers to a customer contact.
         Assert.False(CMCustomerContact.UsedContactID(id))
 
@@ -224,10 +224,10 @@ Public Class PeopleTests
         s2.Load(id)
         Assert.Equal("District 4", s2.ShipmentAddr3)
 
-        Assert.Equal("Warehouse", CMCustomerShipment.GetAllCMCustomerShipment().Rows.Find(id)("ShipmentName"))
+        Assert.Equal("Warehouse", CStr(CMCustomerShipment.GetAllCMCustomerShipment().Rows.Find(id)("ShipmentName")))
         Dim row = CMCustomerShipment.GetAllCMCustomerShipmentSearch().Rows.Find(id)
-        Assert.Equal("9 Dock St", row("ShipmentAddr1"))
-        Assert.Equal(custCode, row("CustCode"))
+        Assert.Equal("9 Dock St", CStr(row("ShipmentAddr1")))
+        Assert.Equal(custCode, CStr(row("CustCode")))
         ' No table of this database refers to a shipment address.
         Assert.False(CMCustomerShipment.UsedShipmentID(id))
 
@@ -265,8 +265,8 @@ Public Class PeopleTests
         t2.Load(id)
         Assert.Equal(7.25D, t2.DiscountRegular)
 
-        Assert.Equal(code, CMMemberType.GetAllCMMemberType().Rows.Find(id)("TypeCode"))
-        Assert.Equal(name, CMMemberType.GetAllCMMemberTypeSearch().Rows.Find(id)("TypeName"))
+        Assert.Equal(code, CStr(CMMemberType.GetAllCMMemberType().Rows.Find(id)("TypeCode")))
+        Assert.Equal(name, CStr(CMMemberType.GetAllCMMemberTypeSearch().Rows.Find(id)("TypeName")))
         Assert.Equal(name, CMMemberType.GetTypeNameByTypeID(id))
         Assert.Equal(id, CMMemberType.ExisteByTypeCodeOnly(code))
         Assert.Equal("", CMMemberType.ExisteByTypeCodeOnly(NewCode("none")))
@@ -326,10 +326,10 @@ Public Class PeopleTests
         Assert.Empty(m2.MemberImage)
         Assert.Equal("0890000000", m2.MemberTel)
 
-        Assert.Equal(name, CMMember.GetAllCMMember().Rows.Find(id)("MemberName"))
+        Assert.Equal(name, CStr(CMMember.GetAllCMMember().Rows.Find(id)("MemberName")))
         Dim row = CMMember.GetAllCMMemberSearch().Rows.Find(id)
-        Assert.Equal(code, row("MemberCode"))
-        Assert.Equal(typeName, row("TypeName"))
+        Assert.Equal(code, CStr(row("MemberCode")))
+        Assert.Equal(typeName, CStr(row("TypeName")))
         Assert.Equal(name, CMMember.GetMemberNameByMemberID(id))
         Assert.Equal(id, CMMember.ExisteByMemberCodeOnly(code))
         Assert.Equal("", CMMember.ExisteByMemberCodeOnly(NewCode("none")))
@@ -384,7 +384,7 @@ Public Class PeopleTests
         Assert.Equal(50D, p2.AmountPerPoint)
 
         Dim all = CMPoints.GetAllCMPoints()
-        Assert.Equal(3, all.Rows.Find(id2)("MultiplyMonthBirth"))
+        Assert.Equal(3, CInt(all.Rows.Find(id2)("MultiplyMonthBirth")))
         Assert.NotNull(all.Rows.Find(id))
 
         CMPoints.Remove(id2)
@@ -420,8 +420,8 @@ Public Class PeopleTests
         t2.Load(id)
         Assert.Equal("second", t2.Remark)
 
-        Assert.Equal(code, CMVendorType.GetAllCMVendorType().Rows.Find(id)("TypeCode"))
-        Assert.Equal(name, CMVendorType.GetAllCMVendorTypeSearch().Rows.Find(id)("TypeName"))
+        Assert.Equal(code, CStr(CMVendorType.GetAllCMVendorType().Rows.Find(id)("TypeCode")))
+        Assert.Equal(name, CStr(CMVendorType.GetAllCMVendorTypeSearch().Rows.Find(id)("TypeName")))
         Assert.Equal(name, CMVendorType.GetTypeNameByTypeID(id))
         Assert.Equal(id, CMVendorType.ExisteByTypeCodeOnly(code))
         Assert.Equal("", CMVendorType.ExisteByTypeCodeOnly(NewCode("none")))
@@ -476,10 +476,10 @@ Public Class PeopleTests
         v2.Load(id)
         Assert.Equal("025556666", v2.VendorFax)
 
-        Assert.Equal(name, CMVendor.GetAllCMVendor().Rows.Find(id)("VendorName"))
+        Assert.Equal(name, CStr(CMVendor.GetAllCMVendor().Rows.Find(id)("VendorName")))
         Dim row = CMVendor.GetAllCMVendorSearch().Rows.Find(id)
-        Assert.Equal(code, row("VendorCode"))
-        Assert.Equal(typeName, row("TypeName"))
+        Assert.Equal(code, CStr(row("VendorCode")))
+        Assert.Equal(typeName, CStr(row("TypeName")))
         Assert.Equal(name, CMVendor.GetVendorNameByVendorID(id))
         Assert.Equal(id, CMVendor.ExisteByVendorCodeOnly(code))
         Assert.Equal("", CMVendor.ExisteByVendorCodeOnly(NewCode("none")))
@@ -546,10 +546,10 @@ Public Class PeopleTests
         c2.Load(id)
         Assert.Equal("Manager", c2.PositionName)
 
-        Assert.Equal("Gus", CMVendorContact.GetAllCMVendorContact().Rows.Find(id)("ContactName"))
+        Assert.Equal("Gus", CStr(CMVendorContact.GetAllCMVendorContact().Rows.Find(id)("ContactName")))
         Dim row = CMVendorContact.GetAllCMVendorContactSearch().Rows.Find(id)
-        Assert.Equal("Gus", row("ContactName"))
-        Assert.Equal(vendorCode, row("VendorCode"))
+        Assert.Equal("Gus", CStr(row("ContactName")))
+        Assert.Equal(vendorCode, CStr(row("VendorCode")))
 
         ' A purchase order naming the contact makes it used.
         Assert.False(CMVendorContact.UsedContactID(id))
@@ -590,8 +590,8 @@ Public Class PeopleTests
         t2.Load(id)
         Assert.Equal("by road", t2.Remark)
 
-        Assert.Equal(code, CMTransport.GetAllCMTransport().Rows.Find(id)("TransportCode"))
-        Assert.Equal(name, CMTransport.GetAllCMTransportSearch().Rows.Find(id)("TransportName"))
+        Assert.Equal(code, CStr(CMTransport.GetAllCMTransport().Rows.Find(id)("TransportCode")))
+        Assert.Equal(name, CStr(CMTransport.GetAllCMTransportSearch().Rows.Find(id)("TransportName")))
         Assert.Equal(name, CMTransport.GetTransportNameByTransportID(id))
         Assert.Equal(id, CMTransport.ExisteByTransportCodeOnly(code))
         Assert.Equal("", CMTransport.ExisteByTransportCodeOnly(NewCode("none")))
