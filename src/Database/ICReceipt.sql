@@ -1,0 +1,17 @@
+-- Stock receipt documents (ICReceipt) and the procedures of class ICReceipt.
+CREATE TABLE ICReceipt (
+    DocID nvarchar(50) NOT NULL PRIMARY KEY,
+    DocCode nvarchar(50) NULL,
+    DocDate datetime NULL,
+    DocIDRef nvarchar(50) NULL,
+    DeptID nvarchar(50) NULL,
+    ProjectID nvarchar(50) NULL,
+    ReceiptEmpID nvarchar(50) NULL,
+    Total decimal(18,4) NULL,
+    Remark nvarchar(500) NULL,
+    CreateBy nvarchar(50) NULL,
+    CreateDate datetime NULL,
+    ModifyBy nvarchar(50) NULL,
+    ModifyDate datetime NULL
+);
+GO
