@@ -13,3 +13,124 @@ CREATE TABLE ICAdjust (
     ModifyDate datetime NULL
 );
 GO
+
+CREATE PROCEDURE ICExistsICAdjust
+    @DocID nvarchar(50)
+AS
+BEGIN
+    SELECT COUNT(*) FROM ICAdjust WHERE DocID = @DocID;
+END
+GO
+
+CREATE PROCEDURE ICGetAllICAdjust
+AS
+BEGIN
+    SELECT DocID, DocCode, DocDate, DeptID, ProjectID, Total, Remark, CreateBy, CreateDate, ModifyBy, ModifyDate
+    FROM ICAdjust
+    ORDER BY DocDate, DocCode;
+END
+GO
+
+CREATE PROCEDURE ICGetICAdjust
+    @DocID nvarchar(50)
+AS
+BEGIN
+    SELECT DocID, DocCode, DocDate, DeptID, ProjectID, Total, Remark, CreateBy, CreateDate, ModifyBy, ModifyDate
+    FROM ICAdjust
+    WHERE DocID = @DocID;
+END
+GO
+
+CREATE PROCEDURE ICAddICAdjust
+    @DocID nvarchar(50),
+    @DocCode nvarchar(50),
+    @DocDate datetime,
+    @DeptID nvarchar(50),
+    @ProjectID nvarchar(50),
+    @Total decimal(18,4),
+    @Remark nvarchar(500),
+    @CreateBy nvarchar(50),
+    @CreateDate datetime,
+    @ModifyBy nvarchar(50),
+    @ModifyDate datetime
+AS
+BEGIN
+    INSERT INTO ICAdjust (DocID, DocCode, DocDate, DeptID, ProjectID, Total, Remark, CreateBy, CreateDate, ModifyBy, ModifyDate)
+    VALUES (@DocID, @DocCode, @DocDate, @DeptID, @ProjectID, @Total, @Remark, @CreateBy, @CreateDate, @ModifyBy, @ModifyDate);
+END
+GO
+
+CREATE PROCEDURE ICUpdateICAdjust
+    @DocID nvarchar(50),
+    @DocCode nvarchar(50),
+    @DocDate datetime,
+    @DeptID nvarchar(50),
+    @ProjectID nvarchar(50),
+    @Total decimal(18,4),
+    @Remark nvarchar(500),
+    @CreateBy nvarchar(50),
+    @CreateDate datetime,
+    @ModifyBy nvarchar(50),
+    @ModifyDate datetime
+AS
+BEGIN
+    UPDATE ICAdjust
+    SET DocCode = @DocCode,
+        DocDate = @DocDate,
+        DeptID = @DeptID,
+        ProjectID = @ProjectID,
+        Total = @Total,
+        Remark = @Remark,
+        CreateBy = @CreateBy,
+        CreateDate = @CreateDate,
+        ModifyBy = @ModifyBy,
+        ModifyDate = @ModifyDate
+    WHERE DocID = @DocID;
+END
+GO
+
+CREATE PROCEDURE ICDeleteICAdjust
+    @DocID nvarchar(50)
+AS
+BEGIN
+    DELETE FROM ICAdjust WHERE DocID = @DocID;
+END
+GO
+
+CREATE PROCEDURE ICRowCountICAdjust
+AS
+BEGIN
+    SELECT COUNT(*) FROM ICAdjust;
+END
+GO
+
+-- The rows of the search grid, key first, newest document first.
+CREATE PROCEDURE ICGetAllICAdjustSearch
+AS
+BEGIN
+    SELECT DocID, DocCode, DocDate, DeptID, ProjectID, Total, Remark
+    FROM ICAdjust
+    ORDER BY DocDate DESC, DocCode DESC;
+END
+GO
+
+-- How many OTHER documents (not @DocID) already carry @DocCode.
+CREATE PROCEDURE ICExistsICAdjust_ByDocCode
+    @DocID nvarchar(50),
+    @DocCode nvarchar(50)
+AS
+BEGIN
+    SELECT COUNT(*) FROM ICAdjust WHERE DocCode = @DocCode AND DocID <> @DocID;
+END
+GO
+
+-- The id of the document that carries @DocCode, through @DocID (NULL when none does).
+CREATE PROCEDURE ICExistsICAdjust_ByDocCodeOnly
+    @DocID nvarchar(50) OUTPUT,
+    @DocCode nvarchar(50)
+AS
+BEGIN
+    SET @DocID = NULL;
+    SELECT @DocID = DocID FROM ICAdjust WHERE DocCode = @DocCode;
+END
+GO
