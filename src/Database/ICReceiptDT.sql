@@ -13,3 +13,95 @@ CREATE TABLE ICReceiptDT (
     ListNo int NULL
 );
 GO
+
+CREATE PROCEDURE ICExistsICReceiptDT
+    @DTID nvarchar(50)
+AS
+BEGIN
+    SELECT COUNT(*) FROM ICReceiptDT WHERE DTID = @DTID;
+END
+GO
+
+CREATE PROCEDURE ICGetAllICReceiptDT
+AS
+BEGIN
+    SELECT DTID, DocID, ProductID, ProductName, UnitID, WHID, ShelfID, AmtQty, AmtPrice, AmtTotal, ListNo
+    FROM ICReceiptDT
+    ORDER BY DocID, ListNo;
+END
+GO
+
+CREATE PROCEDURE ICGetICReceiptDT
+    @DTID nvarchar(50)
+AS
+BEGIN
+    SELECT DTID, DocID, ProductID, ProductName, UnitID, WHID, ShelfID, AmtQty, AmtPrice, AmtTotal, ListNo
+    FROM ICReceiptDT
+    WHERE DTID = @DTID;
+END
+GO
+
+CREATE PROCEDURE ICAddICReceiptDT
+    @DTID nvarchar(50),
+    @DocID nvarchar(50),
+    @ProductID nvarchar(50),
+    @ProductName nvarchar(255),
+    @UnitID nvarchar(50),
+    @WHID nvarchar(50),
+    @ShelfID nvarchar(50),
+    @AmtQty decimal(18,4),
+    @AmtPrice decimal(18,4),
+    @AmtTotal decimal(18,4),
+    @ListNo int
+AS
+BEGIN
+    INSERT INTO ICReceiptDT (DTID, DocID, ProductID, ProductName, UnitID, WHID, ShelfID, AmtQty, AmtPrice, AmtTotal, ListNo)
+    VALUES (@DTID, @DocID, @ProductID, @ProductName, @UnitID, @WHID, @ShelfID, @AmtQty, @AmtPrice, @AmtTotal, @ListNo);
+END
+GO
+
+CREATE PROCEDURE ICUpdateICReceiptDT
+    @DTID nvarchar(50),
+    @DocID nvarchar(50),
+    @ProductID nvarchar(50),
+    @ProductName nvarchar(255),
+    @UnitID nvarchar(50),
+    @WHID nvarchar(50),
+    @ShelfID nvarchar(50),
+    @AmtQty decimal(18,4),
+    @AmtPrice decimal(18,4),
+    @AmtTotal decimal(18,4),
+    @ListNo int
+AS
+BEGIN
+    UPDATE ICReceiptDT
+    SET DocID = @DocID,
+        ProductID = @ProductID,
+        ProductName = @ProductName,
+        UnitID = @UnitID,
+        WHID = @WHID,
+        ShelfID = @ShelfID,
+        AmtQty = @AmtQty,
+        AmtPrice = @AmtPrice,
+        AmtTotal = @AmtTotal,
+        ListNo = @ListNo
+    WHERE DTID = @DTID;
+END
+GO
+
+CREATE PROCEDURE ICDeleteICReceiptDT
+    @DTID nvarchar(50)
+AS
+BEGIN
+    DELETE FROM ICReceiptDT WHERE DTID = @DTID;
+END
+GO
+
+-- Removes every line of document @DocID.
+CREATE PROCEDURE ICDeleteICReceiptDT_ByDocID
+    @DocID nvarchar(50)
+AS
+BEGIN
+    DELETE FROM ICReceiptDT WHERE DocID = @DocID;
+END
+GO
