@@ -13,3 +13,95 @@ CREATE TABLE ICTransDT (
     ListNo int NULL
 );
 GO
+
+CREATE PROCEDURE ICExistsICTransDT
+    @DTID nvarchar(50)
+AS
+BEGIN
+    SELECT COUNT(*) FROM ICTransDT WHERE DTID = @DTID;
+END
+GO
+
+CREATE PROCEDURE ICGetAllICTransDT
+AS
+BEGIN
+    SELECT DTID, DocID, ProductID, ProductName, UnitID, WHID, ShelfID, AmtQty, AmtPrice, AmtTotal, ListNo
+    FROM ICTransDT
+    ORDER BY DocID, ListNo;
+END
+GO
+
+CREATE PROCEDURE ICGetICTransDT
+    @DTID nvarchar(50)
+AS
+BEGIN
+    SELECT DTID, DocID, ProductID, ProductName, UnitID, WHID, ShelfID, AmtQty, AmtPrice, AmtTotal, ListNo
+    FROM ICTransDT
+    WHERE DTID = @DTID;
+END
+GO
+
+CREATE PROCEDURE ICAddICTransDT
+    @DTID nvarchar(50),
+    @DocID nvarchar(50),
+    @ProductID nvarchar(50),
+    @ProductName nvarchar(255),
+    @UnitID nvarchar(50),
+    @WHID nvarchar(50),
+    @ShelfID nvarchar(50),
+    @AmtQty decimal(18,4),
+    @AmtPrice decimal(18,4),
+    @AmtTotal decimal(18,4),
+    @ListNo int
+AS
+BEGIN
+    INSERT INTO ICTransDT (DTID, DocID, ProductID, ProductName, UnitID, WHID, ShelfID, AmtQty, AmtPrice, AmtTotal, ListNo)
+    VALUES (@DTID, @DocID, @ProductID, @ProductName, @UnitID, @WHID, @ShelfID, @AmtQty, @AmtPrice, @AmtTotal, @ListNo);
+END
+GO
+
+CREATE PROCEDURE ICUpdateICTransDT
+    @DTID nvarchar(50),
+    @DocID nvarchar(50),
+    @ProductID nvarchar(50),
+    @ProductName nvarchar(255),
+    @UnitID nvarchar(50),
+    @WHID nvarchar(50),
+    @ShelfID nvarchar(50),
+    @AmtQty decimal(18,4),
+    @AmtPrice decimal(18,4),
+    @AmtTotal decimal(18,4),
+    @ListNo int
+AS
+BEGIN
+    UPDATE ICTransDT
+    SET DocID = @DocID,
+        ProductID = @ProductID,
+        ProductName = @ProductName,
+        UnitID = @UnitID,
+        WHID = @WHID,
+        ShelfID = @ShelfID,
+        AmtQty = @AmtQty,
+        AmtPrice = @AmtPrice,
+        AmtTotal = @AmtTotal,
+        ListNo = @ListNo
+    WHERE DTID = @DTID;
+END
+GO
+
+CREATE PROCEDURE ICDeleteICTransDT
+    @DTID nvarchar(50)
+AS
+BEGIN
+    DELETE FROM ICTransDT WHERE DTID = @DTID;
+END
+GO
+
+-- Removes every line of document @DocID.
+CREATE PROCEDURE ICDeleteICTransDT_ByDocID
+    @DocID nvarchar(50)
+AS
+BEGIN
+    DELETE FROM ICTransDT WHERE DocID = @DocID;
+END
+GO
