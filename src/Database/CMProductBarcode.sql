@@ -1,0 +1,26 @@
+CREATE TABLE CMProductBarcode (
+    BCID nvarchar(50) NOT NULL PRIMARY KEY,
+    ProductID nvarchar(50) NULL,
+    BarCode nvarchar(50) NULL,
+    UnitID nvarchar(50) NULL,
+    UnitRatio decimal(18,4) NULL,
+    Buy nvarchar(1) NULL,
+    Sell nvarchar(1) NULL,
+    Discount nvarchar(1) NULL,
+    InputPrice nvarchar(1) NULL,
+    CollectPoint nvarchar(1) NULL,
+    BeginRange decimal(18,4) NULL,
+    EndRange decimal(18,4) NULL,
+    PriceLevel1 decimal(18,4) NULL,
+    PriceLevel2 decimal(18,4) NULL,
+    PriceLevel3 decimal(18,4) NULL,
+    PriceLevel4 decimal(18,4) NULL,
+    PriceLevel5 decimal(18,4) NULL,
+    PriceLevel6 decimal(18,4) NULL,
+    PriceLevel7 decimal(18,4) NULL,
+    PriceLevel8 decimal(18,4) NULL,
+    PriceLevel9 decimal(18,4) NULL,
+    PriceLevel10 decimal(18,4) NULL,
+    ListNo int NULL
+);
+GO
