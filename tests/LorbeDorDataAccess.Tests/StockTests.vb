@@ -72,7 +72,7 @@ Public Class StockTests
         Assert.Equal(42D, l2.AmtTotal)
 
         Assert.NotNull(ICAdjust.GetAllICAdjust().Rows.Find(docID))
-        Assert.Equal(docCode, ICAdjust.GetAllICAdjustSearch().Rows.Find(docID)("DocCode"))
+        Assert.Equal(docCode, CStr(ICAdjust.GetAllICAdjustSearch().Rows.Find(docID)("DocCode")))
         Assert.NotNull(ICAdjustDT.GetAllICAdjustDT().Rows.Find(line2.DTID))
         Assert.True(ICAdjust.Existe(docID))
         Assert.True(ICAdjustDT.Existe(line2.DTID))
@@ -143,7 +143,7 @@ Public Class StockTests
         Assert.Equal(52D, l2.AmtQty)
 
         Assert.NotNull(ICBegin.GetAllICBegin().Rows.Find(docID))
-        Assert.Equal(docCode, ICBegin.GetAllICBeginSearch().Rows.Find(docID)("DocCode"))
+        Assert.Equal(docCode, CStr(ICBegin.GetAllICBeginSearch().Rows.Find(docID)("DocCode")))
         Assert.NotNull(ICBeginDT.GetAllICBeginDT().Rows.Find(line1.DTID))
         Assert.True(ICBegin.Existe(docID))
         Assert.True(ICBeginDT.Existe(line1.DTID))
@@ -209,7 +209,7 @@ Public Class StockTests
         Assert.Equal(90D, l2.AmtTotal)
 
         Assert.NotNull(ICIssue.GetAllICIssue().Rows.Find(docID))
-        Assert.Equal(docCode, ICIssue.GetAllICIssueSearch().Rows.Find(docID)("DocCode"))
+        Assert.Equal(docCode, CStr(ICIssue.GetAllICIssueSearch().Rows.Find(docID)("DocCode")))
         Assert.NotNull(ICIssueDT.GetAllICIssueDT().Rows.Find(line2.DTID))
         Assert.True(ICIssue.Existe(docID))
         Assert.True(ICIssueDT.Existe(line1.DTID))
@@ -275,7 +275,7 @@ Public Class StockTests
         Assert.Equal(132D, l2.AmtTotal)
 
         Assert.NotNull(ICReceipt.GetAllICReceipt().Rows.Find(docID))
-        Assert.Equal(docCode, ICReceipt.GetAllICReceiptSearch().Rows.Find(docID)("DocCode"))
+        Assert.Equal(docCode, CStr(ICReceipt.GetAllICReceiptSearch().Rows.Find(docID)("DocCode")))
         Assert.NotNull(ICReceiptDT.GetAllICReceiptDT().Rows.Find(line2.DTID))
         Assert.True(ICReceipt.Existe(docID))
         Assert.True(ICReceiptDT.Existe(line1.DTID))
