@@ -1,6 +1,7 @@
 -- Sales document headers (cash sales, credit sales, debit and credit notes: DocType tells them apart).
 -- Plain table: only the columns that the stock transfer (SOTransferToIC), the sale-bill view
--- (vSOSaleBill) and the POS cash-drawer check (POSDrawerMoneyExceed) read.
+-- (vSOSaleBill), the POS cash-drawer check (POSDrawerMoneyExceed: POSID, Cash) and the
+-- Used... counts of other modules read. StockEffect 'N' marks a document that moves no stock.
 CREATE TABLE SOSale (
     DocID nvarchar(50) NOT NULL PRIMARY KEY,
     DocType nvarchar(50) NULL,
@@ -12,9 +13,6 @@ CREATE TABLE SOSale (
     DeptID nvarchar(50) NULL,
     ProjectID nvarchar(50) NULL,
     StockEffect nvarchar(1) NULL,
-    Amt decimal(18,4) NULL,
-    DiscAmt decimal(18,4) NULL,
-    VatAmt decimal(18,4) NULL,
     GrandTotal decimal(18,4) NULL,
     Cash decimal(18,4) NULL,
     IsCanceled nvarchar(1) NULL,
