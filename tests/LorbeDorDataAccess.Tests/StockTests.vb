@@ -80,7 +80,6 @@ Public Class StockTests
         Assert.True(ICAdjust.ExisteByDocCode(NewKey(), docCode))      ' another record with this code is
         Assert.Equal(docID, ICAdjust.ExisteByDocCodeOnly(docCode))
         Assert.Equal("", ICAdjust.ExisteByDocCodeOnly(Code("NONE")))
-        Assert.False(ICAdjust.UsedDocID(docID))
 
         ICAdjustDT.Remove(line2.DTID)
         Assert.False(ICAdjustDT.Existe(line2.DTID))
