@@ -17,3 +17,174 @@ CREATE TABLE PODecDT (
     ListNo smallint NULL
 );
 GO
+
+CREATE PROCEDURE POExistsPODecDT
+    @DTID nvarchar(50)
+AS
+BEGIN
+    SELECT COUNT(*) FROM PODecDT WHERE DTID = @DTID;
+END
+GO
+
+CREATE PROCEDURE POGetAllPODecDT
+AS
+BEGIN
+    SELECT
+        DTID,
+        DocID,
+        ProductID,
+        ProductName,
+        UnitID,
+        WHID,
+        ShelfID,
+        IsCalStock,
+        IsCalVat,
+        IsSerialNo,
+        AmtQty,
+        AmtPrice,
+        DiscAmt,
+        DiscFormula,
+        AmtTotal,
+        ListNo
+    FROM PODecDT
+    ORDER BY DocID, ListNo;
+END
+GO
+
+CREATE PROCEDURE POGetPODecDT
+    @DTID nvarchar(50)
+AS
+BEGIN
+    SELECT
+        DTID,
+        DocID,
+        ProductID,
+        ProductName,
+        UnitID,
+        WHID,
+        ShelfID,
+        IsCalStock,
+        IsCalVat,
+        IsSerialNo,
+        AmtQty,
+        AmtPrice,
+        DiscAmt,
+        DiscFormula,
+        AmtTotal,
+        ListNo
+    FROM PODecDT
+    WHERE DTID = @DTID;
+END
+GO
+
+CREATE PROCEDURE POAddPODecDT
+    @DTID nvarchar(50),
+    @DocID nvarchar(50),
+    @ProductID nvarchar(50),
+    @ProductName nvarchar(255),
+    @UnitID nvarchar(50),
+    @WHID nvarchar(50),
+    @ShelfID nvarchar(50),
+    @IsCalStock nvarchar(1),
+    @IsCalVat nvarchar(1),
+    @IsSerialNo nvarchar(1),
+    @AmtQty decimal(18,4),
+    @AmtPrice decimal(18,4),
+    @DiscAmt decimal(18,4),
+    @DiscFormula nvarchar(50),
+    @AmtTotal decimal(18,4),
+    @ListNo smallint
+AS
+BEGIN
+    INSERT INTO PODecDT (
+        DTID,
+        DocID,
+        ProductID,
+        ProductName,
+        UnitID,
+        WHID,
+        ShelfID,
+        IsCalStock,
+        IsCalVat,
+        IsSerialNo,
+        AmtQty,
+        AmtPrice,
+        DiscAmt,
+        DiscFormula,
+        AmtTotal,
+        ListNo
+    ) VALUES (
+        @DTID,
+        @DocID,
+        @ProductID,
+        @ProductName,
+        @UnitID,
+        @WHID,
+        @ShelfID,
+        @IsCalStock,
+        @IsCalVat,
+        @IsSerialNo,
+        @AmtQty,
+        @AmtPrice,
+        @DiscAmt,
+        @DiscFormula,
+        @AmtTotal,
+        @ListNo
+    );
+END
+GO
+
+CREATE PROCEDURE POUpdatePODecDT
+    @DTID nvarchar(50),
+    @DocID nvarchar(50),
+    @ProductID nvarchar(50),
+    @ProductName nvarchar(255),
+    @UnitID nvarchar(50),
+    @WHID nvarchar(50),
+    @ShelfID nvarchar(50),
+    @IsCalStock nvarchar(1),
+    @IsCalVat nvarchar(1),
+    @IsSerialNo nvarchar(1),
+    @AmtQty decimal(18,4),
+    @AmtPrice decimal(18,4),
+    @DiscAmt decimal(18,4),
+    @DiscFormula nvarchar(50),
+    @AmtTotal decimal(18,4),
+    @ListNo smallint
+AS
+BEGIN
+    UPDATE PODecDT SET
+        DocID = @DocID,
+        ProductID = @ProductID,
+        ProductName = @ProductName,
+        UnitID = @UnitID,
+        WHID = @WHID,
+        ShelfID = @ShelfID,
+        IsCalStock = @IsCalStock,
+        IsCalVat = @IsCalVat,
+        IsSerialNo = @IsSerialNo,
+        AmtQty = @AmtQty,
+        AmtPrice = @AmtPrice,
+        DiscAmt = @DiscAmt,
+        DiscFormula = @DiscFormula,
+        AmtTotal = @AmtTotal,
+        ListNo = @ListNo
+    WHERE DTID = @DTID;
+END
+GO
+
+CREATE PROCEDURE PODeletePODecDT
+    @DTID nvarchar(50)
+AS
+BEGIN
+    DELETE FROM PODecDT WHERE DTID = @DTID;
+END
+GO
+
+CREATE PROCEDURE PODeletePODecDT_ByDocID
+    @DocID nvarchar(50)
+AS
+BEGIN
+    DELETE FROM PODecDT WHERE DocID = @DocID;
+END
+GO
