@@ -1,20 +1,31 @@
 ' Stand-in for SQL Server, for the tests and the example: the console program.
 ' Usage: SqlServer [--port 14330] [--database PATH] script-or-folder...
 Module Program
-    Sub Main(args As String())
+    Function Main(args As String()) As Integer
         Dim port = 14330, database As String = Nothing, scripts As New List(Of String)
         Dim i = 0
         While i < args.Length
             Select Case args(i)
                 Case "--port" : i += 1 : port = Integer.Parse(args(i))
                 Case "--database" : i += 1 : database = args(i)
+                Case "--help", "-h", "/?"
+                    Console.WriteLine("Stand-in for SQL Server (tests and example).")
+                    Console.WriteLine("Usage: SqlServer [--port 14330] [--database PATH] script-or-folder...")
+                    Return 0
                 Case Else : scripts.Add(args(i))
             End Select
             i += 1
         End While
-        Dim server As New SqlServerStandIn(database)
-        server.LoadScripts(scripts.ToArray())
-        Console.WriteLine($"SQL Server stand-in listening on 127.0.0.1,{server.Start(port)}")
-        Threading.Thread.Sleep(Threading.Timeout.Infinite)
-    End Sub
+        Dim server As SqlServerStandIn
+        Try
+            server = New SqlServerStandIn(database)
+            server.LoadScripts(scripts.ToArray())
+            Console.WriteLine($"SQL Server stand-in listening on 127.0.0.1,{server.Start(port)}")
+        Catch ex As Exception
+            Console.Error.WriteLine(ex.Message)
+            Return 1
+        End Try
+        Thread.Sleep(Timeout.Infinite)
+        Return 0
+    End Function
 End Module
