@@ -53,7 +53,34 @@ Public Class TSqlEngine
         Dim cs = If(String.IsNullOrEmpty(databasePath), "Data Source=:memory:", "Data Source=" & databasePath)
         _conn = New Microsoft.Data.Sqlite.SqliteConnection(cs)
         _conn.Open()
+        _conn.CreateFunction(Of Object, Object, Object)("tsql_add", AddressOf TSqlAdd, True)
     End Sub
+
+    ''' <summary>T-SQL's "+": joins two strings, adds numbers (a string beside a number is read as a
+    ''' number), adds days to a date; NULL when either side is NULL.</summary>
+    Private Shared Function TSqlAdd(a As Object, b As Object) As Object
+        If a Is Nothing OrElse b Is Nothing OrElse TypeOf a Is DBNull OrElse TypeOf b Is DBNull Then Return DBNull.Value
+        Dim aText = TypeOf a Is String, bText = TypeOf b Is String
+        If aText AndAlso bText Then Return CStr(a) & CStr(b)
+        If TypeOf a Is Byte() AndAlso TypeOf b Is Byte() Then Return CType(a, Byte()).Concat(CType(b, Byte())).ToArray()
+        If aText OrElse bText Then
+            Dim s = CStr(If(aText, a, b)).Trim()
+            Dim other = If(aText, b, a)
+            If RegularExpressions.Regex.IsMatch(s, "^\d{4}-\d{2}-\d{2}") Then
+                Return TSqlTypes.FormatDate(TSqlTypes.ParseDate(s).AddDays(Convert.ToDouble(other)))
+            End If
+            Dim n As Long, d As Double
+            If Long.TryParse(s, Globalization.NumberStyles.Integer, Globalization.CultureInfo.InvariantCulture, n) Then
+                If aText Then a = n Else b = n
+            ElseIf Double.TryParse(s, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, d) Then
+                If aText Then a = d Else b = d
+            Else
+                Throw New TSqlException($"Conversion failed when converting the nvarchar value '{s}' to data type int.")
+            End If
+        End If
+        If TypeOf a Is Long AndAlso TypeOf b Is Long Then Return CLng(a) + CLng(b)
+        Return Convert.ToDouble(a) + Convert.ToDouble(b)
+    End Function
 
     ' =========================================================================================
     ' Scripts

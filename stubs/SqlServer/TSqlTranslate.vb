@@ -30,6 +30,7 @@ Friend Class TSqlTranslator
 
     ''' <summary>Translates a whole statement or expression.</summary>
     Public Shared Function Translate(toks As List(Of Tok), Optional prefix As String = "", Optional suffix As String = "") As TranslatedSql
+        toks = RewriteAliases(RewritePlus(toks))
         Dim tr As New TSqlTranslator(toks)
         tr.res.Text = prefix & tr.Range(0, toks.Count) & suffix
         tr.FindCasts()
@@ -222,6 +223,208 @@ Friend Class TSqlTranslator
             sb.Append(t(i).Text.ToLowerInvariant())
         Next
         Return sb.ToString()
+    End Function
+
+    ' -----------------------------------------------------------------------------------------
+    ' "+": T-SQL adds numbers and joins strings. Every binary + becomes tsql_add(a, b), a SQLite
+    ' function (TSqlEngine) that decides on the values, as SQL Server does on the types.
+
+    Private Shared ReadOnly NotOperand As New HashSet(Of String) From {
+        "SELECT", "FROM", "WHERE", "AND", "OR", "NOT", "THEN", "ELSE", "WHEN", "END", "AS", "LIKE", "IN", "IS",
+        "BETWEEN", "ON", "SET", "VALUES", "BY", "HAVING", "ORDER", "GROUP", "ASC", "DESC", "JOIN", "INNER", "LEFT",
+        "RIGHT", "OUTER", "CROSS", "FULL", "UNION", "ALL", "EXCEPT", "INTERSECT", "INTO", "RETURN", "IF", "BEGIN",
+        "DECLARE", "INSERT", "UPDATE", "DELETE", "WITH", "TOP", "DISTINCT", "ESCAPE", "COLLATE", "EXISTS", "CASE",
+        "PRINT", "WHILE", "OVER", "PARTITION"}
+
+    Private Shared Function Sym(text As String, line As Integer) As Tok
+        Return New Tok With {.Kind = If(Char.IsLetter(text(0)), TokKind.Word, TokKind.Op), .Text = text, .Upper = text.ToUpperInvariant(), .Line = line}
+    End Function
+
+    ''' <summary>Does the token end an operand (so that a following +/- is binary)?</summary>
+    Private Shared Function EndsOperand(x As Tok) As Boolean
+        Select Case x.Kind
+            Case TokKind.Op : Return x.Text = ")"
+            Case TokKind.Word : Return x.Upper = "END" OrElse Not NotOperand.Contains(x.Upper)
+            Case Else : Return True
+        End Select
+    End Function
+
+    Private Shared Function IsArith(x As Tok) As Boolean
+        Return x.Kind = TokKind.Op AndAlso (x.Text = "+" OrElse x.Text = "-" OrElse x.Text = "*" OrElse x.Text = "/" OrElse x.Text = "%")
+    End Function
+
+    ''' <summary>Start of the operand that ends at j (inclusive), or -1.</summary>
+    Private Shared Function OperandStartBack(t As List(Of Tok), j As Integer) As Integer
+        Dim s = OperandStartBack0(t, j)
+        ' A unary sign before the operand belongs to it.
+        While s >= 1 AndAlso (t(s - 1).IsOp("-") OrElse t(s - 1).IsOp("+") OrElse t(s - 1).IsOp("~")) AndAlso (s = 1 OrElse Not EndsOperand(t(s - 2)))
+            s -= 1
+        End While
+        Return s
+    End Function
+
+    Private Shared Function OperandStartBack0(t As List(Of Tok), j As Integer) As Integer
+        If j < 0 Then Return -1
+        Dim x = t(j)
+        If x.IsOp(")") Then
+            Dim depth = 0, k = j
+            While k >= 0
+                If t(k).IsOp(")") Then depth += 1
+                If t(k).IsOp("(") Then
+                    depth -= 1
+                    If depth = 0 Then Exit While
+                End If
+                k -= 1
+            End While
+            If k < 0 Then Return -1
+            If k > 0 AndAlso t(k - 1).Kind = TokKind.Word AndAlso Not NotOperand.Contains(t(k - 1).Upper) Then k -= 1
+            Return k
+        End If
+        If x.IsWord("END") Then
+            Dim depth = 0, k = j
+            While k >= 0
+                If t(k).IsWord("END") Then depth += 1
+                If t(k).IsWord("CASE") Then
+                    depth -= 1
+                    If depth = 0 Then Return k
+                End If
+                k -= 1
+            End While
+            Return -1
+        End If
+        If x.Kind = TokKind.Word AndAlso NotOperand.Contains(x.Upper) Then Return -1
+        If x.Kind = TokKind.Op Then Return -1
+        Dim s = j
+        While s >= 2 AndAlso t(s - 1).IsOp(".") AndAlso t(s - 2).IsName
+            s -= 2
+        End While
+        Return s
+    End Function
+
+    ''' <summary>End (exclusive) of the operand that starts at j, or -1.</summary>
+    Private Shared Function OperandEndFwd(t As List(Of Tok), j As Integer) As Integer
+        If j >= t.Count Then Return -1
+        Dim x = t(j)
+        If x.IsOp("-") OrElse x.IsOp("+") OrElse x.IsOp("~") Then Return OperandEndFwd(t, j + 1)
+        If x.IsOp("(") Then Return MatchParen(t, j) + 1
+        If x.Kind = TokKind.Op Then Return -1
+        If x.IsWord("CASE") Then
+            Dim depth = 0
+            For k = j To t.Count - 1
+                If t(k).IsWord("CASE") Then depth += 1
+                If t(k).IsWord("END") Then
+                    depth -= 1
+                    If depth = 0 Then Return k + 1
+                End If
+            Next
+            Return -1
+        End If
+        If x.Kind = TokKind.Word AndAlso NotOperand.Contains(x.Upper) Then Return -1
+        If x.Kind = TokKind.Word AndAlso j + 1 < t.Count AndAlso t(j + 1).IsOp("(") Then Return MatchParen(t, j + 1) + 1
+        Dim e = j + 1
+        While e + 1 < t.Count AndAlso t(e).IsOp(".") AndAlso t(e + 1).IsName
+            e += 2
+        End While
+        Return e
+    End Function
+
+    Private Shared Function RewritePlus(t As List(Of Tok)) As List(Of Tok)
+        For i = 1 To t.Count - 1
+            If Not t(i).IsOp("+") OrElse Not EndsOperand(t(i - 1)) Then Continue For
+            ' The additive chain around this +: operands joined by + - * / %.
+            Dim l = OperandStartBack(t, i - 1)
+            If l < 0 Then Continue For
+            While l >= 2 AndAlso IsArith(t(l - 1)) AndAlso EndsOperand(t(l - 2))
+                Dim s = OperandStartBack(t, l - 2)
+                If s < 0 Then Exit While
+                l = s
+            End While
+            Dim r = OperandEndFwd(t, i + 1)
+            If r < 0 Then Continue For
+            While r < t.Count - 1 AndAlso IsArith(t(r))
+                Dim e = OperandEndFwd(t, r + 1)
+                If e < 0 Then Exit While
+                r = e
+            End While
+            ' Split the chain at its binary + and -, keeping * / % inside the terms.
+            Dim terms As New List(Of List(Of Tok))
+            Dim ops As New List(Of String)
+            Dim st = l, k = l
+            While k < r
+                Dim e = OperandEndFwd(t, k)
+                If e < 0 Then e = k + 1
+                k = e
+                While k < r AndAlso (t(k).IsOp("*") OrElse t(k).IsOp("/") OrElse t(k).IsOp("%"))
+                    k = OperandEndFwd(t, k + 1)
+                    If k < 0 Then k = r
+                End While
+                terms.Add(RewritePlus(t.GetRange(st, k - st)))
+                If k < r Then
+                    ops.Add(t(k).Text)
+                    k += 1
+                    st = k
+                End If
+            End While
+            Dim line = t(i).Line
+            Dim acc = terms(0)
+            For n = 0 To ops.Count - 1
+                Dim nx As New List(Of Tok)
+                If ops(n) = "+" Then
+                    nx.Add(Sym("tsql_add", line)) : nx.Add(Sym("(", line)) : nx.AddRange(acc) : nx.Add(Sym(",", line))
+                    nx.AddRange(terms(n + 1)) : nx.Add(Sym(")", line))
+                Else
+                    nx.Add(Sym("(", line)) : nx.AddRange(acc) : nx.Add(Sym("-", line)) : nx.AddRange(terms(n + 1)) : nx.Add(Sym(")", line))
+                End If
+                acc = nx
+            Next
+            Dim res As New List(Of Tok)(t.GetRange(0, l))
+            res.AddRange(acc)
+            res.AddRange(RewritePlus(t.GetRange(r, t.Count - r)))
+            Return res
+        Next
+        Return t
+    End Function
+
+    ''' <summary>SELECT Alias = expr  →  SELECT expr AS Alias (same number of tokens).</summary>
+    Private Shared Function RewriteAliases(t As List(Of Tok)) As List(Of Tok)
+        If Not t.Any(Function(x) x.IsOp("=")) Then Return t
+        Dim res As List(Of Tok) = Nothing
+        For s = 0 To t.Count - 1
+            If Not t(s).IsWord("SELECT") Then Continue For
+            Dim q = s + 1
+            If q < t.Count AndAlso (t(q).IsWord("DISTINCT") OrElse t(q).IsWord("ALL")) Then q += 1
+            If q < t.Count AndAlso t(q).IsWord("TOP") Then
+                q += 1
+                If q < t.Count AndAlso t(q).IsOp("(") Then q = MatchParen(t, q) + 1 Else q += 1
+            End If
+            Dim listEnd = q, depth = 0
+            While listEnd < t.Count
+                Dim x = t(listEnd)
+                If x.IsOp("(") Then
+                    depth += 1
+                ElseIf x.IsOp(")") Then
+                    depth -= 1
+                    If depth < 0 Then Exit While
+                ElseIf depth = 0 AndAlso (x.IsOp(";") OrElse (x.Kind = TokKind.Word AndAlso (SelectListEnd.Contains(x.Upper) OrElse StatementKeywords.Contains(x.Upper)))) Then
+                    Exit While
+                End If
+                listEnd += 1
+            End While
+            For Each item In SplitTopLevel(t, q, listEnd)
+                If item.E - item.S >= 3 AndAlso (t(item.S).IsName OrElse t(item.S).Kind = TokKind.Str) AndAlso t(item.S + 1).IsOp("=") AndAlso
+                        Not (t(item.S).Kind = TokKind.Word AndAlso NotOperand.Contains(t(item.S).Upper)) Then
+                    If res Is Nothing Then res = New List(Of Tok)(t)
+                    Dim name = t(item.S), eq = t(item.S + 1)
+                    Dim n = item.E - item.S - 2
+                    For k = 0 To n - 1
+                        res(item.S + k) = t(item.S + 2 + k)
+                    Next
+                    res(item.E - 2) = Sym("AS", eq.Line)
+                    res(item.E - 1) = New Tok With {.Kind = TokKind.QIdent, .Text = name.Text, .Upper = name.Text.ToUpperInvariant(), .Line = name.Line}
+                End If
+            Next
+        Next
+        Return If(res, t)
     End Function
 
     ''' <summary>The CAST items of the main SELECT's list (after any CTEs).</summary>
