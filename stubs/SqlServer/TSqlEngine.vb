@@ -861,9 +861,34 @@ Public Class TSqlEngine
             If typ Is Nothing AndAlso tr.CastByIndex IsNot Nothing AndAlso i < tr.CastByIndex.Count Then typ = tr.CastByIndex(i)
             If typ Is Nothing Then tr.CastByName.TryGetValue(colName, typ)
             If typ Is Nothing Then typ = ViewCastType(tr.Names, colName, New HashSet(Of String)(StringComparer.OrdinalIgnoreCase))
+            If typ IsNot Nothing AndAlso typ.StartsWith("@") Then typ = ColumnHint(typ, tr)
             res(i) = typ
         Next
         Return res
+    End Function
+
+    ''' <summary>"@col:Name" / "@sum:Name": the type of column Name in the tables and views that the
+    ''' statement names, when they agree on one.</summary>
+    Private Function ColumnHint(hint As String, tr As TranslatedSql) As String
+        Dim col = hint.Substring(5)
+        Dim found As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+        For Each nm In tr.Names
+            Dim cols As Dictionary(Of String, String) = Nothing
+            Dim typ As String = Nothing
+            If _tableTypes.TryGetValue(nm, cols) AndAlso cols.TryGetValue(col, typ) Then found.Add(TSqlTypes.MapType(typ))
+            typ = ViewCastType({nm}, col, New HashSet(Of String)(StringComparer.OrdinalIgnoreCase))
+            If typ IsNot Nothing AndAlso Not typ.StartsWith("@") Then found.Add(TSqlTypes.MapType(typ))
+        Next
+        found.Remove(Nothing)
+        If found.Count <> 1 Then Return Nothing
+        Dim t = found.First()
+        If hint.StartsWith("@sum:") Then
+            Select Case t
+                Case "smallint", "tinyint", "bit" : Return "int"
+                Case "nvarchar", "datetime", "varbinary" : Return Nothing
+            End Select
+        End If
+        Return t
     End Function
 
     Private Function ViewCastType(names As IEnumerable(Of String), col As String, seen As HashSet(Of String)) As String

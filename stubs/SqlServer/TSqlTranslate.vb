@@ -164,7 +164,7 @@ Friend Class TSqlTranslator
                 Return NowUtc
             Case "CHARINDEX"
                 Dim a = Args(s, c, 2, 2, f)
-                Return "instr(" & a(1) & ", " & a(0) & ")"
+                Return "instr(upper(" & a(1) & "), upper(" & a(0) & "))"
             Case "LEN"
                 Dim a = Args(s, c, 1, 1, f)
                 Return "length(rtrim(" & a(0) & "))"
@@ -498,6 +498,31 @@ Friend Class TSqlTranslator
                     (first.Upper = "GETDATE" OrElse first.Upper = "SYSDATETIME" OrElse first.Upper = "GETUTCDATE") AndAlso t(item.S + 1).IsOp("(") AndAlso t(item.S + 2).IsOp(")") Then
                 typ = "datetime"
                 If item.E - item.S >= 4 AndAlso t(item.E - 1).IsName Then res.CastByName(t(item.E - 1).Text) = typ
+            End If
+            If typ Is Nothing AndAlso first.Kind = TokKind.Word AndAlso item.S + 1 < item.E AndAlso t(item.S + 1).IsOp("(") Then
+                ' COUNT(...) is int; ISNULL/COALESCE/MIN/MAX/SUM of a column take that column's type
+                ' (resolved by TSqlEngine: "@col:Name" / "@sum:Name").
+                Dim c = MatchParen(t, item.S + 1)
+                Dim after = item.E - (c + 1)
+                Dim aliasTok As Tok = Nothing
+                Dim ok = after = 0
+                If after = 1 AndAlso t(c + 1).IsName Then ok = True : aliasTok = t(c + 1)
+                If after = 2 AndAlso t(c + 1).IsWord("AS") AndAlso t(c + 2).IsName Then ok = True : aliasTok = t(c + 2)
+                If ok Then
+                    Select Case first.Upper
+                        Case "COUNT" : typ = "int"
+                        Case "COUNT_BIG" : typ = "bigint"
+                        Case "ISNULL", "COALESCE", "MIN", "MAX", "SUM"
+                            Dim a = SplitTopLevel(t, item.S + 2, c)
+                            If a.Count > 0 Then
+                                Dim s0 = a(0).S, e0 = a(0).E
+                                If e0 - s0 >= 1 AndAlso t(e0 - 1).IsName AndAlso (e0 - s0 = 1 OrElse (e0 - s0 = 3 AndAlso t(s0).IsName AndAlso t(s0 + 1).IsOp("."))) Then
+                                    typ = If(first.Upper = "SUM", "@sum:", "@col:") & t(e0 - 1).Text
+                                End If
+                            End If
+                    End Select
+                    If typ IsNot Nothing AndAlso aliasTok IsNot Nothing Then res.CastByName(aliasTok.Text) = typ
+                End If
             End If
             byIndex.Add(typ)
         Next
