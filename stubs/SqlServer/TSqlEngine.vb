@@ -478,34 +478,65 @@ Public Class TSqlEngine
             Throw New TSqlException($"AS expected after the parameters, near '{If(q < t.Count, t(q).ToString(), "the end")}' (line {If(q < t.Count, t(q).Line, 0)}).")
         End If
         def.Body = New TSqlParser(t, q + 1).ParseAll()
-        ' Translate every statement now, so a statement the stand-in cannot take fails the script.
         For Each st In def.Body
             PrepareAll(st)
         Next
         _procs(def.Name) = def
     End Sub
 
-    Private Sub PrepareAll(st As Stmt)
+    ''' <summary>Translates every statement now (so one the stand-in cannot take fails the script);
+    ''' collects the translations when a list is given.</summary>
+    Private Sub PrepareAll(st As Stmt, Optional all As List(Of (Line As Integer, Tr As TranslatedSql)) = Nothing)
+        Dim add = Sub(x As TranslatedSql)
+                      If all IsNot Nothing Then all.Add((st.Line, x))
+                  End Sub
         Select Case True
             Case TypeOf st Is BlockStmt
-                For Each s In CType(st, BlockStmt).Body : PrepareAll(s) : Next
+                For Each s In CType(st, BlockStmt).Body : PrepareAll(s, all) : Next
             Case TypeOf st Is IfStmt
                 Dim i = CType(st, IfStmt)
-                Tr(i.Cond, CondPrefix, CondSuffix)
-                PrepareAll(i.ThenPart)
-                If i.ElsePart IsNot Nothing Then PrepareAll(i.ElsePart)
+                add(Tr(i.Cond, CondPrefix, CondSuffix))
+                PrepareAll(i.ThenPart, all)
+                If i.ElsePart IsNot Nothing Then PrepareAll(i.ElsePart, all)
             Case TypeOf st Is DeclareStmt
                 For Each v In CType(st, DeclareStmt).Vars
-                    If v.Init IsNot Nothing Then Tr(v.Init, "SELECT ", "")
+                    If v.Init IsNot Nothing Then add(Tr(v.Init, "SELECT ", ""))
                 Next
-            Case TypeOf st Is SetVarStmt : Tr(CType(st, SetVarStmt).Expr, "SELECT ", "")
-            Case TypeOf st Is SelectAssignStmt : Tr(CType(st, SelectAssignStmt).Query)
-            Case TypeOf st Is SqlStmt : Tr(CType(st, SqlStmt).Query)
+            Case TypeOf st Is SetVarStmt : add(Tr(CType(st, SetVarStmt).Expr, "SELECT ", ""))
+            Case TypeOf st Is SelectAssignStmt : add(Tr(CType(st, SelectAssignStmt).Query))
+            Case TypeOf st Is SqlStmt : add(Tr(CType(st, SqlStmt).Query))
             Case TypeOf st Is ReturnStmt
                 Dim r = CType(st, ReturnStmt)
-                If r.Expr IsNot Nothing Then Tr(r.Expr, "SELECT ", "")
+                If r.Expr IsNot Nothing Then add(Tr(r.Expr, "SELECT ", ""))
         End Select
     End Sub
+
+    ''' <summary>Compiles every statement of every stored procedure against the tables and views loaded
+    ''' so far (SQLite checks the names); one line per statement it refuses. For finding broken scripts.</summary>
+    Public Function CheckProcedures() As List(Of String)
+        SyncLock _lock
+            Dim res As New List(Of String)
+            For Each def In _procs.Values.OrderBy(Function(d) d.Name, StringComparer.OrdinalIgnoreCase)
+                Dim all As New List(Of (Line As Integer, Tr As TranslatedSql))
+                For Each st In def.Body
+                    PrepareAll(st, all)
+                Next
+                For Each x In all
+                    Try
+                        Using cmd = _conn.CreateCommand()
+                            cmd.CommandText = x.Tr.Text
+                            cmd.Prepare()
+                        End Using
+                    Catch ex As Microsoft.Data.Sqlite.SqliteException
+                        res.Add($"{def.Name} (line {x.Line}): {SqliteMessage(ex)}")
+                    End Try
+                Next
+            Next
+            Return res
+        End SyncLock
+    End Function
+
+
 
     Private Function Drop(t As List(Of Tok), q As Integer) As Integer
         If q >= t.Count Then Throw New TSqlException("DROP what?")
