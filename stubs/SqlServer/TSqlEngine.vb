@@ -750,16 +750,18 @@ Public Class TSqlEngine
                 Dim s = CType(st, SelectAssignStmt)
                 Dim slots = s.Names.Select(Function(n) GetVar(ctx, n)).ToList()
                 Dim last As Object() = Nothing
+                Dim count = 0
                 Using cmd = NewCommand(Tr(s.Query), ctx)
                     Using r = cmd.ExecuteReader()
                         While r.Read()
                             Dim row(r.FieldCount - 1) As Object
                             r.GetValues(row)
                             last = row
+                            count += 1
                         End While
                     End Using
                 End Using
-                ctx.RowCount = If(last Is Nothing, 0, 1)
+                ctx.RowCount = count
                 If last IsNot Nothing Then
                     For i = 0 To slots.Count - 1
                         slots(i).Value = TSqlTypes.ConvertVar(last(i), slots(i).TypeName)
