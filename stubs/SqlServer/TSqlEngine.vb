@@ -895,6 +895,7 @@ Public Class TSqlEngine
             If typ Is Nothing Then tr.CastByName.TryGetValue(colName, typ)
             If typ Is Nothing Then typ = ViewCastType(tr.Names, colName, New HashSet(Of String)(StringComparer.OrdinalIgnoreCase))
             If typ IsNot Nothing AndAlso typ.StartsWith("@") Then typ = ColumnHint(typ, tr)
+            If typ Is Nothing Then tr.InnerCastByName.TryGetValue(colName, typ)
             res(i) = typ
         Next
         Return res

@@ -10,6 +10,8 @@ Friend Class TranslatedSql
     Public CastByIndex As List(Of String)
     ''' <summary>CAST(... AS type) select items of the main SELECT, by their alias (case-insensitive).</summary>
     Public ReadOnly CastByName As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+    ''' <summary>CAST(... AS type) AS alias items of inner SELECTs (CTEs, derived tables).</summary>
+    Public ReadOnly InnerCastByName As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
     ''' <summary>Every name the text mentions (to find the views it reads).</summary>
     Public ReadOnly Names As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
     ''' <summary>Per result column: the T-SQL type from its base table column or a CAST (filled on first run).</summary>
@@ -441,6 +443,20 @@ Friend Class TSqlTranslator
             End If
         Next
         If sel < 0 Then Return
+        res.CastByIndex = ListCasts(sel, res.CastByName)
+        ' CASTs of inner SELECTs (CTEs, derived tables), by alias, as a fallback.
+        For i = 0 To t.Count - 1
+            If i <> sel AndAlso t(i).IsWord("SELECT") Then ListCasts(i, res.InnerCastByName)
+        Next
+        For Each k In res.InnerCastByName.Where(Function(kv) kv.Value.StartsWith("@")).Select(Function(kv) kv.Key).ToList()
+            res.InnerCastByName.Remove(k)
+        Next
+    End Sub
+
+    ''' <summary>The types of the CAST (and COUNT, ISNULL(col)...) items of the SELECT list at sel: by
+    ''' position (Nothing when the list has a *) and, for aliased ones, in byName.</summary>
+    Private Function ListCasts(sel As Integer, byName As Dictionary(Of String, String)) As List(Of String)
+        Dim depth = 0
         Dim q = sel + 1
         If q < t.Count AndAlso (t(q).IsWord("DISTINCT") OrElse t(q).IsWord("ALL")) Then q += 1
         If q < t.Count AndAlso t(q).IsWord("TOP") Then
@@ -449,7 +465,6 @@ Friend Class TSqlTranslator
         End If
         If q < t.Count AndAlso t(q).IsWord("DISTINCT") Then q += 1
         Dim listEnd = q
-        depth = 0
         While listEnd < t.Count
             Dim x = t(listEnd)
             If x.IsOp("(") Then
@@ -491,13 +506,13 @@ Friend Class TSqlTranslator
                         End If
                     Next
                     typ = If(asAt > 0, TypeText(asAt + 1, c), Nothing)
-                    If typ IsNot Nothing AndAlso aliasTok IsNot Nothing Then res.CastByName(aliasTok.Text) = typ
+                    If typ IsNot Nothing AndAlso aliasTok IsNot Nothing Then byName(aliasTok.Text) = typ
                 End If
             End If
             If typ Is Nothing AndAlso item.E - item.S >= 3 AndAlso first.Kind = TokKind.Word AndAlso
                     (first.Upper = "GETDATE" OrElse first.Upper = "SYSDATETIME" OrElse first.Upper = "GETUTCDATE") AndAlso t(item.S + 1).IsOp("(") AndAlso t(item.S + 2).IsOp(")") Then
                 typ = "datetime"
-                If item.E - item.S >= 4 AndAlso t(item.E - 1).IsName Then res.CastByName(t(item.E - 1).Text) = typ
+                If item.E - item.S >= 4 AndAlso t(item.E - 1).IsName Then byName(t(item.E - 1).Text) = typ
             End If
             If typ Is Nothing AndAlso first.Kind = TokKind.Word AndAlso item.S + 1 < item.E AndAlso t(item.S + 1).IsOp("(") Then
                 ' COUNT(...) is int; ISNULL/COALESCE/MIN/MAX/SUM of a column take that column's type
@@ -521,11 +536,11 @@ Friend Class TSqlTranslator
                                 End If
                             End If
                     End Select
-                    If typ IsNot Nothing AndAlso aliasTok IsNot Nothing Then res.CastByName(aliasTok.Text) = typ
+                    If typ IsNot Nothing AndAlso aliasTok IsNot Nothing Then byName(aliasTok.Text) = typ
                 End If
             End If
             byIndex.Add(typ)
         Next
-        If Not star Then res.CastByIndex = byIndex
-    End Sub
+        Return If(star, Nothing, byIndex)
+    End Function
 End Class
