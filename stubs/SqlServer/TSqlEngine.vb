@@ -538,6 +538,49 @@ Public Class TSqlEngine
 
 
 
+    ''' <summary>The result sets that a stored procedure's SELECT statements give, as columns only:
+    ''' each column's type when the schema tells it (a table column, a CAST, COUNT, ISNULL(column)...),
+    ''' Nothing when only the values will tell. For finding script columns the library reads with a
+    ''' typed getter (GetDecimal, GetDateTime...) that lack a CAST. Runs nothing but SELECTs, with NULLs.</summary>
+    Public Function DescribeResults(name As String) As List(Of ResultSet)
+        SyncLock _lock
+            Dim res As New List(Of ResultSet)
+            Dim def As ProcDef = Nothing
+            If Not _procs.TryGetValue(ProcName(name), def) Then Return res
+            Dim sels As New List(Of TranslatedSql)
+            Dim walk As Action(Of Stmt) = Nothing
+            walk = Sub(st As Stmt)
+                       Select Case True
+                           Case TypeOf st Is BlockStmt
+                               For Each s In CType(st, BlockStmt).Body : walk(s) : Next
+                           Case TypeOf st Is IfStmt
+                               walk(CType(st, IfStmt).ThenPart)
+                               If CType(st, IfStmt).ElsePart IsNot Nothing Then walk(CType(st, IfStmt).ElsePart)
+                           Case TypeOf st Is SqlStmt
+                               If CType(st, SqlStmt).Kind = "SELECT" Then sels.Add(Tr(CType(st, SqlStmt).Query))
+                       End Select
+                   End Sub
+            For Each st In def.Body : walk(st) : Next
+            For Each q In sels
+                Dim rs As New ResultSet
+                Using cmd = _conn.CreateCommand()
+                    cmd.CommandText = q.Text
+                    For Each v In q.Vars
+                        cmd.Parameters.AddWithValue(v, DBNull.Value)
+                    Next
+                    Using r = cmd.ExecuteReader()
+                        Dim types = DeclaredTypes(r, q)
+                        For i = 0 To r.FieldCount - 1
+                            rs.Columns.Add(New ResultColumn With {.Name = r.GetName(i), .TypeName = TSqlTypes.MapType(types(i))})
+                        Next
+                    End Using
+                End Using
+                res.Add(rs)
+            Next
+            Return res
+        End SyncLock
+    End Function
+
     Private Function Drop(t As List(Of Tok), q As Integer) As Integer
         If q >= t.Count Then Throw New TSqlException("DROP what?")
         Dim kind = t(q).Upper
