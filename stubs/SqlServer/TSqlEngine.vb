@@ -571,7 +571,12 @@ Public Class TSqlEngine
                     Using r = cmd.ExecuteReader()
                         Dim types = DeclaredTypes(r, q)
                         For i = 0 To r.FieldCount - 1
-                            rs.Columns.Add(New ResultColumn With {.Name = r.GetName(i), .TypeName = TSqlTypes.MapType(types(i))})
+                            Dim declared = types(i)
+                            If declared IsNot Nothing AndAlso declared.StartsWith("@var:") Then
+                                Dim pp = def.Params.FirstOrDefault(Function(z) z.Name.Equals(declared.Substring(5), StringComparison.OrdinalIgnoreCase))
+                                declared = If(pp IsNot Nothing, pp.TypeName, FindDeclared(def.Body, declared.Substring(5)))
+                            End If
+                            rs.Columns.Add(New ResultColumn With {.Name = r.GetName(i), .TypeName = TSqlTypes.MapType(declared)})
                         Next
                     End Using
                 End Using
@@ -579,6 +584,23 @@ Public Class TSqlEngine
             Next
             Return res
         End SyncLock
+    End Function
+
+    Private Shared Function FindDeclared(body As IEnumerable(Of Stmt), name As String) As String
+        For Each st In body
+            Dim found As String = Nothing
+            Select Case True
+                Case TypeOf st Is DeclareStmt
+                    found = CType(st, DeclareStmt).Vars.Where(Function(v) v.Name.Equals(name, StringComparison.OrdinalIgnoreCase)).Select(Function(v) v.TypeName).FirstOrDefault()
+                Case TypeOf st Is BlockStmt
+                    found = FindDeclared(CType(st, BlockStmt).Body, name)
+                Case TypeOf st Is IfStmt
+                    Dim i = CType(st, IfStmt)
+                    found = FindDeclared(If(i.ElsePart Is Nothing, {i.ThenPart}, {i.ThenPart, i.ElsePart}), name)
+            End Select
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
     End Function
 
     Private Function Drop(t As List(Of Tok), q As Integer) As Integer
@@ -815,7 +837,7 @@ Public Class TSqlEngine
                 Dim tr = SqlTranslation(s.Query)
                 Using cmd = NewCommand(tr, ctx)
                     If s.Kind = "SELECT" Then
-                        Dim rs = ReadResultSet(cmd, tr)
+                        Dim rs = ReadResultSet(cmd, tr, ctx)
                         ctx.RowCount = rs.Rows.Count
                         ctx.Result.Items.Add(New ResultItem With {.ResultSet = rs, .RowCount = rs.Rows.Count})
                     Else
@@ -881,7 +903,7 @@ Public Class TSqlEngine
         Return Not TypeOf v Is DBNull AndAlso Convert.ToInt64(v) = 1
     End Function
 
-    Private Function ReadResultSet(cmd As Microsoft.Data.Sqlite.SqliteCommand, tr As TranslatedSql) As ResultSet
+    Private Function ReadResultSet(cmd As Microsoft.Data.Sqlite.SqliteCommand, tr As TranslatedSql, ctx As ExecContext) As ResultSet
         Dim rs As New ResultSet
         Using r = cmd.ExecuteReader()
             Dim n = r.FieldCount
@@ -895,11 +917,16 @@ Public Class TSqlEngine
             Dim types(n - 1) As String
             For i = 0 To n - 1
                 Dim col = i
-                types(i) = TSqlTypes.MapType(tr.ColumnTypes(i))
+                Dim declared = tr.ColumnTypes(i)
+                If declared IsNot Nothing AndAlso declared.StartsWith("@var:") Then
+                    Dim slot As VarSlot = Nothing
+                    declared = If(ctx.Vars.TryGetValue(declared.Substring(5), slot), slot.TypeName, Nothing)
+                End If
+                types(i) = TSqlTypes.MapType(declared)
                 If types(i) Is Nothing Then types(i) = TSqlTypes.InferType(raw.Select(Function(z) z(col)))
                 ' An expression without an alias has no name in SQL Server.
                 Dim name = r.GetName(i)
-                If Not name.All(Function(ch) Char.IsLetterOrDigit(ch) OrElse ch = "_"c OrElse ch = "#"c OrElse ch = "$"c OrElse ch = "@"c) Then name = ""
+                If Not name.All(Function(ch) Char.IsLetterOrDigit(ch) OrElse ch = "_"c OrElse ch = "#"c OrElse ch = "$"c) Then name = ""
                 rs.Columns.Add(New ResultColumn With {.Name = name, .TypeName = types(i)})
             Next
             For Each row In raw
@@ -937,7 +964,7 @@ Public Class TSqlEngine
             If typ Is Nothing AndAlso tr.CastByIndex IsNot Nothing AndAlso i < tr.CastByIndex.Count Then typ = tr.CastByIndex(i)
             If typ Is Nothing Then tr.CastByName.TryGetValue(colName, typ)
             If typ Is Nothing Then typ = ViewCastType(tr.Names, colName, New HashSet(Of String)(StringComparer.OrdinalIgnoreCase))
-            If typ IsNot Nothing AndAlso typ.StartsWith("@") Then typ = ColumnHint(typ, tr)
+            If typ IsNot Nothing AndAlso typ.StartsWith("@") AndAlso Not typ.StartsWith("@var:") Then typ = ColumnHint(typ, tr)
             If typ Is Nothing Then tr.InnerCastByName.TryGetValue(colName, typ)
             res(i) = typ
         Next

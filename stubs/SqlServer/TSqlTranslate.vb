@@ -539,6 +539,13 @@ Friend Class TSqlTranslator
                     If typ IsNot Nothing AndAlso aliasTok IsNot Nothing Then byName(aliasTok.Text) = typ
                 End If
             End If
+            If typ Is Nothing AndAlso first.Kind = TokKind.Variable AndAlso Not first.Text.StartsWith("@@") AndAlso
+                    (item.E - item.S = 1 OrElse (item.E - item.S = 2 AndAlso t(item.S + 1).IsName) OrElse
+                     (item.E - item.S = 3 AndAlso t(item.S + 1).IsWord("AS") AndAlso t(item.S + 2).IsName)) Then
+                ' A variable: its declared type (TSqlEngine resolves "@var:@name" when it runs).
+                typ = "@var:" & first.Text
+                If item.E - item.S > 1 Then byName(t(item.E - 1).Text) = typ
+            End If
             byIndex.Add(typ)
         Next
         Return If(star, Nothing, byIndex)
