@@ -37,13 +37,13 @@ Friend Module PurchaseDocs
         Return id
     End Function
 
-    ''' <summary>The AmtRemain of a remain search's row for the document; Nothing when it is not listed.</summary>
-    Friend Function RemainOf(table As DataTable, docID As String) As Decimal?
+    ''' <summary>Asserts the AmtRemain of a remain search's row for the document (Nothing: the document is not listed).</summary>
+    Friend Sub AssertRemain(expected As Decimal?, table As DataTable, docID As String)
         Assert.NotNull(table)
         Dim row = table.Rows.Find(docID)
-        If row Is Nothing Then Return Nothing
-        Return CDec(row("AmtRemain"))
-    End Function
+        Dim actual As Decimal? = If(row Is Nothing, CType(Nothing, Decimal?), CDec(row("AmtRemain")))
+        Assert.Equal(Of Decimal?)(expected, actual)
+    End Sub
 
 End Module
 
@@ -96,8 +96,8 @@ Public Class POOrderTests
         Assert.NotNull(POOrderDT.GetAllPOOrderDT().Rows.Find(line2))
 
         Assert.Equal(before + 1, POOrder.RowCount())
-        Assert.Equal(code, POOrder.GetAllPOOrder().Rows.Find(id)("DocCode"))
-        Assert.Equal(code, POOrder.GetAllPOOrderSearch().Rows.Find(id)("DocCode"))
+        Assert.Equal(code, CStr(POOrder.GetAllPOOrder().Rows.Find(id)("DocCode")))
+        Assert.Equal(code, CStr(POOrder.GetAllPOOrderSearch().Rows.Find(id)("DocCode")))
         Assert.True(POOrder.Existe(id))
         Assert.True(POOrder.ExisteByDocCode(POOrder.NewID(), code))   ' another document with this code
         Assert.False(POOrder.ExisteByDocCode(id, code))              ' the document itself
@@ -130,26 +130,26 @@ Public Class POOrderTests
         SaveOrderLine(otherVendorsOrder, "P1", 3D, 1)
 
         Dim remain = POOrder.GetAllPOOrderRemainSearch(vendor, "")
-        Assert.Equal(15D, RemainOf(remain, order))
+        AssertRemain(15D, remain, order)
         Assert.Null(remain.Rows.Find(otherVendorsOrder))
 
         ' A cash purchase receives 4 of P1; a credit purchase the rest.
         Dim cash = DatabaseFixture.NewKey()
         Assert.True(New POCash With {.DocID = cash, .DocCode = NewCode("CA"), .VendorID = vendor, .DocIDRef = order, .IsNew = True}.Save())
         Assert.True(New POCashDT With {.DTID = POCashDT.NewID(), .DocID = cash, .ProductID = "P1", .AmtQty = 4D, .ListNo = 1, .IsNew = True}.Save())
-        Assert.Equal(11D, RemainOf(POOrder.GetAllPOOrderRemainSearch(vendor, Nothing), order))
+        AssertRemain(11D, POOrder.GetAllPOOrderRemainSearch(vendor, Nothing), order)
 
         Dim credit = SaveCredit(vendor, 0D, order)
         Assert.True(New POCreditDT With {.DTID = POCreditDT.NewID(), .DocID = credit, .ProductID = "P1", .AmtQty = 6D, .ListNo = 1, .IsNew = True}.Save())
         Assert.True(New POCreditDT With {.DTID = POCreditDT.NewID(), .DocID = credit, .ProductID = "P2", .AmtQty = 5D, .ListNo = 2, .IsNew = True}.Save())
-        Assert.Null(RemainOf(POOrder.GetAllPOOrderRemainSearch(vendor, ""), order))
+        AssertRemain(Nothing, POOrder.GetAllPOOrderRemainSearch(vendor, ""), order)
         ' The purchase being edited is left out of what was received.
-        Assert.Equal(11D, RemainOf(POOrder.GetAllPOOrderRemainSearch(vendor, credit), order))
+        AssertRemain(11D, POOrder.GetAllPOOrderRemainSearch(vendor, credit), order)
 
         ' A received quantity of another product does not make up for one still missing.
         POCreditDT.RemoveByDocID(credit)
         Assert.True(New POCreditDT With {.DTID = POCreditDT.NewID(), .DocID = credit, .ProductID = "P2", .AmtQty = 11D, .ListNo = 1, .IsNew = True}.Save())
-        Assert.Equal(6D, RemainOf(POOrder.GetAllPOOrderRemainSearch(vendor, ""), order))
+        AssertRemain(6D, POOrder.GetAllPOOrderRemainSearch(vendor, ""), order)
     End Sub
 
 End Class
@@ -196,7 +196,7 @@ Public Class POCashTests
 
         Assert.Equal(before + 1, POCash.RowCount())
         Assert.NotNull(POCash.GetAllPOCash().Rows.Find(id))
-        Assert.Equal(code, POCash.GetAllPOCashSearch().Rows.Find(id)("DocCode"))
+        Assert.Equal(code, CStr(POCash.GetAllPOCashSearch().Rows.Find(id)("DocCode")))
         Assert.True(POCash.Existe(id))
         Assert.True(POCash.ExisteByDocCode(POCash.NewID(), code))
         Assert.False(POCash.ExisteByDocCode(id, code))
@@ -257,7 +257,7 @@ Public Class POCreditTests
 
         Assert.Equal(before + 1, POCredit.RowCount())
         Assert.NotNull(POCredit.GetAllPOCredit().Rows.Find(id))
-        Assert.Equal(code, POCredit.GetAllPOCreditSearch().Rows.Find(id)("DocCode"))
+        Assert.Equal(code, CStr(POCredit.GetAllPOCreditSearch().Rows.Find(id)("DocCode")))
         Assert.True(POCredit.Existe(id))
         Assert.True(POCredit.ExisteByDocCode(POCredit.NewID(), code))
         Assert.False(POCredit.ExisteByDocCode(id, code))
@@ -319,7 +319,7 @@ Public Class PODecTests
 
         Assert.Equal(before + 1, PODec.RowCount())
         Assert.NotNull(PODec.GetAllPODec().Rows.Find(id))
-        Assert.Equal(code, PODec.GetAllPODecSearch().Rows.Find(id)("DocCode"))
+        Assert.Equal(code, CStr(PODec.GetAllPODecSearch().Rows.Find(id)("DocCode")))
         Assert.True(PODec.Existe(id))
         Assert.True(PODec.ExisteByDocCode(PODec.NewID(), code))
         Assert.False(PODec.ExisteByDocCode(id, code))
@@ -358,20 +358,20 @@ Public Class POPurchaseTests
         Assert.True(New PODec With {.DocID = others, .DocCode = NewCode("DC"), .VendorID = DatabaseFixture.NewKey(), .GrandTotal = 50D, .IsNew = True}.Save())
 
         Dim remain = POPurchase.GetAllPOAdjustRemainSearch(vendor, "")
-        Assert.Equal(300D, RemainOf(remain, dec))
+        AssertRemain(300D, remain, dec)
         Assert.Null(remain.Rows.Find(canceled))
         Assert.Null(remain.Rows.Find(others))
 
         Dim payment = SavePayment(vendor)
         SavePaymentLine(payment, dec, -100D)
-        Assert.Equal(200D, RemainOf(POPurchase.GetAllPOAdjustRemainSearch(vendor, ""), dec))
+        AssertRemain(200D, POPurchase.GetAllPOAdjustRemainSearch(vendor, ""), dec)
         ' The payment being edited is left out; a canceled payment settles nothing.
-        Assert.Equal(300D, RemainOf(POPurchase.GetAllPOAdjustRemainSearch(vendor, payment), dec))
+        AssertRemain(300D, POPurchase.GetAllPOAdjustRemainSearch(vendor, payment), dec)
         SavePaymentLine(SavePayment(vendor, canceled:="Y"), dec, -200D)
-        Assert.Equal(200D, RemainOf(POPurchase.GetAllPOAdjustRemainSearch(vendor, ""), dec))
+        AssertRemain(200D, POPurchase.GetAllPOAdjustRemainSearch(vendor, ""), dec)
 
         SavePaymentLine(SavePayment(vendor), dec, -200D)
-        Assert.Null(RemainOf(POPurchase.GetAllPOAdjustRemainSearch(vendor, " "), dec))
+        AssertRemain(Nothing, POPurchase.GetAllPOAdjustRemainSearch(vendor, " "), dec)
     End Sub
 
 End Class
@@ -419,14 +419,14 @@ Public Class PODepositTests
 
         Assert.Equal(before + 1, PODeposit.RowCount())
         Assert.NotNull(PODeposit.GetAllPODeposit().Rows.Find(id))
-        Assert.Equal(code, PODeposit.GetAllPODepositSearch().Rows.Find(id)("DocCode"))
+        Assert.Equal(code, CStr(PODeposit.GetAllPODepositSearch().Rows.Find(id)("DocCode")))
         Assert.True(PODeposit.Existe(id))
         Assert.True(PODeposit.ExisteByDocCode(PODeposit.NewID(), code))
         Assert.False(PODeposit.ExisteByDocCode(id, code))
         Assert.Equal(id, PODeposit.ExisteByDocCodeOnly(code))
         Assert.Equal("", PODeposit.ExisteByDocCodeOnly(NewCode("none")))
         Assert.False(PODeposit.UsedDocID(id))
-        Assert.Equal(1000D, RemainOf(PODeposit.GetAllPODepositRemainSearch(vendor, ""), id))
+        AssertRemain(1000D, PODeposit.GetAllPODepositRemainSearch(vendor, ""), id)
 
         ' A credit purchase deducts 400 of the deposit: the deduction line uses it.
         Dim credit = SaveCredit(vendor, 600D)
@@ -439,14 +439,14 @@ Public Class PODepositTests
         Assert.NotNull(PODepositTrans.GetAllPODepositTrans().Rows.Find(transID))
         Assert.True(PODepositTrans.Existe(transID))
         Assert.True(PODeposit.UsedDocID(id))
-        Assert.Equal(600D, RemainOf(PODeposit.GetAllPODepositRemainSearch(vendor, "N/A"), id))
+        AssertRemain(600D, PODeposit.GetAllPODepositRemainSearch(vendor, "N/A"), id)
         ' The document being edited is left out of the deductions.
-        Assert.Equal(1000D, RemainOf(PODeposit.GetAllPODepositRemainSearch(vendor, credit), id))
+        AssertRemain(1000D, PODeposit.GetAllPODepositRemainSearch(vendor, credit), id)
         Assert.Null(PODeposit.GetAllPODepositRemainSearch(DatabaseFixture.NewKey(), "").Rows.Find(id))
         ' Used up by a payment: no longer listed.
         Dim payment = SavePayment(vendor)
         Assert.True(New PODepositTrans With {.DTID = PODepositTrans.NewID(), .DocID = payment, .DocIDDT = id, .AmtRemain = 600D, .AmtDeduct = 600D, .ListNo = 1, .IsNew = True}.Save())
-        Assert.Null(RemainOf(PODeposit.GetAllPODepositRemainSearch(vendor, ""), id))
+        AssertRemain(Nothing, PODeposit.GetAllPODepositRemainSearch(vendor, ""), id)
 
         PODepositTrans.RemoveByDocID(credit)
         PODepositTrans.RemoveByDocID(payment)
@@ -542,7 +542,7 @@ Public Class POPaymentTests
 
         Assert.Equal(before + 1, POPayment.RowCount())
         Assert.NotNull(POPayment.GetAllPOPayment().Rows.Find(id))
-        Assert.Equal(code, POPayment.GetAllPOPaymentSearch().Rows.Find(id)("DocCode"))
+        Assert.Equal(code, CStr(POPayment.GetAllPOPaymentSearch().Rows.Find(id)("DocCode")))
         Assert.True(POPayment.Existe(id))
         Assert.True(POPayment.ExisteByDocCode(POPayment.NewID(), code))
         Assert.False(POPayment.ExisteByDocCode(id, code))
@@ -570,17 +570,17 @@ Public Class POPaymentTests
         Dim vendor = DatabaseFixture.NewKey()
         Dim bill = SaveCredit(vendor, 500D), otherVendorsBill = SaveCredit(DatabaseFixture.NewKey(), 70D)
         Dim remain = POPayment.GetAllPOPaymentRemainSearch(vendor, "")
-        Assert.Equal(500D, RemainOf(remain, bill))
+        AssertRemain(500D, remain, bill)
         Assert.Null(remain.Rows.Find(otherVendorsBill))
 
         Dim first = SavePayment(vendor)
         SavePaymentLine(first, bill, 200D)
-        Assert.Equal(300D, RemainOf(POPayment.GetAllPOPaymentRemainSearch(vendor, ""), bill))
-        Assert.Equal(500D, RemainOf(POPayment.GetAllPOPaymentRemainSearch(vendor, first), bill))
+        AssertRemain(300D, POPayment.GetAllPOPaymentRemainSearch(vendor, ""), bill)
+        AssertRemain(500D, POPayment.GetAllPOPaymentRemainSearch(vendor, first), bill)
         SavePaymentLine(SavePayment(vendor, canceled:="Y"), bill, 300D)
-        Assert.Equal(300D, RemainOf(POPayment.GetAllPOPaymentRemainSearch(vendor, Nothing), bill))
+        AssertRemain(300D, POPayment.GetAllPOPaymentRemainSearch(vendor, Nothing), bill)
         SavePaymentLine(SavePayment(vendor), bill, 300D)
-        Assert.Null(RemainOf(POPayment.GetAllPOPaymentRemainSearch(vendor, ""), bill))
+        AssertRemain(Nothing, POPayment.GetAllPOPaymentRemainSearch(vendor, ""), bill)
     End Sub
 
     <Fact>
