@@ -129,8 +129,14 @@ Public Class POOrderTests
         Dim otherVendorsOrder = SaveOrder(DatabaseFixture.NewKey())
         SaveOrderLine(otherVendorsOrder, "P1", 3D, 1)
 
+        ' An order closed by hand (IsClear) is no longer open.
+        Dim cleared = DatabaseFixture.NewKey()
+        Assert.True(New POOrder With {.DocID = cleared, .DocCode = NewCode("PO"), .VendorID = vendor, .IsClear = "Y", .RemarkClear = "vendor out of stock", .IsNew = True}.Save())
+        SaveOrderLine(cleared, "P1", 7D, 1)
+
         Dim remain = POOrder.GetAllPOOrderRemainSearch(vendor, "")
         AssertRemain(15D, remain, order)
+        Assert.Null(remain.Rows.Find(cleared))
         Assert.Null(remain.Rows.Find(otherVendorsOrder))
 
         ' A cash purchase receives 4 of P1; a credit purchase the rest.
