@@ -172,8 +172,9 @@ CREATE PROCEDURE CMUsedCMMemberType
     @HaveUsed bigint OUTPUT
 AS
 BEGIN
-    -- How many members are of this type.
+    -- How many members are of this type, and whether the options make it the type of new members.
     SET @HaveUsed = 0;
     SELECT @HaveUsed = @HaveUsed + COUNT(*) FROM CMMember WHERE TypeID = @TypeID;
+    SELECT @HaveUsed = @HaveUsed + COUNT(*) FROM CMOption WHERE MemberTypeID = @TypeID;
 END
 GO
