@@ -17,3 +17,97 @@ CREATE TABLE VATTrans (
     ListNo smallint NULL
 );
 GO
+
+CREATE PROCEDURE VATExistsVATTrans
+    @TaxID nvarchar(50)
+AS
+BEGIN
+    SELECT COUNT(*) FROM VATTrans WHERE TaxID = @TaxID;
+END
+GO
+
+CREATE PROCEDURE VATGetAllVATTrans
+AS
+BEGIN
+    SELECT TaxID, TaxCode, TaxDate, TaxYear, TaxMonth, TaxType, DocID, CustID, VendorID, VatBase, VatRate, VatAmt, VatEffect, Remark, ListNo
+    FROM VATTrans;
+END
+GO
+
+CREATE PROCEDURE VATGetVATTrans
+    @TaxID nvarchar(50)
+AS
+BEGIN
+    SELECT TaxID, TaxCode, TaxDate, TaxYear, TaxMonth, TaxType, DocID, CustID, VendorID, VatBase, VatRate, VatAmt, VatEffect, Remark, ListNo
+    FROM VATTrans
+    WHERE TaxID = @TaxID;
+END
+GO
+
+CREATE PROCEDURE VATAddVATTrans
+    @TaxID nvarchar(50),
+    @TaxCode nvarchar(50),
+    @TaxDate datetime,
+    @TaxYear smallint,
+    @TaxMonth smallint,
+    @TaxType nvarchar(1),
+    @DocID nvarchar(50),
+    @CustID nvarchar(50),
+    @VendorID nvarchar(50),
+    @VatBase decimal(18,4),
+    @VatRate decimal(18,4),
+    @VatAmt decimal(18,4),
+    @VatEffect nvarchar(10),
+    @Remark nvarchar(500),
+    @ListNo smallint
+AS
+BEGIN
+    INSERT INTO VATTrans (TaxID, TaxCode, TaxDate, TaxYear, TaxMonth, TaxType, DocID, CustID, VendorID, VatBase, VatRate, VatAmt, VatEffect, Remark, ListNo)
+    VALUES (@TaxID, @TaxCode, @TaxDate, @TaxYear, @TaxMonth, @TaxType, @DocID, @CustID, @VendorID, @VatBase, @VatRate, @VatAmt, @VatEffect, @Remark, @ListNo);
+END
+GO
+
+CREATE PROCEDURE VATUpdateVATTrans
+    @TaxID nvarchar(50),
+    @TaxCode nvarchar(50),
+    @TaxDate datetime,
+    @TaxYear smallint,
+    @TaxMonth smallint,
+    @TaxType nvarchar(1),
+    @DocID nvarchar(50),
+    @CustID nvarchar(50),
+    @VendorID nvarchar(50),
+    @VatBase decimal(18,4),
+    @VatRate decimal(18,4),
+    @VatAmt decimal(18,4),
+    @VatEffect nvarchar(10),
+    @Remark nvarchar(500),
+    @ListNo smallint
+AS
+BEGIN
+    UPDATE VATTrans
+    SET TaxCode = @TaxCode,
+        TaxDate = @TaxDate,
+        TaxYear = @TaxYear,
+        TaxMonth = @TaxMonth,
+        TaxType = @TaxType,
+        DocID = @DocID,
+        CustID = @CustID,
+        VendorID = @VendorID,
+        VatBase = @VatBase,
+        VatRate = @VatRate,
+        VatAmt = @VatAmt,
+        VatEffect = @VatEffect,
+        Remark = @Remark,
+        ListNo = @ListNo
+    WHERE TaxID = @TaxID;
+END
+GO
+
+CREATE PROCEDURE VATDeleteVATTrans
+    @TaxID nvarchar(50)
+AS
+BEGIN
+    DELETE FROM VATTrans WHERE TaxID = @TaxID;
+END
+GO
