@@ -115,3 +115,12 @@ BEGIN
     DELETE FROM CQCheque WHERE CQID = @CQID;
 END
 GO
+
+-- Removes every cheque of a document.
+CREATE PROCEDURE CQDeleteCQCheque_ByDocID
+    @DocID nvarchar(50)
+AS
+BEGIN
+    DELETE FROM CQCheque WHERE DocID = @DocID;
+END
+GO

@@ -99,3 +99,12 @@ BEGIN
     DELETE FROM CQTransfer WHERE TFID = @TFID;
 END
 GO
+
+-- Removes every transfer of a document.
+CREATE PROCEDURE CQDeleteCQTransfer_ByDocID
+    @DocID nvarchar(50)
+AS
+BEGIN
+    DELETE FROM CQTransfer WHERE DocID = @DocID;
+END
+GO

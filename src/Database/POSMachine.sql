@@ -139,3 +139,114 @@ BEGIN
     DELETE FROM POSMachine WHERE POSID = @POSID;
 END
 GO
+
+-- How many tills there are.
+CREATE PROCEDURE POSRowCountPOSMachine
+AS
+BEGIN
+    SELECT COUNT(*) FROM POSMachine;
+END
+GO
+
+-- The rows of the till search grid, POSID first (the caller makes it the key).
+CREATE PROCEDURE POSGetAllPOSMachineSearch
+AS
+BEGIN
+    SELECT POSID, POSCode, POSName, POSNumber, MaxMoney, ComputerActive, Remark
+    FROM POSMachine
+    ORDER BY POSCode;
+END
+GO
+
+-- Records which computer runs the till.
+CREATE PROCEDURE POSUpdateComputerActivePOSMachine
+    @POSID nvarchar(50),
+    @ComputerActive nvarchar(200)
+AS
+BEGIN
+    UPDATE POSMachine SET ComputerActive = @ComputerActive WHERE POSID = @POSID;
+END
+GO
+
+-- Which computer runs the till, through @ComputerActive (NULL when the till is unknown).
+CREATE PROCEDURE POSGetComputerActivePOSMachine
+    @POSID nvarchar(50),
+    @ComputerActive nvarchar(200) OUTPUT
+AS
+BEGIN
+    SET @ComputerActive = NULL;
+    SELECT @ComputerActive = ComputerActive FROM POSMachine WHERE POSID = @POSID;
+END
+GO
+
+-- How many OTHER tills (not @POSID) already have this code.
+CREATE PROCEDURE POSExistsPOSMachine_ByPOSCode
+    @POSID nvarchar(50),
+    @POSCode nvarchar(50)
+AS
+BEGIN
+    SELECT COUNT(*) FROM POSMachine
+    WHERE POSCode = @POSCode AND POSID <> @POSID;
+END
+GO
+
+-- The id of the till with this code through @POSID (left NULL when no till has it).
+CREATE PROCEDURE POSExistsPOSMachine_ByPOSCodeOnly
+    @POSID nvarchar(50) OUTPUT,
+    @POSCode nvarchar(50)
+AS
+BEGIN
+    SET @POSID = NULL;
+    SELECT @POSID = POSID FROM POSMachine WHERE POSCode = @POSCode;
+END
+GO
+
+-- @Result = 1 when the cash in the till's drawer on the day of @DocDate is above the till's
+-- MaxMoney: the cash taken by the till's sales documents (SOSale.Cash) of that day plus the
+-- money put in (+) or taken out (-) of the till by those documents (POSTransferMoney.Amount);
+-- cancelled documents do not count.
+CREATE PROCEDURE POSDrawerMoneyExceed
+    @POSID nvarchar(50),
+    @DocDate datetime,
+    @Result bit OUTPUT
+AS
+BEGIN
+    DECLARE @MaxMoney decimal(18,4);
+    DECLARE @Cash decimal(18,4);
+    DECLARE @Moved decimal(18,4);
+    SET @MaxMoney = 0;
+    SET @Cash = 0;
+    SET @Moved = 0;
+    SELECT @MaxMoney = ISNULL(MaxMoney, 0) FROM POSMachine WHERE POSID = @POSID;
+    SELECT @Cash = ISNULL(SUM(s.Cash), 0)
+    FROM SOSale s
+    WHERE s.POSID = @POSID
+        AND YEAR(s.DocDate) = YEAR(@DocDate) AND MONTH(s.DocDate) = MONTH(@DocDate) AND DAY(s.DocDate) = DAY(@DocDate)
+        AND ISNULL(s.IsCanceled, 'N') <> 'Y';
+    SELECT @Moved = ISNULL(SUM(t.Amount), 0)
+    FROM POSTransferMoney t
+    INNER JOIN SOSale s ON s.DocID = t.DocID
+    WHERE s.POSID = @POSID
+        AND YEAR(s.DocDate) = YEAR(@DocDate) AND MONTH(s.DocDate) = MONTH(@DocDate) AND DAY(s.DocDate) = DAY(@DocDate)
+        AND ISNULL(s.IsCanceled, 'N') <> 'Y';
+    IF @Cash + @Moved > @MaxMoney
+    BEGIN
+        SET @Result = 1;
+    END
+    ELSE
+    BEGIN
+        SET @Result = 0;
+    END
+END
+GO
+
+-- How many sales documents were made on the till.
+CREATE PROCEDURE POSUsedPOSMachine
+    @POSID nvarchar(50),
+    @HaveUsed bigint OUTPUT
+AS
+BEGIN
+    SET @HaveUsed = 0;
+    SELECT @HaveUsed = COUNT(*) FROM SOSale WHERE POSID = @POSID;
+END
+GO

@@ -127,3 +127,11 @@ BEGIN
     DELETE FROM POSOption WHERE OptionID = @OptionID;
 END
 GO
+
+-- How many option rows there are.
+CREATE PROCEDURE POSRowCountPOSOption
+AS
+BEGIN
+    SELECT COUNT(*) FROM POSOption;
+END
+GO

@@ -99,3 +99,65 @@ BEGIN
     DELETE FROM POSTouchPanel WHERE CategoryID = @CategoryID;
 END
 GO
+
+-- How many touch-screen categories there are.
+CREATE PROCEDURE POSRowCountPOSTouchPanel
+AS
+BEGIN
+    SELECT COUNT(*) FROM POSTouchPanel;
+END
+GO
+
+-- The rows of the category search grid, CategoryID first (the caller makes it the key).
+CREATE PROCEDURE POSGetAllPOSTouchPanelSearch
+AS
+BEGIN
+    SELECT CategoryID, CategoryCode, CategoryName, CategoryNameEng, IsActive, ListNo, Remark
+    FROM POSTouchPanel
+    ORDER BY ListNo, CategoryCode;
+END
+GO
+
+-- How many OTHER categories (not @CategoryID) already have this code.
+CREATE PROCEDURE POSExistsPOSTouchPanel_ByCategoryCode
+    @CategoryID nvarchar(50),
+    @CategoryCode nvarchar(50)
+AS
+BEGIN
+    SELECT COUNT(*) FROM POSTouchPanel
+    WHERE CategoryCode = @CategoryCode AND CategoryID <> @CategoryID;
+END
+GO
+
+-- The id of the category with this code through @CategoryID (left NULL when none has it).
+CREATE PROCEDURE POSExistsPOSTouchPanel_ByCategoryCodeOnly
+    @CategoryID nvarchar(50) OUTPUT,
+    @CategoryCode nvarchar(50)
+AS
+BEGIN
+    SET @CategoryID = NULL;
+    SELECT @CategoryID = CategoryID FROM POSTouchPanel WHERE CategoryCode = @CategoryCode;
+END
+GO
+
+-- How many OTHER categories (not @CategoryID) already have this name.
+CREATE PROCEDURE POSExistsPOSTouchPanel_ByCategoryName
+    @CategoryID nvarchar(50),
+    @CategoryName nvarchar(255)
+AS
+BEGIN
+    SELECT COUNT(*) FROM POSTouchPanel
+    WHERE CategoryName = @CategoryName AND CategoryID <> @CategoryID;
+END
+GO
+
+-- How many product buttons the category holds.
+CREATE PROCEDURE POSUsedPOSTouchPanel
+    @CategoryID nvarchar(50),
+    @HaveUsed bigint OUTPUT
+AS
+BEGIN
+    SET @HaveUsed = 0;
+    SELECT @HaveUsed = COUNT(*) FROM POSTouchPanelDT WHERE CategoryID = @CategoryID;
+END
+GO

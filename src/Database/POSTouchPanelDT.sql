@@ -67,3 +67,12 @@ BEGIN
     DELETE FROM POSTouchPanelDT WHERE DTID = @DTID;
 END
 GO
+
+-- Removes every product button of a category.
+CREATE PROCEDURE POSDeletePOSTouchPanelDT_ByCategoryID
+    @CategoryID nvarchar(50)
+AS
+BEGIN
+    DELETE FROM POSTouchPanelDT WHERE CategoryID = @CategoryID;
+END
+GO

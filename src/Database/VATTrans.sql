@@ -111,3 +111,30 @@ BEGIN
     DELETE FROM VATTrans WHERE TaxID = @TaxID;
 END
 GO
+
+-- Removes every tax record of a document.
+CREATE PROCEDURE VATDeleteVATTrans_ByDocID
+    @DocID nvarchar(50)
+AS
+BEGIN
+    DELETE FROM VATTrans WHERE DocID = @DocID;
+END
+GO
+
+-- The months of year @DisplayYear that hold tax records of type @TaxType (P purchase, S sales),
+-- one row a month keyed by TaxMonthID (the month number), with the month's totals.
+CREATE PROCEDURE VATGetAllVATTransMonthSearch
+    @DisplayYear varchar(10),
+    @TaxType varchar(1)
+AS
+BEGIN
+    SELECT TaxMonth AS TaxMonthID, TaxYear, TaxMonth,
+        COUNT(*) AS TaxCount,
+        CAST(SUM(ISNULL(VatBase, 0)) AS decimal(18,4)) AS VatBase,
+        CAST(SUM(ISNULL(VatAmt, 0)) AS decimal(18,4)) AS VatAmt
+    FROM VATTrans
+    WHERE TaxType = @TaxType AND TaxYear = CAST(@DisplayYear AS int)
+    GROUP BY TaxYear, TaxMonth
+    ORDER BY TaxMonth;
+END
+GO
