@@ -44,7 +44,7 @@ Public Class AccessManagementTests
         m.ListNo = 8S
         Assert.True(m.Save())
         Dim row = AMMenu.GetAllAMMenu().Rows.Find(id)
-        Assert.Equal("Bank accounts", row("MenuName"))
+        Assert.Equal("Bank accounts", CStr(row("MenuName")))
         Assert.Equal(8S, CShort(row("ListNo")))
 
         AMMenu.Remove(id)
@@ -76,8 +76,8 @@ Public Class AccessManagementTests
         g.GroupName = "Senior cashiers " & code
         g.AllowRefund = "Y"
         Assert.True(g.Save())
-        Assert.Equal("Y", AMUserGroup.GetAllAMUserGroup().Rows.Find(id)("AllowRefund"))
-        Assert.Equal("Senior cashiers " & code, AMUserGroup.GetAllAMUserGroupSearch().Rows.Find(id)("GroupName"))
+        Assert.Equal("Y", CStr(AMUserGroup.GetAllAMUserGroup().Rows.Find(id)("AllowRefund")))
+        Assert.Equal("Senior cashiers " & code, CStr(AMUserGroup.GetAllAMUserGroupSearch().Rows.Find(id)("GroupName")))
 
         ' duplicates: the same code or name in another group is one, in the group itself is not
         Dim other = AMUserGroup.NewID()
@@ -124,7 +124,7 @@ Public Class AccessManagementTests
         u.Remark = "night shift"
         u.UserPassword = "Secret2"
         Assert.True(u.Save())
-        Assert.Equal("night shift", AMUserLogin.GetAllAMUserLogin().Rows.Find(id)("Remark"))
+        Assert.Equal("night shift", CStr(AMUserLogin.GetAllAMUserLogin().Rows.Find(id)("Remark")))
 
         ' sign-in: only the current password of that user name
         Assert.True(AMUserLogin.Authenticate(name, "Secret2"))
@@ -133,8 +133,8 @@ Public Class AccessManagementTests
 
         Dim detail = AMUserLogin.LogInDetail(name)
         Assert.Single(detail)
-        Assert.Equal(id, detail(0)("UserID"))
-        Assert.Equal("Sales", detail(0)("GroupName"))
+        Assert.Equal(id, CStr(detail(0)("UserID")))
+        Assert.Equal("Sales", CStr(detail(0)("GroupName")))
         Assert.Empty(AMUserLogin.LogInDetail(name & "x"))
 
         ' another user with this employee or name is a duplicate, the user itself is not
@@ -185,16 +185,16 @@ Public Class AccessManagementTests
 
         p.IsEdit = "Y"
         Assert.True(p.Save())
-        Assert.Equal("Y", AMPermission.GetAllAMPermission().Rows.Find(id)("IsEdit"))
+        Assert.Equal("Y", CStr(AMPermission.GetAllAMPermission().Rows.Find(id)("IsEdit")))
 
         ' the flags of the user's own group, for the form and for the menu code
         Dim byForm = AMPermission.GetAMPermissionByUserID(user, form)
         Assert.Single(byForm)
-        Assert.Equal("Y", byForm(0)("IsInsert"))
-        Assert.Equal("Y", byForm(0)("IsEdit"))
+        Assert.Equal("Y", CStr(byForm(0)("IsInsert")))
+        Assert.Equal("Y", CStr(byForm(0)("IsEdit")))
         Dim byCode = AMPermission.GetAMPermissionByMenuCode(user, menuCode)
         Assert.Single(byCode)
-        Assert.Equal(id, byCode(0)("PerID"))
+        Assert.Equal(id, CStr(byCode(0)("PerID")))
         Assert.Empty(AMPermission.GetAMPermissionByMenuCode(user, NewCode()))
 
         Dim g As New AMUserGroup
@@ -203,8 +203,8 @@ Public Class AccessManagementTests
         Assert.True(g.Save())
         Dim more = AMPermission.GetAMPermissionMoreAction(user)
         Assert.Single(more)
-        Assert.Equal("Y", more(0)("AllowOpenDrawer"))
-        Assert.Equal(DBNull.Value, more(0)("AllowRefund"))
+        Assert.Equal("Y", CStr(more(0)("AllowOpenDrawer")))
+        Assert.IsType(Of DBNull)(more(0)("AllowRefund"))
 
         AMPermission.RemoveByGroupID(group)
         Assert.False(AMPermission.Existe(id))

@@ -61,7 +61,7 @@ Public Class PointOfSaleTests
         m.MaxMoney = 100D
         Assert.True(m.Save())
         Assert.Equal(100D, CDec(POSMachine.GetAllPOSMachine().Rows.Find(id)("MaxMoney")))
-        Assert.Equal("Back till", POSMachine.GetAllPOSMachineSearch().Rows.Find(id)("POSName"))
+        Assert.Equal("Back till", CStr(POSMachine.GetAllPOSMachineSearch().Rows.Find(id)("POSName")))
 
         Dim other = POSMachine.NewID()
         Assert.True(POSMachine.ExisteByPOSCode(other, code))
@@ -164,8 +164,8 @@ Public Class PointOfSaleTests
         Dim again As New POSTouchPanel
         again.Load(id)
         Assert.Empty(again.CategoryImage)
-        Assert.Equal("Cold drinks " & code, POSTouchPanel.GetAllPOSTouchPanel().Rows.Find(id)("CategoryName"))
-        Assert.Equal(code, POSTouchPanel.GetAllPOSTouchPanelSearch().Rows.Find(id)("CategoryCode"))
+        Assert.Equal("Cold drinks " & code, CStr(POSTouchPanel.GetAllPOSTouchPanel().Rows.Find(id)("CategoryName")))
+        Assert.Equal(code, CStr(POSTouchPanel.GetAllPOSTouchPanelSearch().Rows.Find(id)("CategoryCode")))
 
         Dim other = POSTouchPanel.NewID()
         Assert.True(POSTouchPanel.ExisteByCategoryCode(other, code))
@@ -238,7 +238,7 @@ Public Class PointOfSaleTests
         t.Amount = 0D                              ' zero is saved as NULL and loads as 0
         t.Remark = "float"
         Assert.True(t.Save())
-        Assert.Equal(DBNull.Value, POSTransferMoney.GetAllPOSTransferMoney().Rows.Find(id)("Amount"))
+        Assert.IsType(Of DBNull)(POSTransferMoney.GetAllPOSTransferMoney().Rows.Find(id)("Amount"))
         Dim again As New POSTransferMoney With {.Amount = 1D}
         again.Load(id)
         Assert.Equal(0D, again.Amount)
@@ -297,7 +297,7 @@ Public Class PointOfSaleTests
         t.Fee = 0D
         t.Remark = "no fee"
         Assert.True(t.Save())
-        Assert.Equal("no fee", CQTransfer.GetAllCQTransfer().Rows.Find(id)("Remark"))
+        Assert.Equal("no fee", CStr(CQTransfer.GetAllCQTransfer().Rows.Find(id)("Remark")))
 
         CQTransfer.RemoveByDocID(doc)
         Assert.False(CQTransfer.Existe(id))
@@ -333,7 +333,7 @@ Public Class PointOfSaleTests
         Assert.Equal("", v.VatEffect)
         v.Remark = "March"
         Assert.True(v.Save())
-        Assert.Equal("March", VATTrans.GetAllVATTrans().Rows.Find(id)("Remark"))
+        Assert.Equal("March", CStr(VATTrans.GetAllVATTrans().Rows.Find(id)("Remark")))
 
         ' sales months of the year: March holds both sales records; purchases stay apart
         Dim sales = VATTrans.GetAllSOTransMonthSearch(year.ToString())
