@@ -131,10 +131,14 @@ Public Class AccessManagementTests
         Assert.False(AMUserLogin.Authenticate(name, "Secret1"))
         Assert.False(AMUserLogin.Authenticate(name & "x", "Secret2"))
 
+        ' the sign-in details: the user with the group's and the employee's names
+        Assert.True(New CMEmployee With {.EmpID = emp, .EmpCode = "E" & name, .EmpName = "Joe Cashier", .IsNew = True}.Save())
         Dim detail = AMUserLogin.LogInDetail(name)
         Assert.Single(detail)
         Assert.Equal(id, CStr(detail(0)("UserID")))
         Assert.Equal("Sales", CStr(detail(0)("GroupName")))
+        Assert.Equal("Joe Cashier", CStr(detail(0)("EmpName")))
+        CMEmployee.Remove(emp)
         Assert.Empty(AMUserLogin.LogInDetail(name & "x"))
 
         ' another user with this employee or name is a duplicate, the user itself is not
