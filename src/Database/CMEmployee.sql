@@ -1,0 +1,28 @@
+CREATE TABLE CMEmployee (
+    EmpID nvarchar(50) NOT NULL PRIMARY KEY,
+    EmpCode nvarchar(50) NULL,
+    EmpName nvarchar(200) NULL,
+    EmpNameEng nvarchar(200) NULL,
+    EmpShortName nvarchar(100) NULL,
+    EmpAddr1 nvarchar(200) NULL,
+    EmpAddr2 nvarchar(200) NULL,
+    EmpAddr3 nvarchar(200) NULL,
+    EmpAddr4 nvarchar(200) NULL,
+    EmpTel nvarchar(100) NULL,
+    EmpFax nvarchar(100) NULL,
+    EmpEmail nvarchar(200) NULL,
+    EmpImage image NULL,
+    EmpSignature image NULL,
+    EmpCardID nvarchar(50) NULL,
+    StartDate datetime NULL,
+    EndDate datetime NULL,
+    DeptID nvarchar(50) NULL,
+    PostID nvarchar(50) NULL,
+    ComID nvarchar(50) NULL,
+    Remark nvarchar(500) NULL,
+    CreateBy nvarchar(50) NULL,
+    CreateDate datetime NULL,
+    ModifyBy nvarchar(50) NULL,
+    ModifyDate datetime NULL
+);
+GO
