@@ -78,3 +78,283 @@ CREATE TABLE CMOption (
     ModifyDate datetime NULL
 );
 GO
+CREATE PROCEDURE CMExistsCMOption
+    @OptionID nvarchar(50)
+AS
+BEGIN
+    SELECT COUNT(*) FROM CMOption WHERE OptionID = @OptionID;
+END
+GO
+CREATE PROCEDURE CMGetAllCMOption
+AS
+BEGIN
+    SELECT OptionID, DisplayYear, DisplayLang, POVatType, SOVatType, POSVatType, VatRate, DecimalQty, DecimalPrice, DecimalCost, DecimalQtyPOS, DecimalPricePOS, CostMethod, UseBarcode, CheckNegativeStock, EnableSaveHistory, MemberTypeID, MemberDuration, MemberCreditAmt, VendorType, VendorCreditAmt, VendorCreditDay, POPrintAfterSave, SOPrintAfterSave, ICPrintAfterSave, ProductIsShowScreen, ProductIsCalStock, ProductIsCalVat, ProductIsSell, ProductIsSerialNo, ProductIsCollectPoints, ProductIsInputPrice, ProductIsAllowDiscount, ProductIsProductSet, ProductWarrantyPeriod, ProductWarrantyUnit, ShowEmployee, ShowCustomer, ShowRemark, TouchMode, MergeProductItem, AllowSaleBelowCost, ShowChange, ShowDecButton, ShowIncButton, ShowDelButton, ShowConfirmDelete, EnableTileBackColor, EnableClickSound, EnableDrawerMoneyExceed, RoundingMethod, NumberPrintedCopies, SMTPServer, SMTPPort, EnableSSL, SSLEncryption, SenderEmail, SenderDisplayName, SenderPassword, EMailNotifyMinStock, EmailSendTo, LineToken, LineUserID, LineFTPServer, LineFTPUserName, LineFTPPassword, LineFTPUseShortLink, LineNotifyLogIn, LineNotifyLogOut, LineNotifyMinStock, EReceiptEnable, EReceiptFolderPath, EReceiptAutoDelete, EReceiptKeepDays, EReceiptMaxSize, ModifyBy, ModifyDate
+    FROM CMOption;
+END
+GO
+CREATE PROCEDURE CMGetCMOption
+    @OptionID nvarchar(50)
+AS
+BEGIN
+    SELECT OptionID, DisplayYear, DisplayLang, POVatType, SOVatType, POSVatType, VatRate, DecimalQty, DecimalPrice, DecimalCost, DecimalQtyPOS, DecimalPricePOS, CostMethod, UseBarcode, CheckNegativeStock, EnableSaveHistory, MemberTypeID, MemberDuration, MemberCreditAmt, VendorType, VendorCreditAmt, VendorCreditDay, POPrintAfterSave, SOPrintAfterSave, ICPrintAfterSave, ProductIsShowScreen, ProductIsCalStock, ProductIsCalVat, ProductIsSell, ProductIsSerialNo, ProductIsCollectPoints, ProductIsInputPrice, ProductIsAllowDiscount, ProductIsProductSet, ProductWarrantyPeriod, ProductWarrantyUnit, ShowEmployee, ShowCustomer, ShowRemark, TouchMode, MergeProductItem, AllowSaleBelowCost, ShowChange, ShowDecButton, ShowIncButton, ShowDelButton, ShowConfirmDelete, EnableTileBackColor, EnableClickSound, EnableDrawerMoneyExceed, RoundingMethod, NumberPrintedCopies, SMTPServer, SMTPPort, EnableSSL, SSLEncryption, SenderEmail, SenderDisplayName, SenderPassword, EMailNotifyMinStock, EmailSendTo, LineToken, LineUserID, LineFTPServer, LineFTPUserName, LineFTPPassword, LineFTPUseShortLink, LineNotifyLogIn, LineNotifyLogOut, LineNotifyMinStock, EReceiptEnable, EReceiptFolderPath, EReceiptAutoDelete, EReceiptKeepDays, EReceiptMaxSize, ModifyBy, ModifyDate
+    FROM CMOption
+    WHERE OptionID = @OptionID;
+END
+GO
+CREATE PROCEDURE CMAddCMOption
+    @OptionID nvarchar(50),
+    @DisplayYear nvarchar(50),
+    @DisplayLang nvarchar(50),
+    @POVatType nvarchar(50),
+    @SOVatType nvarchar(50),
+    @POSVatType nvarchar(50),
+    @VatRate decimal(18,4),
+    @DecimalQty int,
+    @DecimalPrice int,
+    @DecimalCost int,
+    @DecimalQtyPOS int,
+    @DecimalPricePOS int,
+    @CostMethod nvarchar(50),
+    @UseBarcode nvarchar(50),
+    @CheckNegativeStock nvarchar(50),
+    @EnableSaveHistory nvarchar(50),
+    @MemberTypeID nvarchar(50),
+    @MemberDuration int,
+    @MemberCreditAmt decimal(18,4),
+    @VendorType nvarchar(50),
+    @VendorCreditAmt decimal(18,4),
+    @VendorCreditDay int,
+    @POPrintAfterSave nvarchar(50),
+    @SOPrintAfterSave nvarchar(50),
+    @ICPrintAfterSave nvarchar(50),
+    @ProductIsShowScreen nvarchar(50),
+    @ProductIsCalStock nvarchar(50),
+    @ProductIsCalVat nvarchar(50),
+    @ProductIsSell nvarchar(50),
+    @ProductIsSerialNo nvarchar(50),
+    @ProductIsCollectPoints nvarchar(50),
+    @ProductIsInputPrice nvarchar(50),
+    @ProductIsAllowDiscount nvarchar(50),
+    @ProductIsProductSet nvarchar(50),
+    @ProductWarrantyPeriod int,
+    @ProductWarrantyUnit nvarchar(50),
+    @ShowEmployee nvarchar(50),
+    @ShowCustomer nvarchar(50),
+    @ShowRemark nvarchar(50),
+    @TouchMode nvarchar(50),
+    @MergeProductItem nvarchar(50),
+    @AllowSaleBelowCost nvarchar(50),
+    @ShowChange nvarchar(50),
+    @ShowDecButton nvarchar(50),
+    @ShowIncButton nvarchar(50),
+    @ShowDelButton nvarchar(50),
+    @ShowConfirmDelete nvarchar(50),
+    @EnableTileBackColor nvarchar(50),
+    @EnableClickSound nvarchar(50),
+    @EnableDrawerMoneyExceed nvarchar(50),
+    @RoundingMethod int,
+    @NumberPrintedCopies int,
+    @SMTPServer nvarchar(200),
+    @SMTPPort int,
+    @EnableSSL nvarchar(50),
+    @SSLEncryption nvarchar(50),
+    @SenderEmail nvarchar(200),
+    @SenderDisplayName nvarchar(200),
+    @SenderPassword nvarchar(200),
+    @EMailNotifyMinStock nvarchar(50),
+    @EmailSendTo nvarchar(200),
+    @LineToken nvarchar(200),
+    @LineUserID nvarchar(100),
+    @LineFTPServer nvarchar(200),
+    @LineFTPUserName nvarchar(200),
+    @LineFTPPassword nvarchar(200),
+    @LineFTPUseShortLink nvarchar(50),
+    @LineNotifyLogIn nvarchar(50),
+    @LineNotifyLogOut nvarchar(50),
+    @LineNotifyMinStock nvarchar(50),
+    @EReceiptEnable nvarchar(50),
+    @EReceiptFolderPath nvarchar(500),
+    @EReceiptAutoDelete nvarchar(50),
+    @EReceiptKeepDays int,
+    @EReceiptMaxSize int,
+    @ModifyBy nvarchar(50),
+    @ModifyDate datetime
+AS
+BEGIN
+    INSERT INTO CMOption (OptionID, DisplayYear, DisplayLang, POVatType, SOVatType, POSVatType, VatRate, DecimalQty, DecimalPrice, DecimalCost, DecimalQtyPOS, DecimalPricePOS, CostMethod, UseBarcode, CheckNegativeStock, EnableSaveHistory, MemberTypeID, MemberDuration, MemberCreditAmt, VendorType, VendorCreditAmt, VendorCreditDay, POPrintAfterSave, SOPrintAfterSave, ICPrintAfterSave, ProductIsShowScreen, ProductIsCalStock, ProductIsCalVat, ProductIsSell, ProductIsSerialNo, ProductIsCollectPoints, ProductIsInputPrice, ProductIsAllowDiscount, ProductIsProductSet, ProductWarrantyPeriod, ProductWarrantyUnit, ShowEmployee, ShowCustomer, ShowRemark, TouchMode, MergeProductItem, AllowSaleBelowCost, ShowChange, ShowDecButton, ShowIncButton, ShowDelButton, ShowConfirmDelete, EnableTileBackColor, EnableClickSound, EnableDrawerMoneyExceed, RoundingMethod, NumberPrintedCopies, SMTPServer, SMTPPort, EnableSSL, SSLEncryption, SenderEmail, SenderDisplayName, SenderPassword, EMailNotifyMinStock, EmailSendTo, LineToken, LineUserID, LineFTPServer, LineFTPUserName, LineFTPPassword, LineFTPUseShortLink, LineNotifyLogIn, LineNotifyLogOut, LineNotifyMinStock, EReceiptEnable, EReceiptFolderPath, EReceiptAutoDelete, EReceiptKeepDays, EReceiptMaxSize, ModifyBy, ModifyDate)
+    VALUES (@OptionID, @DisplayYear, @DisplayLang, @POVatType, @SOVatType, @POSVatType, @VatRate, @DecimalQty, @DecimalPrice, @DecimalCost, @DecimalQtyPOS, @DecimalPricePOS, @CostMethod, @UseBarcode, @CheckNegativeStock, @EnableSaveHistory, @MemberTypeID, @MemberDuration, @MemberCreditAmt, @VendorType, @VendorCreditAmt, @VendorCreditDay, @POPrintAfterSave, @SOPrintAfterSave, @ICPrintAfterSave, @ProductIsShowScreen, @ProductIsCalStock, @ProductIsCalVat, @ProductIsSell, @ProductIsSerialNo, @ProductIsCollectPoints, @ProductIsInputPrice, @ProductIsAllowDiscount, @ProductIsProductSet, @ProductWarrantyPeriod, @ProductWarrantyUnit, @ShowEmployee, @ShowCustomer, @ShowRemark, @TouchMode, @MergeProductItem, @AllowSaleBelowCost, @ShowChange, @ShowDecButton, @ShowIncButton, @ShowDelButton, @ShowConfirmDelete, @EnableTileBackColor, @EnableClickSound, @EnableDrawerMoneyExceed, @RoundingMethod, @NumberPrintedCopies, @SMTPServer, @SMTPPort, @EnableSSL, @SSLEncryption, @SenderEmail, @SenderDisplayName, @SenderPassword, @EMailNotifyMinStock, @EmailSendTo, @LineToken, @LineUserID, @LineFTPServer, @LineFTPUserName, @LineFTPPassword, @LineFTPUseShortLink, @LineNotifyLogIn, @LineNotifyLogOut, @LineNotifyMinStock, @EReceiptEnable, @EReceiptFolderPath, @EReceiptAutoDelete, @EReceiptKeepDays, @EReceiptMaxSize, @ModifyBy, @ModifyDate);
+END
+GO
+CREATE PROCEDURE CMUpdateCMOption
+    @OptionID nvarchar(50),
+    @DisplayYear nvarchar(50),
+    @DisplayLang nvarchar(50),
+    @POVatType nvarchar(50),
+    @SOVatType nvarchar(50),
+    @POSVatType nvarchar(50),
+    @VatRate decimal(18,4),
+    @DecimalQty int,
+    @DecimalPrice int,
+    @DecimalCost int,
+    @DecimalQtyPOS int,
+    @DecimalPricePOS int,
+    @CostMethod nvarchar(50),
+    @UseBarcode nvarchar(50),
+    @CheckNegativeStock nvarchar(50),
+    @EnableSaveHistory nvarchar(50),
+    @MemberTypeID nvarchar(50),
+    @MemberDuration int,
+    @MemberCreditAmt decimal(18,4),
+    @VendorType nvarchar(50),
+    @VendorCreditAmt decimal(18,4),
+    @VendorCreditDay int,
+    @POPrintAfterSave nvarchar(50),
+    @SOPrintAfterSave nvarchar(50),
+    @ICPrintAfterSave nvarchar(50),
+    @ProductIsShowScreen nvarchar(50),
+    @ProductIsCalStock nvarchar(50),
+    @ProductIsCalVat nvarchar(50),
+    @ProductIsSell nvarchar(50),
+    @ProductIsSerialNo nvarchar(50),
+    @ProductIsCollectPoints nvarchar(50),
+    @ProductIsInputPrice nvarchar(50),
+    @ProductIsAllowDiscount nvarchar(50),
+    @ProductIsProductSet nvarchar(50),
+    @ProductWarrantyPeriod int,
+    @ProductWarrantyUnit nvarchar(50),
+    @ShowEmployee nvarchar(50),
+    @ShowCustomer nvarchar(50),
+    @ShowRemark nvarchar(50),
+    @TouchMode nvarchar(50),
+    @MergeProductItem nvarchar(50),
+    @AllowSaleBelowCost nvarchar(50),
+    @ShowChange nvarchar(50),
+    @ShowDecButton nvarchar(50),
+    @ShowIncButton nvarchar(50),
+    @ShowDelButton nvarchar(50),
+    @ShowConfirmDelete nvarchar(50),
+    @EnableTileBackColor nvarchar(50),
+    @EnableClickSound nvarchar(50),
+    @EnableDrawerMoneyExceed nvarchar(50),
+    @RoundingMethod int,
+    @NumberPrintedCopies int,
+    @SMTPServer nvarchar(200),
+    @SMTPPort int,
+    @EnableSSL nvarchar(50),
+    @SSLEncryption nvarchar(50),
+    @SenderEmail nvarchar(200),
+    @SenderDisplayName nvarchar(200),
+    @SenderPassword nvarchar(200),
+    @EMailNotifyMinStock nvarchar(50),
+    @EmailSendTo nvarchar(200),
+    @LineToken nvarchar(200),
+    @LineUserID nvarchar(100),
+    @LineFTPServer nvarchar(200),
+    @LineFTPUserName nvarchar(200),
+    @LineFTPPassword nvarchar(200),
+    @LineFTPUseShortLink nvarchar(50),
+    @LineNotifyLogIn nvarchar(50),
+    @LineNotifyLogOut nvarchar(50),
+    @LineNotifyMinStock nvarchar(50),
+    @EReceiptEnable nvarchar(50),
+    @EReceiptFolderPath nvarchar(500),
+    @EReceiptAutoDelete nvarchar(50),
+    @EReceiptKeepDays int,
+    @EReceiptMaxSize int,
+    @ModifyBy nvarchar(50),
+    @ModifyDate datetime
+AS
+BEGIN
+    UPDATE CMOption
+    SET DisplayYear = @DisplayYear,
+        DisplayLang = @DisplayLang,
+        POVatType = @POVatType,
+        SOVatType = @SOVatType,
+        POSVatType = @POSVatType,
+        VatRate = @VatRate,
+        DecimalQty = @DecimalQty,
+        DecimalPrice = @DecimalPrice,
+        DecimalCost = @DecimalCost,
+        DecimalQtyPOS = @DecimalQtyPOS,
+        DecimalPricePOS = @DecimalPricePOS,
+        CostMethod = @CostMethod,
+        UseBarcode = @UseBarcode,
+        CheckNegativeStock = @CheckNegativeStock,
+        EnableSaveHistory = @EnableSaveHistory,
+        MemberTypeID = @MemberTypeID,
+        MemberDuration = @MemberDuration,
+        MemberCreditAmt = @MemberCreditAmt,
+        VendorType = @VendorType,
+        VendorCreditAmt = @VendorCreditAmt,
+        VendorCreditDay = @VendorCreditDay,
+        POPrintAfterSave = @POPrintAfterSave,
+        SOPrintAfterSave = @SOPrintAfterSave,
+        ICPrintAfterSave = @ICPrintAfterSave,
+        ProductIsShowScreen = @ProductIsShowScreen,
+        ProductIsCalStock = @ProductIsCalStock,
+        ProductIsCalVat = @ProductIsCalVat,
+        ProductIsSell = @ProductIsSell,
+        ProductIsSerialNo = @ProductIsSerialNo,
+        ProductIsCollectPoints = @ProductIsCollectPoints,
+        ProductIsInputPrice = @ProductIsInputPrice,
+        ProductIsAllowDiscount = @ProductIsAllowDiscount,
+        ProductIsProductSet = @ProductIsProductSet,
+        ProductWarrantyPeriod = @ProductWarrantyPeriod,
+        ProductWarrantyUnit = @ProductWarrantyUnit,
+        ShowEmployee = @ShowEmployee,
+        ShowCustomer = @ShowCustomer,
+        ShowRemark = @ShowRemark,
+        TouchMode = @TouchMode,
+        MergeProductItem = @MergeProductItem,
+        AllowSaleBelowCost = @AllowSaleBelowCost,
+        ShowChange = @ShowChange,
+        ShowDecButton = @ShowDecButton,
+        ShowIncButton = @ShowIncButton,
+        ShowDelButton = @ShowDelButton,
+        ShowConfirmDelete = @ShowConfirmDelete,
+        EnableTileBackColor = @EnableTileBackColor,
+        EnableClickSound = @EnableClickSound,
+        EnableDrawerMoneyExceed = @EnableDrawerMoneyExceed,
+        RoundingMethod = @RoundingMethod,
+        NumberPrintedCopies = @NumberPrintedCopies,
+        SMTPServer = @SMTPServer,
+        SMTPPort = @SMTPPort,
+        EnableSSL = @EnableSSL,
+        SSLEncryption = @SSLEncryption,
+        SenderEmail = @SenderEmail,
+        SenderDisplayName = @SenderDisplayName,
+        SenderPassword = @SenderPassword,
+        EMailNotifyMinStock = @EMailNotifyMinStock,
+        EmailSendTo = @EmailSendTo,
+        LineToken = @LineToken,
+        LineUserID = @LineUserID,
+        LineFTPServer = @LineFTPServer,
+        LineFTPUserName = @LineFTPUserName,
+        LineFTPPassword = @LineFTPPassword,
+        LineFTPUseShortLink = @LineFTPUseShortLink,
+        LineNotifyLogIn = @LineNotifyLogIn,
+        LineNotifyLogOut = @LineNotifyLogOut,
+        LineNotifyMinStock = @LineNotifyMinStock,
+        EReceiptEnable = @EReceiptEnable,
+        EReceiptFolderPath = @EReceiptFolderPath,
+        EReceiptAutoDelete = @EReceiptAutoDelete,
+        EReceiptKeepDays = @EReceiptKeepDays,
+        EReceiptMaxSize = @EReceiptMaxSize,
+        ModifyBy = @ModifyBy,
+        ModifyDate = @ModifyDate
+    WHERE OptionID = @OptionID;
+END
+GO
+CREATE PROCEDURE CMDeleteCMOption
+    @OptionID nvarchar(50)
+AS
+BEGIN
+    DELETE FROM CMOption WHERE OptionID = @OptionID;
+END
+GO
+CREATE PROCEDURE CMRowCountCMOption
+AS
+BEGIN
+    SELECT COUNT(*) FROM CMOption;
+END
+GO

@@ -16,3 +16,157 @@ CREATE TABLE CMVoucher (
     ModifyDate datetime NULL
 );
 GO
+CREATE PROCEDURE CMExistsCMVoucher
+    @VoucherID nvarchar(50)
+AS
+BEGIN
+    SELECT COUNT(*) FROM CMVoucher WHERE VoucherID = @VoucherID;
+END
+GO
+CREATE PROCEDURE CMGetAllCMVoucher
+AS
+BEGIN
+    SELECT VoucherID, VoucherCode, VoucherName, VoucherNameEng, VoucherType, VoucherValue, VoucherImage, IssueDate, ExpiryDate, IsCancel, Remark, CreateBy, CreateDate, ModifyBy, ModifyDate
+    FROM CMVoucher ORDER BY VoucherCode;
+END
+GO
+CREATE PROCEDURE CMGetCMVoucher
+    @VoucherID nvarchar(50)
+AS
+BEGIN
+    SELECT VoucherID, VoucherCode, VoucherName, VoucherNameEng, VoucherType, VoucherValue, VoucherImage, IssueDate, ExpiryDate, IsCancel, Remark, CreateBy, CreateDate, ModifyBy, ModifyDate
+    FROM CMVoucher
+    WHERE VoucherID = @VoucherID;
+END
+GO
+CREATE PROCEDURE CMAddCMVoucher
+    @VoucherID nvarchar(50),
+    @VoucherCode nvarchar(50),
+    @VoucherName nvarchar(200),
+    @VoucherNameEng nvarchar(200),
+    @VoucherType nvarchar(50),
+    @VoucherValue decimal(18,4),
+    @VoucherImage image,
+    @IssueDate datetime,
+    @ExpiryDate datetime,
+    @IsCancel nvarchar(10),
+    @Remark nvarchar(500),
+    @CreateBy nvarchar(50),
+    @CreateDate datetime,
+    @ModifyBy nvarchar(50),
+    @ModifyDate datetime
+AS
+BEGIN
+    INSERT INTO CMVoucher (VoucherID, VoucherCode, VoucherName, VoucherNameEng, VoucherType, VoucherValue, VoucherImage, IssueDate, ExpiryDate, IsCancel, Remark, CreateBy, CreateDate, ModifyBy, ModifyDate)
+    VALUES (@VoucherID, @VoucherCode, @VoucherName, @VoucherNameEng, @VoucherType, @VoucherValue, @VoucherImage, @IssueDate, @ExpiryDate, @IsCancel, @Remark, @CreateBy, @CreateDate, @ModifyBy, @ModifyDate);
+END
+GO
+CREATE PROCEDURE CMUpdateCMVoucher
+    @VoucherID nvarchar(50),
+    @VoucherCode nvarchar(50),
+    @VoucherName nvarchar(200),
+    @VoucherNameEng nvarchar(200),
+    @VoucherType nvarchar(50),
+    @VoucherValue decimal(18,4),
+    @VoucherImage image,
+    @IssueDate datetime,
+    @ExpiryDate datetime,
+    @IsCancel nvarchar(10),
+    @Remark nvarchar(500),
+    @CreateBy nvarchar(50),
+    @CreateDate datetime,
+    @ModifyBy nvarchar(50),
+    @ModifyDate datetime
+AS
+BEGIN
+    UPDATE CMVoucher
+    SET VoucherCode = @VoucherCode,
+        VoucherName = @VoucherName,
+        VoucherNameEng = @VoucherNameEng,
+        VoucherType = @VoucherType,
+        VoucherValue = @VoucherValue,
+        VoucherImage = @VoucherImage,
+        IssueDate = @IssueDate,
+        ExpiryDate = @ExpiryDate,
+        IsCancel = @IsCancel,
+        Remark = @Remark,
+        CreateBy = @CreateBy,
+        CreateDate = @CreateDate,
+        ModifyBy = @ModifyBy,
+        ModifyDate = @ModifyDate
+    WHERE VoucherID = @VoucherID;
+END
+GO
+CREATE PROCEDURE CMDeleteCMVoucher
+    @VoucherID nvarchar(50)
+AS
+BEGIN
+    DELETE FROM CMVoucher WHERE VoucherID = @VoucherID;
+END
+GO
+CREATE PROCEDURE CMRowCountCMVoucher
+AS
+BEGIN
+    SELECT COUNT(*) FROM CMVoucher;
+END
+GO
+CREATE PROCEDURE CMGetAllCMVoucherSearch
+AS
+BEGIN
+    SELECT VoucherID, VoucherCode, VoucherName, VoucherNameEng, VoucherType, VoucherValue, IssueDate, ExpiryDate, IsCancel, Remark
+    FROM CMVoucher
+    ORDER BY VoucherCode;
+END
+GO
+CREATE PROCEDURE CMGetNameCMVoucher_ByVoucherID
+    @VoucherID nvarchar(50),
+    @VoucherName nvarchar(200) OUTPUT
+AS
+BEGIN
+    SET @VoucherName = NULL;
+    SELECT @VoucherName = VoucherName FROM CMVoucher WHERE VoucherID = @VoucherID;
+END
+GO
+CREATE PROCEDURE CMExistsCMVoucher_ByVoucherCode
+    @VoucherID nvarchar(50),
+    @VoucherCode nvarchar(50)
+AS
+BEGIN
+    SELECT COUNT(*) FROM CMVoucher WHERE VoucherCode = @VoucherCode AND VoucherID <> @VoucherID;
+END
+GO
+CREATE PROCEDURE CMExistsCMVoucher_ByVoucherCodeOnly
+    @VoucherID varchar(50) OUTPUT,
+    @VoucherCode nvarchar(50)
+AS
+BEGIN
+    SET @VoucherID = NULL;
+    SELECT @VoucherID = VoucherID FROM CMVoucher WHERE VoucherCode = @VoucherCode;
+END
+GO
+CREATE PROCEDURE CMExistsCMVoucher_ByVoucherName
+    @VoucherID nvarchar(50),
+    @VoucherName nvarchar(200)
+AS
+BEGIN
+    SELECT COUNT(*) FROM CMVoucher WHERE VoucherName = @VoucherName AND VoucherID <> @VoucherID;
+END
+GO
+CREATE PROCEDURE CMExistsCMVoucher_ByVoucherNameEng
+    @VoucherID nvarchar(50),
+    @VoucherNameEng nvarchar(200)
+AS
+BEGIN
+    SELECT COUNT(*) FROM CMVoucher WHERE VoucherNameEng = @VoucherNameEng AND VoucherID <> @VoucherID;
+END
+GO
+CREATE PROCEDURE CMUsedCMVoucher
+    @VoucherID nvarchar(50),
+    @HaveUsed bigint OUTPUT
+AS
+BEGIN
+    DECLARE @Count bigint;
+    SET @HaveUsed = 0;
+    -- No other table of the database carries a VoucherID of this table: never in use.
+END
+GO
