@@ -86,14 +86,6 @@ BEGIN
     SELECT COUNT(*) FROM CMBankBookType;
 END
 GO
-CREATE PROCEDURE CMGetAllCMBankBookTypeSearch
-AS
-BEGIN
-    SELECT TypeID, TypeCode, TypeName, TypeNameEng, Remark
-    FROM CMBankBookType
-    ORDER BY TypeCode;
-END
-GO
 CREATE PROCEDURE CMGetNameCMBankBookType_ByTypeID
     @TypeID nvarchar(50),
     @TypeName nvarchar(200) OUTPUT
