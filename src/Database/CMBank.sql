@@ -140,6 +140,7 @@ BEGIN
     SELECT COUNT(*) FROM CMBank WHERE BankNameEng = @BankNameEng AND BankID <> @BankID;
 END
 GO
+-- How many rows of other tables refer to this BankID: CMBankBook, CQCheque, CQTransfer.
 CREATE PROCEDURE CMUsedCMBank
     @BankID nvarchar(50),
     @HaveUsed bigint OUTPUT

@@ -149,6 +149,7 @@ BEGIN
     SELECT COUNT(*) FROM CMBankBook WHERE BookNameEng = @BookNameEng AND BookID <> @BookID;
 END
 GO
+-- How many rows of other tables refer to this BookID: CQCheque, CQTransfer, POSTransferMoney.
 CREATE PROCEDURE CMUsedCMBankBook
     @BookID nvarchar(50),
     @HaveUsed bigint OUTPUT
@@ -175,6 +176,10 @@ BEGIN
     SELECT COUNT(*) FROM CMBankBook WHERE PromptPay = @PromptPay AND BookID <> @BookID;
 END
 GO
+-- The book's balance: the money that came into it less the money that went out of it.
+-- In: a customer's transfer (CQTransfer with no VendorID) less its fee, a customer's cheque
+-- (CQCheque with no VendorID), a payment by transfer taken at the till (POSTransferMoney.Amount).
+-- Out: a transfer to a vendor plus its fee, a cheque paid to a vendor.
 CREATE PROCEDURE CMGetBalanceCMBankBook_ByBookID
     @BookID nvarchar(50),
     @Balance decimal(16,4) OUTPUT

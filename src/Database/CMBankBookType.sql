@@ -128,13 +128,12 @@ BEGIN
     SELECT COUNT(*) FROM CMBankBookType WHERE TypeNameEng = @TypeNameEng AND TypeID <> @TypeID;
 END
 GO
+-- No other table of the database carries a TypeID, so a BankBookType is never in use.
 CREATE PROCEDURE CMUsedCMBankBookType
     @TypeID nvarchar(50),
     @HaveUsed bigint OUTPUT
 AS
 BEGIN
-    DECLARE @Count bigint;
     SET @HaveUsed = 0;
-    -- No other table of the database carries a TypeID of this table: never in use.
 END
 GO

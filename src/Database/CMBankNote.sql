@@ -144,13 +144,12 @@ BEGIN
     SELECT COUNT(*) FROM CMBankNote WHERE BankNoteNameEng = @BankNoteNameEng AND BankNoteID <> @BankNoteID;
 END
 GO
+-- No other table of the database carries a BankNoteID, so a BankNote is never in use.
 CREATE PROCEDURE CMUsedCMBankNote
     @BankNoteID nvarchar(50),
     @HaveUsed bigint OUTPUT
 AS
 BEGIN
-    DECLARE @Count bigint;
     SET @HaveUsed = 0;
-    -- No other table of the database carries a BankNoteID of this table: never in use.
 END
 GO

@@ -144,13 +144,12 @@ BEGIN
     SELECT COUNT(*) FROM CMCreditCard WHERE CardNameEng = @CardNameEng AND CardID <> @CardID;
 END
 GO
+-- No other table of the database carries a CardID, so a CreditCard is never in use.
 CREATE PROCEDURE CMUsedCMCreditCard
     @CardID nvarchar(50),
     @HaveUsed bigint OUTPUT
 AS
 BEGIN
-    DECLARE @Count bigint;
     SET @HaveUsed = 0;
-    -- No other table of the database carries a CardID of this table: never in use.
 END
 GO

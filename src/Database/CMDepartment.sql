@@ -136,6 +136,7 @@ BEGIN
     SELECT COUNT(*) FROM CMDepartment WHERE DeptNameEng = @DeptNameEng AND DeptID <> @DeptID;
 END
 GO
+-- How many rows of other tables refer to this DeptID: CMEmployee, ICAdjust, ICBegin, ICIssue, ICReceipt, ICTrans, POCash, POCredit, PODec, PODeposit, POOrder, POPayment, SOSale.
 CREATE PROCEDURE CMUsedCMDepartment
     @DeptID nvarchar(50),
     @HaveUsed bigint OUTPUT

@@ -201,6 +201,7 @@ BEGIN
     SELECT COUNT(*) FROM CMEmployee WHERE EmpNameEng = @EmpNameEng AND EmpID <> @EmpID;
 END
 GO
+-- How many rows of other tables refer to this EmpID: AMUserLogin, ICTrans, POCash, POCredit, PODec, POPayment, SOSale.
 CREATE PROCEDURE CMUsedCMEmployee
     @EmpID nvarchar(50),
     @HaveUsed bigint OUTPUT

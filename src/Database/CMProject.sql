@@ -136,6 +136,7 @@ BEGIN
     SELECT COUNT(*) FROM CMProject WHERE ProjectNameEng = @ProjectNameEng AND ProjectID <> @ProjectID;
 END
 GO
+-- How many rows of other tables refer to this ProjectID: ICAdjust, ICBegin, ICIssue, ICReceipt, ICTrans, POCash, POCredit, PODec, PODeposit, POOrder, POPayment, SOSale.
 CREATE PROCEDURE CMUsedCMProject
     @ProjectID nvarchar(50),
     @HaveUsed bigint OUTPUT

@@ -160,13 +160,12 @@ BEGIN
     SELECT COUNT(*) FROM CMVoucher WHERE VoucherNameEng = @VoucherNameEng AND VoucherID <> @VoucherID;
 END
 GO
+-- No other table of the database carries a VoucherID, so a Voucher is never in use.
 CREATE PROCEDURE CMUsedCMVoucher
     @VoucherID nvarchar(50),
     @HaveUsed bigint OUTPUT
 AS
 BEGIN
-    DECLARE @Count bigint;
     SET @HaveUsed = 0;
-    -- No other table of the database carries a VoucherID of this table: never in use.
 END
 GO
