@@ -87,9 +87,9 @@ Public Class CMProductTests
         Assert.Equal("Soap renamed " & id, CMProduct.GetProductNameByProductID(id))
 
         Dim all = CMProduct.GetAllCMProduct()
-        Assert.Equal(code, all.Rows.Find(id)("ProductCode"))
+        Assert.Equal(code, CStr(all.Rows.Find(id)("ProductCode")))
         Dim search = CMProduct.GetAllCMProductSearch()
-        Assert.Equal(code, search.Rows.Find(id)("ProductCode"))
+        Assert.Equal(code, CStr(search.Rows.Find(id)("ProductCode")))
 
         Assert.True(CMProduct.Existe(id))
         Assert.True(CMProduct.ExisteByProductCode(DatabaseFixture.NewKey(), code))
@@ -202,10 +202,10 @@ Public Class CMProductTests
 
         Dim rows = CMProductUnit.GetAllCMProductMultiUnitSearch().Select("ProductID = '" & id & "'", "UnitRate")
         Assert.Equal(2, rows.Length)
-        Assert.Equal(pack, rows(0)("UnitID"))
-        Assert.Equal(6D, rows(0)("UnitRate"))
-        Assert.Equal(boxName, rows(1)("UnitName"))
-        Assert.Equal(12D, rows(1)("UnitRate"))
+        Assert.Equal(pack, CStr(rows(0)("UnitID")))
+        Assert.Equal(6D, CDec(rows(0)("UnitRate")))
+        Assert.Equal(boxName, CStr(rows(1)("UnitName")))
+        Assert.Equal(12D, CDec(rows(1)("UnitRate")))
         Assert.True(CMProductUnit.UsedUnitID(box))
     End Sub
 
@@ -255,8 +255,8 @@ Public Class CMProductBarcodeTests
         Assert.Equal("BC2" & id, again.BarCode)
 
         Assert.True(CMProductBarcode.Existe(id))
-        Assert.Equal("BC2" & id, CMProductBarcode.GetAllCMProductBarcode().Rows.Find(id)("BarCode"))
-        Assert.Equal(productID, CMProductBarcode.GetAllCMProductBarcodeSearch().Rows.Find(id)("ProductID"))
+        Assert.Equal("BC2" & id, CStr(CMProductBarcode.GetAllCMProductBarcode().Rows.Find(id)("BarCode")))
+        Assert.Equal(productID, CStr(CMProductBarcode.GetAllCMProductBarcodeSearch().Rows.Find(id)("ProductID")))
 
         Dim second = DatabaseFixture.NewKey()
         Assert.True(New CMProductBarcode With {.BCID = second, .ProductID = productID, .BarCode = "BC3" & id, .ListNo = 2, .IsNew = True}.Save())
@@ -296,7 +296,7 @@ Public Class CMProductDescriptionTests
         again.Load(id)
         Assert.Equal("Line one, changed", again.Remark)
         Assert.True(CMProductDescription.Existe(id))
-        Assert.Equal("Line one, changed", CMProductDescription.GetAllCMProductDescription().Rows.Find(id)("Remark"))
+        Assert.Equal("Line one, changed", CStr(CMProductDescription.GetAllCMProductDescription().Rows.Find(id)("Remark")))
 
         Dim second = DatabaseFixture.NewKey()
         Assert.True(New CMProductDescription With {.DTID = second, .ProductID = productID, .Remark = " ", .ListNo = 2, .IsNew = True}.Save())
@@ -343,8 +343,8 @@ Public Class CMProductUnitTests
         u.UnitName = "Crate renamed " & id
         Assert.True(u.Save())
         Assert.Equal("Crate renamed " & id, CMProductUnit.GetUnitNameByUnitID(id))
-        Assert.Equal(code, CMProductUnit.GetAllCMProductUnit().Rows.Find(id)("UnitCode"))
-        Assert.Equal(code, CMProductUnit.GetAllCMProductUnitSearch().Rows.Find(id)("UnitCode"))
+        Assert.Equal(code, CStr(CMProductUnit.GetAllCMProductUnit().Rows.Find(id)("UnitCode")))
+        Assert.Equal(code, CStr(CMProductUnit.GetAllCMProductUnitSearch().Rows.Find(id)("UnitCode")))
 
         Assert.True(CMProductUnit.Existe(id))
         Assert.True(CMProductUnit.ExisteByUnitCode(DatabaseFixture.NewKey(), code))
@@ -404,8 +404,8 @@ Public Class CMProductBrandTests
         again.Load(id)
         Assert.Empty(again.BrandImage)
         Assert.Equal("Acme renamed " & id, CMProductBrand.GetBrandNameByBrandID(id))
-        Assert.Equal(code, CMProductBrand.GetAllCMProductBrand().Rows.Find(id)("BrandCode"))
-        Assert.Equal(code, CMProductBrand.GetAllCMProductBrandSearch().Rows.Find(id)("BrandCode"))
+        Assert.Equal(code, CStr(CMProductBrand.GetAllCMProductBrand().Rows.Find(id)("BrandCode")))
+        Assert.Equal(code, CStr(CMProductBrand.GetAllCMProductBrandSearch().Rows.Find(id)("BrandCode")))
 
         Assert.True(CMProductBrand.Existe(id))
         Assert.True(CMProductBrand.ExisteByBrandCode(DatabaseFixture.NewKey(), code))
@@ -458,8 +458,8 @@ Public Class CMProductCategoryTests
         again.Load(id)
         Assert.Equal(5, again.ListNo)
         Assert.Equal("Drinks renamed " & id, CMProductCategory.GetCategoryNameByCategoryID(id))
-        Assert.Equal(code, CMProductCategory.GetAllCMProductCategory().Rows.Find(id)("CategoryCode"))
-        Assert.Equal(code, CMProductCategory.GetAllCMProductCategorySearch().Rows.Find(id)("CategoryCode"))
+        Assert.Equal(code, CStr(CMProductCategory.GetAllCMProductCategory().Rows.Find(id)("CategoryCode")))
+        Assert.Equal(code, CStr(CMProductCategory.GetAllCMProductCategorySearch().Rows.Find(id)("CategoryCode")))
 
         Assert.True(CMProductCategory.Existe(id))
         Assert.True(CMProductCategory.ExisteByCategoryCode(DatabaseFixture.NewKey(), code))
@@ -514,8 +514,8 @@ Public Class CMProductColorTests
         again.Load(id)
         Assert.Equal("", again.Remark)
         Assert.Equal("Crimson " & id, CMProductColor.GetColorNameByColorID(id))
-        Assert.Equal(code, CMProductColor.GetAllCMProductColor().Rows.Find(id)("ColorCode"))
-        Assert.Equal(code, CMProductColor.GetAllCMProductColorSearch().Rows.Find(id)("ColorCode"))
+        Assert.Equal(code, CStr(CMProductColor.GetAllCMProductColor().Rows.Find(id)("ColorCode")))
+        Assert.Equal(code, CStr(CMProductColor.GetAllCMProductColorSearch().Rows.Find(id)("ColorCode")))
 
         Assert.True(CMProductColor.Existe(id))
         Assert.True(CMProductColor.ExisteByColorCode(DatabaseFixture.NewKey(), code))
@@ -564,8 +564,8 @@ Public Class CMProductGroupTests
         g.GroupName = "Snacks renamed " & id
         Assert.True(g.Save())
         Assert.Equal("Snacks renamed " & id, CMProductGroup.GetGroupNameByGroupID(id))
-        Assert.Equal(code, CMProductGroup.GetAllCMProductGroup().Rows.Find(id)("GroupCode"))
-        Assert.Equal(code, CMProductGroup.GetAllCMProductGroupSearch().Rows.Find(id)("GroupCode"))
+        Assert.Equal(code, CStr(CMProductGroup.GetAllCMProductGroup().Rows.Find(id)("GroupCode")))
+        Assert.Equal(code, CStr(CMProductGroup.GetAllCMProductGroupSearch().Rows.Find(id)("GroupCode")))
 
         Assert.True(CMProductGroup.Existe(id))
         Assert.True(CMProductGroup.ExisteByGroupCode(DatabaseFixture.NewKey(), code))
@@ -613,8 +613,8 @@ Public Class CMProductModelTests
         m.ModelName = "Mk2 " & id
         Assert.True(m.Save())
         Assert.Equal("Mk2 " & id, CMProductModel.GetModelNameByModelID(id))
-        Assert.Equal(code, CMProductModel.GetAllCMProductModel().Rows.Find(id)("ModelCode"))
-        Assert.Equal(code, CMProductModel.GetAllCMProductModelSearch().Rows.Find(id)("ModelCode"))
+        Assert.Equal(code, CStr(CMProductModel.GetAllCMProductModel().Rows.Find(id)("ModelCode")))
+        Assert.Equal(code, CStr(CMProductModel.GetAllCMProductModelSearch().Rows.Find(id)("ModelCode")))
 
         Assert.True(CMProductModel.Existe(id))
         Assert.True(CMProductModel.ExisteByModelCode(DatabaseFixture.NewKey(), code))
@@ -660,8 +660,8 @@ Public Class CMProductSizeTests
         s.SizeName = "X-Large " & id
         Assert.True(s.Save())
         Assert.Equal("X-Large " & id, CMProductSize.GetSizeNameBySizeID(id))
-        Assert.Equal(code, CMProductSize.GetAllCMProductSize().Rows.Find(id)("SizeCode"))
-        Assert.Equal(code, CMProductSize.GetAllCMProductSizeSearch().Rows.Find(id)("SizeCode"))
+        Assert.Equal(code, CStr(CMProductSize.GetAllCMProductSize().Rows.Find(id)("SizeCode")))
+        Assert.Equal(code, CStr(CMProductSize.GetAllCMProductSizeSearch().Rows.Find(id)("SizeCode")))
 
         Assert.True(CMProductSize.Existe(id))
         Assert.True(CMProductSize.ExisteBySizeCode(DatabaseFixture.NewKey(), code))
