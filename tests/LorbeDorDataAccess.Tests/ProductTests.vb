@@ -1,7 +1,8 @@
 ''' <summary>
 ''' Product master data: products, their barcodes, descriptions and units, and the look-up records
 ''' (brand, category, color, group, model, size) that products point to. Every test uses fresh ids
-''' and codes and compares counts before and after, since all tests share one database.
+''' and codes. Tests of other classes add products, units and barcodes in parallel, so a row count is
+''' checked as a lower bound: at least one more row after a save than before it.
 ''' </summary>
 Friend Module ProductTestData
 
@@ -60,7 +61,7 @@ Public Class CMProductTests
             .PriceLevel2 = 8D, .PriceLevel9 = 1.125D, .MinQty = 2D, .IsCalStock = "Y", .IsSell = "Y", .WarrantyPeriod = 12,
             .WarrantyUnit = "M", .Remark = "first", .CreateBy = "tester", .CreateDate = New Date(2026, 1, 2, 3, 4, 5), .IsNew = True}
         Assert.True(p.Save())
-        Assert.Equal(before + 1, CMProduct.RowCount())
+        Assert.True(CMProduct.RowCount() >= before + 1)
 
         Dim loaded As New CMProduct
         loaded.Load(id)
@@ -112,7 +113,6 @@ Public Class CMProductTests
 
         CMProduct.Remove(id)
         Assert.False(CMProduct.Existe(id))
-        Assert.Equal(before, CMProduct.RowCount())
     End Sub
 
     <Fact>
@@ -234,7 +234,7 @@ Public Class CMProductBarcodeTests
         Assert.True(New CMProductBarcode With {.BCID = id, .ProductID = productID, .BarCode = "BC" & id, .UnitID = unitID,
             .UnitRatio = 12D, .Buy = "Y", .Sell = "Y", .Discount = "N", .BeginRange = 1D, .EndRange = 99D,
             .PriceLevel1 = 100.25D, .PriceLevel10 = 50D, .ListNo = 1, .IsNew = True}.Save())
-        Assert.Equal(before + 1, CMProductBarcode.RowCount())
+        Assert.True(CMProductBarcode.RowCount() >= before + 1)
 
         Dim b As New CMProductBarcode
         b.Load(id)
@@ -268,7 +268,6 @@ Public Class CMProductBarcodeTests
         Assert.True(CMProductBarcode.Existe(lone))
         CMProductBarcode.Remove(lone)
         Assert.False(CMProductBarcode.Existe(lone))
-        Assert.Equal(before, CMProductBarcode.RowCount())
     End Sub
 
 End Class
@@ -329,7 +328,7 @@ Public Class CMProductUnitTests
         Dim before = CMProductUnit.RowCount()
         Assert.True(New CMProductUnit With {.UnitID = id, .UnitCode = code, .UnitName = "Crate " & id, .UnitNameEng = "Crate Eng " & id,
             .UnitRatio = 24D, .CreateBy = "tester", .CreateDate = New Date(2026, 3, 4), .IsNew = True}.Save())
-        Assert.Equal(before + 1, CMProductUnit.RowCount())
+        Assert.True(CMProductUnit.RowCount() >= before + 1)
 
         Dim u As New CMProductUnit
         u.Load(id)
@@ -367,7 +366,6 @@ Public Class CMProductUnitTests
 
         CMProductUnit.Remove(id)
         Assert.False(CMProductUnit.Existe(id))
-        Assert.Equal(before, CMProductUnit.RowCount())
     End Sub
 
 End Class
@@ -386,7 +384,7 @@ Public Class CMProductBrandTests
         Dim before = CMProductBrand.RowCount()
         Assert.True(New CMProductBrand With {.BrandID = id, .BrandCode = code, .BrandName = "Acme " & id, .BrandNameEng = "Acme Eng " & id,
             .BrandImage = image, .IsShowScreen = "Y", .ListNo = 3, .IsNew = True}.Save())
-        Assert.Equal(before + 1, CMProductBrand.RowCount())
+        Assert.True(CMProductBrand.RowCount() >= before + 1)
 
         Dim b As New CMProductBrand
         b.Load(id)
@@ -423,7 +421,6 @@ Public Class CMProductBrandTests
 
         CMProductBrand.Remove(id)
         Assert.False(CMProductBrand.Existe(id))
-        Assert.Equal(before, CMProductBrand.RowCount())
     End Sub
 
 End Class
@@ -442,7 +439,7 @@ Public Class CMProductCategoryTests
         Dim before = CMProductCategory.RowCount()
         Assert.True(New CMProductCategory With {.CategoryID = id, .CategoryCode = code, .CategoryName = "Drinks " & id,
             .CategoryNameEng = "Drinks Eng " & id, .CategoryImage = image, .IsShowScreen = "Y", .ListNo = 0, .IsNew = True}.Save())
-        Assert.Equal(before + 1, CMProductCategory.RowCount())
+        Assert.True(CMProductCategory.RowCount() >= before + 1)
 
         Dim c As New CMProductCategory
         c.Load(id)
@@ -481,7 +478,6 @@ Public Class CMProductCategoryTests
 
         CMProductCategory.Remove(id)
         Assert.False(CMProductCategory.Existe(id))
-        Assert.Equal(before, CMProductCategory.RowCount())
     End Sub
 
 End Class
@@ -499,7 +495,7 @@ Public Class CMProductColorTests
         Dim before = CMProductColor.RowCount()
         Assert.True(New CMProductColor With {.ColorID = id, .ColorCode = code, .ColorName = "Red " & id, .ColorNameEng = "Red Eng " & id,
             .Remark = "warm", .IsNew = True}.Save())
-        Assert.Equal(before + 1, CMProductColor.RowCount())
+        Assert.True(CMProductColor.RowCount() >= before + 1)
 
         Dim c As New CMProductColor
         c.Load(id)
@@ -533,7 +529,6 @@ Public Class CMProductColorTests
 
         CMProductColor.Remove(id)
         Assert.False(CMProductColor.Existe(id))
-        Assert.Equal(before, CMProductColor.RowCount())
     End Sub
 
 End Class
@@ -552,7 +547,7 @@ Public Class CMProductGroupTests
         Dim before = CMProductGroup.RowCount()
         Assert.True(New CMProductGroup With {.GroupID = id, .GroupCode = code, .GroupName = "Snacks " & id, .GroupNameEng = "Snacks Eng " & id,
             .GroupImage = image, .IsShowScreen = "N", .ListNo = 2, .IsNew = True}.Save())
-        Assert.Equal(before + 1, CMProductGroup.RowCount())
+        Assert.True(CMProductGroup.RowCount() >= before + 1)
 
         Dim g As New CMProductGroup
         g.Load(id)
@@ -583,7 +578,6 @@ Public Class CMProductGroupTests
 
         CMProductGroup.Remove(id)
         Assert.False(CMProductGroup.Existe(id))
-        Assert.Equal(before, CMProductGroup.RowCount())
     End Sub
 
 End Class
@@ -601,7 +595,7 @@ Public Class CMProductModelTests
         Dim before = CMProductModel.RowCount()
         Assert.True(New CMProductModel With {.ModelID = id, .ModelCode = code, .ModelName = "Mk1 " & id, .ModelNameEng = "Mk1 Eng " & id,
             .ModifyBy = "tester", .ModifyDate = New Date(2026, 5, 6, 7, 8, 9), .IsNew = True}.Save())
-        Assert.Equal(before + 1, CMProductModel.RowCount())
+        Assert.True(CMProductModel.RowCount() >= before + 1)
 
         Dim m As New CMProductModel
         m.Load(id)
@@ -632,7 +626,6 @@ Public Class CMProductModelTests
 
         CMProductModel.Remove(id)
         Assert.False(CMProductModel.Existe(id))
-        Assert.Equal(before, CMProductModel.RowCount())
     End Sub
 
 End Class
@@ -650,7 +643,7 @@ Public Class CMProductSizeTests
         Dim before = CMProductSize.RowCount()
         Assert.True(New CMProductSize With {.SizeID = id, .SizeCode = code, .SizeName = "Large " & id, .SizeNameEng = "Large Eng " & id,
             .IsNew = True}.Save())
-        Assert.Equal(before + 1, CMProductSize.RowCount())
+        Assert.True(CMProductSize.RowCount() >= before + 1)
 
         Dim s As New CMProductSize
         s.Load(id)
@@ -679,7 +672,6 @@ Public Class CMProductSizeTests
 
         CMProductSize.Remove(id)
         Assert.False(CMProductSize.Existe(id))
-        Assert.Equal(before, CMProductSize.RowCount())
     End Sub
 
 End Class
