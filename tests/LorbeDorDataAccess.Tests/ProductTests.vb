@@ -1,7 +1,8 @@
 ''' <summary>
 ''' Product master data: products, their barcodes, descriptions and units, and the look-up records
 ''' (brand, category, color, group, model, size) that products point to. Every test uses fresh ids
-''' and codes and compares counts before and after, since all tests share one database.
+''' and codes. Tests of other classes add products, units and barcodes in parallel, so a row count is
+''' checked as a lower bound: at least one more row after a save than before it.
 ''' </summary>
 Friend Module ProductTestData
 
@@ -60,7 +61,7 @@ Public Class CMProductTests
             .PriceLevel2 = 8D, .PriceLevel9 = 1.125D, .MinQty = 2D, .IsCalStock = "Y", .IsSell = "Y", .WarrantyPeriod = 12,
             .WarrantyUnit = "M", .Remark = "first", .CreateBy = "tester", .CreateDate = New Date(2026, 1, 2, 3, 4, 5), .IsNew = True}
         Assert.True(p.Save())
-        Assert.Equal(before + 1, CMProduct.RowCount())
+        Assert.True(CMProduct.RowCount() >= before + 1)
 
         Dim loaded As New CMProduct
         loaded.Load(id)
@@ -87,9 +88,9 @@ Public Class CMProductTests
         Assert.Equal("Soap renamed " & id, CMProduct.GetProductNameByProductID(id))
 
         Dim all = CMProduct.GetAllCMProduct()
-        Assert.Equal(code, all.Rows.Find(id)("ProductCode"))
+        Assert.Equal(code, CStr(all.Rows.Find(id)("ProductCode")))
         Dim search = CMProduct.GetAllCMProductSearch()
-        Assert.Equal(code, search.Rows.Find(id)("ProductCode"))
+        Assert.Equal(code, CStr(search.Rows.Find(id)("ProductCode")))
 
         Assert.True(CMProduct.Existe(id))
         Assert.True(CMProduct.ExisteByProductCode(DatabaseFixture.NewKey(), code))
@@ -112,7 +113,6 @@ Public Class CMProductTests
 
         CMProduct.Remove(id)
         Assert.False(CMProduct.Existe(id))
-        Assert.Equal(before, CMProduct.RowCount())
     End Sub
 
     <Fact>
@@ -202,10 +202,10 @@ Public Class CMProductTests
 
         Dim rows = CMProductUnit.GetAllCMProductMultiUnitSearch().Select("ProductID = '" & id & "'", "UnitRate")
         Assert.Equal(2, rows.Length)
-        Assert.Equal(pack, rows(0)("UnitID"))
-        Assert.Equal(6D, rows(0)("UnitRate"))
-        Assert.Equal(boxName, rows(1)("UnitName"))
-        Assert.Equal(12D, rows(1)("UnitRate"))
+        Assert.Equal(pack, CStr(rows(0)("UnitID")))
+        Assert.Equal(6D, CDec(rows(0)("UnitRate")))
+        Assert.Equal(boxName, CStr(rows(1)("UnitName")))
+        Assert.Equal(12D, CDec(rows(1)("UnitRate")))
         Assert.True(CMProductUnit.UsedUnitID(box))
     End Sub
 
@@ -234,7 +234,7 @@ Public Class CMProductBarcodeTests
         Assert.True(New CMProductBarcode With {.BCID = id, .ProductID = productID, .BarCode = "BC" & id, .UnitID = unitID,
             .UnitRatio = 12D, .Buy = "Y", .Sell = "Y", .Discount = "N", .BeginRange = 1D, .EndRange = 99D,
             .PriceLevel1 = 100.25D, .PriceLevel10 = 50D, .ListNo = 1, .IsNew = True}.Save())
-        Assert.Equal(before + 1, CMProductBarcode.RowCount())
+        Assert.True(CMProductBarcode.RowCount() >= before + 1)
 
         Dim b As New CMProductBarcode
         b.Load(id)
@@ -255,8 +255,8 @@ Public Class CMProductBarcodeTests
         Assert.Equal("BC2" & id, again.BarCode)
 
         Assert.True(CMProductBarcode.Existe(id))
-        Assert.Equal("BC2" & id, CMProductBarcode.GetAllCMProductBarcode().Rows.Find(id)("BarCode"))
-        Assert.Equal(productID, CMProductBarcode.GetAllCMProductBarcodeSearch().Rows.Find(id)("ProductID"))
+        Assert.Equal("BC2" & id, CStr(CMProductBarcode.GetAllCMProductBarcode().Rows.Find(id)("BarCode")))
+        Assert.Equal(productID, CStr(CMProductBarcode.GetAllCMProductBarcodeSearch().Rows.Find(id)("ProductID")))
 
         Dim second = DatabaseFixture.NewKey()
         Assert.True(New CMProductBarcode With {.BCID = second, .ProductID = productID, .BarCode = "BC3" & id, .ListNo = 2, .IsNew = True}.Save())
@@ -268,7 +268,6 @@ Public Class CMProductBarcodeTests
         Assert.True(CMProductBarcode.Existe(lone))
         CMProductBarcode.Remove(lone)
         Assert.False(CMProductBarcode.Existe(lone))
-        Assert.Equal(before, CMProductBarcode.RowCount())
     End Sub
 
 End Class
@@ -296,7 +295,7 @@ Public Class CMProductDescriptionTests
         again.Load(id)
         Assert.Equal("Line one, changed", again.Remark)
         Assert.True(CMProductDescription.Existe(id))
-        Assert.Equal("Line one, changed", CMProductDescription.GetAllCMProductDescription().Rows.Find(id)("Remark"))
+        Assert.Equal("Line one, changed", CStr(CMProductDescription.GetAllCMProductDescription().Rows.Find(id)("Remark")))
 
         Dim second = DatabaseFixture.NewKey()
         Assert.True(New CMProductDescription With {.DTID = second, .ProductID = productID, .Remark = " ", .ListNo = 2, .IsNew = True}.Save())
@@ -329,7 +328,7 @@ Public Class CMProductUnitTests
         Dim before = CMProductUnit.RowCount()
         Assert.True(New CMProductUnit With {.UnitID = id, .UnitCode = code, .UnitName = "Crate " & id, .UnitNameEng = "Crate Eng " & id,
             .UnitRatio = 24D, .CreateBy = "tester", .CreateDate = New Date(2026, 3, 4), .IsNew = True}.Save())
-        Assert.Equal(before + 1, CMProductUnit.RowCount())
+        Assert.True(CMProductUnit.RowCount() >= before + 1)
 
         Dim u As New CMProductUnit
         u.Load(id)
@@ -343,8 +342,8 @@ Public Class CMProductUnitTests
         u.UnitName = "Crate renamed " & id
         Assert.True(u.Save())
         Assert.Equal("Crate renamed " & id, CMProductUnit.GetUnitNameByUnitID(id))
-        Assert.Equal(code, CMProductUnit.GetAllCMProductUnit().Rows.Find(id)("UnitCode"))
-        Assert.Equal(code, CMProductUnit.GetAllCMProductUnitSearch().Rows.Find(id)("UnitCode"))
+        Assert.Equal(code, CStr(CMProductUnit.GetAllCMProductUnit().Rows.Find(id)("UnitCode")))
+        Assert.Equal(code, CStr(CMProductUnit.GetAllCMProductUnitSearch().Rows.Find(id)("UnitCode")))
 
         Assert.True(CMProductUnit.Existe(id))
         Assert.True(CMProductUnit.ExisteByUnitCode(DatabaseFixture.NewKey(), code))
@@ -367,7 +366,6 @@ Public Class CMProductUnitTests
 
         CMProductUnit.Remove(id)
         Assert.False(CMProductUnit.Existe(id))
-        Assert.Equal(before, CMProductUnit.RowCount())
     End Sub
 
 End Class
@@ -386,7 +384,7 @@ Public Class CMProductBrandTests
         Dim before = CMProductBrand.RowCount()
         Assert.True(New CMProductBrand With {.BrandID = id, .BrandCode = code, .BrandName = "Acme " & id, .BrandNameEng = "Acme Eng " & id,
             .BrandImage = image, .IsShowScreen = "Y", .ListNo = 3, .IsNew = True}.Save())
-        Assert.Equal(before + 1, CMProductBrand.RowCount())
+        Assert.True(CMProductBrand.RowCount() >= before + 1)
 
         Dim b As New CMProductBrand
         b.Load(id)
@@ -404,8 +402,8 @@ Public Class CMProductBrandTests
         again.Load(id)
         Assert.Empty(again.BrandImage)
         Assert.Equal("Acme renamed " & id, CMProductBrand.GetBrandNameByBrandID(id))
-        Assert.Equal(code, CMProductBrand.GetAllCMProductBrand().Rows.Find(id)("BrandCode"))
-        Assert.Equal(code, CMProductBrand.GetAllCMProductBrandSearch().Rows.Find(id)("BrandCode"))
+        Assert.Equal(code, CStr(CMProductBrand.GetAllCMProductBrand().Rows.Find(id)("BrandCode")))
+        Assert.Equal(code, CStr(CMProductBrand.GetAllCMProductBrandSearch().Rows.Find(id)("BrandCode")))
 
         Assert.True(CMProductBrand.Existe(id))
         Assert.True(CMProductBrand.ExisteByBrandCode(DatabaseFixture.NewKey(), code))
@@ -423,7 +421,6 @@ Public Class CMProductBrandTests
 
         CMProductBrand.Remove(id)
         Assert.False(CMProductBrand.Existe(id))
-        Assert.Equal(before, CMProductBrand.RowCount())
     End Sub
 
 End Class
@@ -442,7 +439,7 @@ Public Class CMProductCategoryTests
         Dim before = CMProductCategory.RowCount()
         Assert.True(New CMProductCategory With {.CategoryID = id, .CategoryCode = code, .CategoryName = "Drinks " & id,
             .CategoryNameEng = "Drinks Eng " & id, .CategoryImage = image, .IsShowScreen = "Y", .ListNo = 0, .IsNew = True}.Save())
-        Assert.Equal(before + 1, CMProductCategory.RowCount())
+        Assert.True(CMProductCategory.RowCount() >= before + 1)
 
         Dim c As New CMProductCategory
         c.Load(id)
@@ -458,8 +455,8 @@ Public Class CMProductCategoryTests
         again.Load(id)
         Assert.Equal(5, again.ListNo)
         Assert.Equal("Drinks renamed " & id, CMProductCategory.GetCategoryNameByCategoryID(id))
-        Assert.Equal(code, CMProductCategory.GetAllCMProductCategory().Rows.Find(id)("CategoryCode"))
-        Assert.Equal(code, CMProductCategory.GetAllCMProductCategorySearch().Rows.Find(id)("CategoryCode"))
+        Assert.Equal(code, CStr(CMProductCategory.GetAllCMProductCategory().Rows.Find(id)("CategoryCode")))
+        Assert.Equal(code, CStr(CMProductCategory.GetAllCMProductCategorySearch().Rows.Find(id)("CategoryCode")))
 
         Assert.True(CMProductCategory.Existe(id))
         Assert.True(CMProductCategory.ExisteByCategoryCode(DatabaseFixture.NewKey(), code))
@@ -481,7 +478,6 @@ Public Class CMProductCategoryTests
 
         CMProductCategory.Remove(id)
         Assert.False(CMProductCategory.Existe(id))
-        Assert.Equal(before, CMProductCategory.RowCount())
     End Sub
 
 End Class
@@ -499,7 +495,7 @@ Public Class CMProductColorTests
         Dim before = CMProductColor.RowCount()
         Assert.True(New CMProductColor With {.ColorID = id, .ColorCode = code, .ColorName = "Red " & id, .ColorNameEng = "Red Eng " & id,
             .Remark = "warm", .IsNew = True}.Save())
-        Assert.Equal(before + 1, CMProductColor.RowCount())
+        Assert.True(CMProductColor.RowCount() >= before + 1)
 
         Dim c As New CMProductColor
         c.Load(id)
@@ -514,8 +510,8 @@ Public Class CMProductColorTests
         again.Load(id)
         Assert.Equal("", again.Remark)
         Assert.Equal("Crimson " & id, CMProductColor.GetColorNameByColorID(id))
-        Assert.Equal(code, CMProductColor.GetAllCMProductColor().Rows.Find(id)("ColorCode"))
-        Assert.Equal(code, CMProductColor.GetAllCMProductColorSearch().Rows.Find(id)("ColorCode"))
+        Assert.Equal(code, CStr(CMProductColor.GetAllCMProductColor().Rows.Find(id)("ColorCode")))
+        Assert.Equal(code, CStr(CMProductColor.GetAllCMProductColorSearch().Rows.Find(id)("ColorCode")))
 
         Assert.True(CMProductColor.Existe(id))
         Assert.True(CMProductColor.ExisteByColorCode(DatabaseFixture.NewKey(), code))
@@ -533,7 +529,6 @@ Public Class CMProductColorTests
 
         CMProductColor.Remove(id)
         Assert.False(CMProductColor.Existe(id))
-        Assert.Equal(before, CMProductColor.RowCount())
     End Sub
 
 End Class
@@ -552,7 +547,7 @@ Public Class CMProductGroupTests
         Dim before = CMProductGroup.RowCount()
         Assert.True(New CMProductGroup With {.GroupID = id, .GroupCode = code, .GroupName = "Snacks " & id, .GroupNameEng = "Snacks Eng " & id,
             .GroupImage = image, .IsShowScreen = "N", .ListNo = 2, .IsNew = True}.Save())
-        Assert.Equal(before + 1, CMProductGroup.RowCount())
+        Assert.True(CMProductGroup.RowCount() >= before + 1)
 
         Dim g As New CMProductGroup
         g.Load(id)
@@ -564,8 +559,8 @@ Public Class CMProductGroupTests
         g.GroupName = "Snacks renamed " & id
         Assert.True(g.Save())
         Assert.Equal("Snacks renamed " & id, CMProductGroup.GetGroupNameByGroupID(id))
-        Assert.Equal(code, CMProductGroup.GetAllCMProductGroup().Rows.Find(id)("GroupCode"))
-        Assert.Equal(code, CMProductGroup.GetAllCMProductGroupSearch().Rows.Find(id)("GroupCode"))
+        Assert.Equal(code, CStr(CMProductGroup.GetAllCMProductGroup().Rows.Find(id)("GroupCode")))
+        Assert.Equal(code, CStr(CMProductGroup.GetAllCMProductGroupSearch().Rows.Find(id)("GroupCode")))
 
         Assert.True(CMProductGroup.Existe(id))
         Assert.True(CMProductGroup.ExisteByGroupCode(DatabaseFixture.NewKey(), code))
@@ -583,7 +578,6 @@ Public Class CMProductGroupTests
 
         CMProductGroup.Remove(id)
         Assert.False(CMProductGroup.Existe(id))
-        Assert.Equal(before, CMProductGroup.RowCount())
     End Sub
 
 End Class
@@ -601,7 +595,7 @@ Public Class CMProductModelTests
         Dim before = CMProductModel.RowCount()
         Assert.True(New CMProductModel With {.ModelID = id, .ModelCode = code, .ModelName = "Mk1 " & id, .ModelNameEng = "Mk1 Eng " & id,
             .ModifyBy = "tester", .ModifyDate = New Date(2026, 5, 6, 7, 8, 9), .IsNew = True}.Save())
-        Assert.Equal(before + 1, CMProductModel.RowCount())
+        Assert.True(CMProductModel.RowCount() >= before + 1)
 
         Dim m As New CMProductModel
         m.Load(id)
@@ -613,8 +607,8 @@ Public Class CMProductModelTests
         m.ModelName = "Mk2 " & id
         Assert.True(m.Save())
         Assert.Equal("Mk2 " & id, CMProductModel.GetModelNameByModelID(id))
-        Assert.Equal(code, CMProductModel.GetAllCMProductModel().Rows.Find(id)("ModelCode"))
-        Assert.Equal(code, CMProductModel.GetAllCMProductModelSearch().Rows.Find(id)("ModelCode"))
+        Assert.Equal(code, CStr(CMProductModel.GetAllCMProductModel().Rows.Find(id)("ModelCode")))
+        Assert.Equal(code, CStr(CMProductModel.GetAllCMProductModelSearch().Rows.Find(id)("ModelCode")))
 
         Assert.True(CMProductModel.Existe(id))
         Assert.True(CMProductModel.ExisteByModelCode(DatabaseFixture.NewKey(), code))
@@ -632,7 +626,6 @@ Public Class CMProductModelTests
 
         CMProductModel.Remove(id)
         Assert.False(CMProductModel.Existe(id))
-        Assert.Equal(before, CMProductModel.RowCount())
     End Sub
 
 End Class
@@ -650,7 +643,7 @@ Public Class CMProductSizeTests
         Dim before = CMProductSize.RowCount()
         Assert.True(New CMProductSize With {.SizeID = id, .SizeCode = code, .SizeName = "Large " & id, .SizeNameEng = "Large Eng " & id,
             .IsNew = True}.Save())
-        Assert.Equal(before + 1, CMProductSize.RowCount())
+        Assert.True(CMProductSize.RowCount() >= before + 1)
 
         Dim s As New CMProductSize
         s.Load(id)
@@ -660,8 +653,8 @@ Public Class CMProductSizeTests
         s.SizeName = "X-Large " & id
         Assert.True(s.Save())
         Assert.Equal("X-Large " & id, CMProductSize.GetSizeNameBySizeID(id))
-        Assert.Equal(code, CMProductSize.GetAllCMProductSize().Rows.Find(id)("SizeCode"))
-        Assert.Equal(code, CMProductSize.GetAllCMProductSizeSearch().Rows.Find(id)("SizeCode"))
+        Assert.Equal(code, CStr(CMProductSize.GetAllCMProductSize().Rows.Find(id)("SizeCode")))
+        Assert.Equal(code, CStr(CMProductSize.GetAllCMProductSizeSearch().Rows.Find(id)("SizeCode")))
 
         Assert.True(CMProductSize.Existe(id))
         Assert.True(CMProductSize.ExisteBySizeCode(DatabaseFixture.NewKey(), code))
@@ -679,7 +672,6 @@ Public Class CMProductSizeTests
 
         CMProductSize.Remove(id)
         Assert.False(CMProductSize.Existe(id))
-        Assert.Equal(before, CMProductSize.RowCount())
     End Sub
 
 End Class
