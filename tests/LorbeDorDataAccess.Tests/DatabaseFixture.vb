@@ -1,6 +1,9 @@
 Imports System.IO
 Imports SqlServerStub
 
+' Tests share one database and compare row counts before and after: run them one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Starts one SQL Server stand-in for the whole test run, in-process on a free loopback port, with
 ''' every script of src/Database loaded, and points DatabaseUtilities.ConnectionString at it.
