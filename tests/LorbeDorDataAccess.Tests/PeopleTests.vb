@@ -22,7 +22,7 @@ Public Class PeopleTests
         Dim before = CMCustType.RowCount()
         Assert.True(New CMCustType With {.TypeID = id, .TypeCode = code, .TypeName = name, .TypeNameEng = name & " EN",
                                          .Remark = "first", .CreateBy = "tester", .CreateDate = Stamp, .IsNew = True}.Save())
-        Assert.True(CMCustType.RowCount() >= before + 1)
+        Assert.Equal(before + 1, CMCustType.RowCount())
         Assert.True(CMCustType.Existe(id))
 
         Dim t As New CMCustType
@@ -78,7 +78,7 @@ Public Class PeopleTests
             .CreditAmt = 1500.5D, .CreditDay = 30, .PriceLevel = 2, .BranchNo = "00000", .Remark = "  ",
             .CreateDate = Stamp, .IsNew = True}
         Assert.True(c.Save())
-        Assert.True(CMCustomer.RowCount() >= before + 1)
+        Assert.Equal(before + 1, CMCustomer.RowCount())
         Assert.True(CMCustomer.Existe(id))
 
         ' A blank field is saved as NULL and loads back as "" (over whatever the object held).
@@ -162,7 +162,7 @@ Public Class PeopleTests
             .ContactEmail = "anna@example.com", .PositionName = "Buyer", .IsDefault = "Y", .ListNo = 3, .IsNew = True}.Save())
         Assert.True(New CMCustomerContact With {.ContactID = id2, .CustID = custID, .ContactName = "Ben", .ListNo = 4, .IsNew = True}.Save())
         Assert.True(New CMCustomerContact With {.ContactID = keep, .CustID = otherCust, .ContactName = "Carl", .ListNo = 1, .IsNew = True}.Save())
-        Assert.True(CMCustomerContact.RowCount() >= before + 3)
+        Assert.Equal(before + 3, CMCustomerContact.RowCount())
         Assert.True(CMCustomerContact.Existe(id))
 
         Dim c As New CMCustomerContact With {.ContactRemark = "old"}
@@ -207,7 +207,7 @@ Public Class PeopleTests
         Assert.True(New CMCustomerShipment With {.ShipmentID = id, .CustID = custID, .ShipmentName = "Warehouse", .ShipmentAddr1 = "9 Dock St",
             .ShipmentAddr2 = "Port", .ContactName = "Dan", .ContactTel = "021112222", .IsDefault = "Y", .ListNo = 1, .IsNew = True}.Save())
         Assert.True(New CMCustomerShipment With {.ShipmentID = keep, .CustID = otherCust, .ShipmentName = "Elsewhere", .ListNo = 1, .IsNew = True}.Save())
-        Assert.True(CMCustomerShipment.RowCount() >= before + 2)
+        Assert.Equal(before + 2, CMCustomerShipment.RowCount())
         Assert.True(CMCustomerShipment.Existe(id))
 
         Dim s As New CMCustomerShipment With {.ShipmentRemark = "old"}
@@ -246,7 +246,7 @@ Public Class PeopleTests
         Assert.True(New CMMemberType With {.TypeID = id, .TypeCode = code, .TypeName = name, .TypeNameEng = name & " EN",
             .PrivilegesType = "D", .PriceLevel = 3, .DiscountRegular = 5D, .DiscountBirthMonth = 10D, .DiscountBirthday = 12.5D,
             .IsCollectPoints = "Y", .IsNew = True}.Save())
-        Assert.True(CMMemberType.RowCount() >= before + 1)
+        Assert.Equal(before + 1, CMMemberType.RowCount())
         Assert.True(CMMemberType.Existe(id))
 
         Dim t As New CMMemberType With {.Remark = "old"}
@@ -302,7 +302,7 @@ Public Class PeopleTests
             .MemberTel = "0891234567", .MemberCardID = cardID, .MemberSex = "F", .MemberImage = photo, .TypeID = typeID,
             .CardCode = card, .BirthDay = New Date(1990, 5, 17), .IssueDate = Stamp, .ExpireDate = Stamp.AddYears(2),
             .CreditAmt = 2000D, .CreditDay = 15, .IsActive = "Y", .IsNew = True}.Save())
-        Assert.True(CMMember.RowCount() >= before + 1)
+        Assert.Equal(before + 1, CMMember.RowCount())
         Assert.True(CMMember.Existe(id))
 
         ' The photo makes the round trip byte for byte.
@@ -405,7 +405,7 @@ Public Class PeopleTests
         Dim before = CMVendorType.RowCount()
         Assert.True(New CMVendorType With {.TypeID = id, .TypeCode = code, .TypeName = name, .TypeNameEng = name & " EN",
                                            .Remark = "first", .IsNew = True}.Save())
-        Assert.True(CMVendorType.RowCount() >= before + 1)
+        Assert.Equal(before + 1, CMVendorType.RowCount())
         Assert.True(CMVendorType.Existe(id))
 
         Dim t As New CMVendorType With {.CreateBy = "old"}
@@ -457,7 +457,7 @@ Public Class PeopleTests
         Assert.True(New CMVendor With {.VendorID = id, .VendorCode = code, .VendorType = "2", .VendorName = name, .VendorNameEng = name & " Co",
             .VendorAddr1 = "5 Mill Lane", .VendorTel = "023334444", .VendorTaxID = taxID, .VendorCardID = cardID, .TypeID = typeID,
             .CreditAmt = 9999.99D, .CreditDay = 45, .BranchNo = "  ", .CreateDate = Stamp, .IsNew = True}.Save())
-        Assert.True(CMVendor.RowCount() >= before + 1)
+        Assert.Equal(before + 1, CMVendor.RowCount())
         Assert.True(CMVendor.Existe(id))
 
         Dim v As New CMVendor With {.BranchNo = "old", .Remark = "old"}
@@ -530,7 +530,7 @@ Public Class PeopleTests
         Assert.True(New CMVendorContact With {.ContactID = id, .VendorID = vendorID, .ContactName = "Gus", .ContactTel = "0861111111",
             .ContactEmail = "gus@example.com", .PositionName = "Sales", .IsDefault = "Y", .ListNo = 5, .IsNew = True}.Save())
         Assert.True(New CMVendorContact With {.ContactID = keep, .VendorID = otherVendor, .ContactName = "Hal", .ListNo = 1, .IsNew = True}.Save())
-        Assert.True(CMVendorContact.RowCount() >= before + 2)
+        Assert.Equal(before + 2, CMVendorContact.RowCount())
         Assert.True(CMVendorContact.Existe(id))
 
         Dim c As New CMVendorContact With {.ContactRemark = "old"}
@@ -574,7 +574,7 @@ Public Class PeopleTests
         Dim before = CMTransport.RowCount()
         Assert.True(New CMTransport With {.TransportID = id, .TransportCode = code, .TransportName = name, .TransportNameEng = name & " EN",
                                           .CreateBy = "tester", .CreateDate = Stamp, .IsNew = True}.Save())
-        Assert.True(CMTransport.RowCount() >= before + 1)
+        Assert.Equal(before + 1, CMTransport.RowCount())
         Assert.True(CMTransport.Existe(id))
 
         Dim t As New CMTransport With {.Remark = "old"}

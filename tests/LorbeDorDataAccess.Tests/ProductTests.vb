@@ -61,7 +61,7 @@ Public Class CMProductTests
             .PriceLevel2 = 8D, .PriceLevel9 = 1.125D, .MinQty = 2D, .IsCalStock = "Y", .IsSell = "Y", .WarrantyPeriod = 12,
             .WarrantyUnit = "M", .Remark = "first", .CreateBy = "tester", .CreateDate = New Date(2026, 1, 2, 3, 4, 5), .IsNew = True}
         Assert.True(p.Save())
-        Assert.True(CMProduct.RowCount() >= before + 1)
+        Assert.Equal(before + 1, CMProduct.RowCount())
 
         Dim loaded As New CMProduct
         loaded.Load(id)
@@ -234,7 +234,7 @@ Public Class CMProductBarcodeTests
         Assert.True(New CMProductBarcode With {.BCID = id, .ProductID = productID, .BarCode = "BC" & id, .UnitID = unitID,
             .UnitRatio = 12D, .Buy = "Y", .Sell = "Y", .Discount = "N", .BeginRange = 1D, .EndRange = 99D,
             .PriceLevel1 = 100.25D, .PriceLevel10 = 50D, .ListNo = 1, .IsNew = True}.Save())
-        Assert.True(CMProductBarcode.RowCount() >= before + 1)
+        Assert.Equal(before + 1, CMProductBarcode.RowCount())
 
         Dim b As New CMProductBarcode
         b.Load(id)
@@ -328,7 +328,7 @@ Public Class CMProductUnitTests
         Dim before = CMProductUnit.RowCount()
         Assert.True(New CMProductUnit With {.UnitID = id, .UnitCode = code, .UnitName = "Crate " & id, .UnitNameEng = "Crate Eng " & id,
             .UnitRatio = 24D, .CreateBy = "tester", .CreateDate = New Date(2026, 3, 4), .IsNew = True}.Save())
-        Assert.True(CMProductUnit.RowCount() >= before + 1)
+        Assert.Equal(before + 1, CMProductUnit.RowCount())
 
         Dim u As New CMProductUnit
         u.Load(id)
@@ -384,7 +384,7 @@ Public Class CMProductBrandTests
         Dim before = CMProductBrand.RowCount()
         Assert.True(New CMProductBrand With {.BrandID = id, .BrandCode = code, .BrandName = "Acme " & id, .BrandNameEng = "Acme Eng " & id,
             .BrandImage = image, .IsShowScreen = "Y", .ListNo = 3, .IsNew = True}.Save())
-        Assert.True(CMProductBrand.RowCount() >= before + 1)
+        Assert.Equal(before + 1, CMProductBrand.RowCount())
 
         Dim b As New CMProductBrand
         b.Load(id)
@@ -439,7 +439,7 @@ Public Class CMProductCategoryTests
         Dim before = CMProductCategory.RowCount()
         Assert.True(New CMProductCategory With {.CategoryID = id, .CategoryCode = code, .CategoryName = "Drinks " & id,
             .CategoryNameEng = "Drinks Eng " & id, .CategoryImage = image, .IsShowScreen = "Y", .ListNo = 0, .IsNew = True}.Save())
-        Assert.True(CMProductCategory.RowCount() >= before + 1)
+        Assert.Equal(before + 1, CMProductCategory.RowCount())
 
         Dim c As New CMProductCategory
         c.Load(id)
@@ -495,7 +495,7 @@ Public Class CMProductColorTests
         Dim before = CMProductColor.RowCount()
         Assert.True(New CMProductColor With {.ColorID = id, .ColorCode = code, .ColorName = "Red " & id, .ColorNameEng = "Red Eng " & id,
             .Remark = "warm", .IsNew = True}.Save())
-        Assert.True(CMProductColor.RowCount() >= before + 1)
+        Assert.Equal(before + 1, CMProductColor.RowCount())
 
         Dim c As New CMProductColor
         c.Load(id)
@@ -547,7 +547,7 @@ Public Class CMProductGroupTests
         Dim before = CMProductGroup.RowCount()
         Assert.True(New CMProductGroup With {.GroupID = id, .GroupCode = code, .GroupName = "Snacks " & id, .GroupNameEng = "Snacks Eng " & id,
             .GroupImage = image, .IsShowScreen = "N", .ListNo = 2, .IsNew = True}.Save())
-        Assert.True(CMProductGroup.RowCount() >= before + 1)
+        Assert.Equal(before + 1, CMProductGroup.RowCount())
 
         Dim g As New CMProductGroup
         g.Load(id)
@@ -595,7 +595,7 @@ Public Class CMProductModelTests
         Dim before = CMProductModel.RowCount()
         Assert.True(New CMProductModel With {.ModelID = id, .ModelCode = code, .ModelName = "Mk1 " & id, .ModelNameEng = "Mk1 Eng " & id,
             .ModifyBy = "tester", .ModifyDate = New Date(2026, 5, 6, 7, 8, 9), .IsNew = True}.Save())
-        Assert.True(CMProductModel.RowCount() >= before + 1)
+        Assert.Equal(before + 1, CMProductModel.RowCount())
 
         Dim m As New CMProductModel
         m.Load(id)
@@ -643,7 +643,7 @@ Public Class CMProductSizeTests
         Dim before = CMProductSize.RowCount()
         Assert.True(New CMProductSize With {.SizeID = id, .SizeCode = code, .SizeName = "Large " & id, .SizeNameEng = "Large Eng " & id,
             .IsNew = True}.Save())
-        Assert.True(CMProductSize.RowCount() >= before + 1)
+        Assert.Equal(before + 1, CMProductSize.RowCount())
 
         Dim s As New CMProductSize
         s.Load(id)

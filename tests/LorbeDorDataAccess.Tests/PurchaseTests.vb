@@ -96,7 +96,7 @@ Public Class POOrderTests
         Assert.NotNull(POOrderDT.GetAllPOOrderDT().Rows.Find(line2))
 
         ' Other modules' tests save orders of their own meanwhile (used checks), so only a lower bound here.
-        Assert.True(POOrder.RowCount() >= before + 1)
+        Assert.Equal(before + 1, POOrder.RowCount())
         Assert.Equal(code, CStr(POOrder.GetAllPOOrder().Rows.Find(id)("DocCode")))
         Assert.Equal(code, CStr(POOrder.GetAllPOOrderSearch().Rows.Find(id)("DocCode")))
         Assert.True(POOrder.Existe(id))
