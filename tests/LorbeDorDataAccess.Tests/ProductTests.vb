@@ -1,8 +1,7 @@
 ''' <summary>
 ''' Product master data: products, their barcodes, descriptions and units, and the look-up records
 ''' (brand, category, color, group, model, size) that products point to. Every test uses fresh ids
-''' and codes. Tests of other classes add products, units and barcodes in parallel, so a row count is
-''' checked as a lower bound: at least one more row after a save than before it.
+''' and codes.
 ''' </summary>
 Friend Module ProductTestData
 

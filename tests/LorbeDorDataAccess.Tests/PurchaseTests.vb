@@ -95,7 +95,6 @@ Public Class POOrderTests
         Assert.Equal(12D, line1Again.AmtQty)
         Assert.NotNull(POOrderDT.GetAllPOOrderDT().Rows.Find(line2))
 
-        ' Other modules' tests save orders of their own meanwhile (used checks), so only a lower bound here.
         Assert.Equal(before + 1, POOrder.RowCount())
         Assert.Equal(code, CStr(POOrder.GetAllPOOrder().Rows.Find(id)("DocCode")))
         Assert.Equal(code, CStr(POOrder.GetAllPOOrderSearch().Rows.Find(id)("DocCode")))
