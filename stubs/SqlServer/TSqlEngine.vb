@@ -484,124 +484,28 @@ Public Class TSqlEngine
         _procs(def.Name) = def
     End Sub
 
-    ''' <summary>Translates every statement now (so one the stand-in cannot take fails the script);
-    ''' collects the translations when a list is given.</summary>
-    Private Sub PrepareAll(st As Stmt, Optional all As List(Of (Line As Integer, Tr As TranslatedSql)) = Nothing)
-        Dim add = Sub(x As TranslatedSql)
-                      If all IsNot Nothing Then all.Add((st.Line, x))
-                  End Sub
+    ''' <summary>Translates every statement now (so one the stand-in cannot take fails the script).</summary>
+    Private Sub PrepareAll(st As Stmt)
         Select Case True
             Case TypeOf st Is BlockStmt
-                For Each s In CType(st, BlockStmt).Body : PrepareAll(s, all) : Next
+                For Each s In CType(st, BlockStmt).Body : PrepareAll(s) : Next
             Case TypeOf st Is IfStmt
                 Dim i = CType(st, IfStmt)
-                add(Tr(i.Cond, CondPrefix, CondSuffix))
-                PrepareAll(i.ThenPart, all)
-                If i.ElsePart IsNot Nothing Then PrepareAll(i.ElsePart, all)
+                Tr(i.Cond, CondPrefix, CondSuffix)
+                PrepareAll(i.ThenPart)
+                If i.ElsePart IsNot Nothing Then PrepareAll(i.ElsePart)
             Case TypeOf st Is DeclareStmt
                 For Each v In CType(st, DeclareStmt).Vars
-                    If v.Init IsNot Nothing Then add(Tr(v.Init, "SELECT ", ""))
+                    If v.Init IsNot Nothing Then Tr(v.Init, "SELECT ", "")
                 Next
-            Case TypeOf st Is SetVarStmt : add(Tr(CType(st, SetVarStmt).Expr, "SELECT ", ""))
-            Case TypeOf st Is SelectAssignStmt : add(Tr(CType(st, SelectAssignStmt).Query))
-            Case TypeOf st Is SqlStmt : add(Tr(CType(st, SqlStmt).Query))
+            Case TypeOf st Is SetVarStmt : Tr(CType(st, SetVarStmt).Expr, "SELECT ", "")
+            Case TypeOf st Is SelectAssignStmt : Tr(CType(st, SelectAssignStmt).Query)
+            Case TypeOf st Is SqlStmt : Tr(CType(st, SqlStmt).Query)
             Case TypeOf st Is ReturnStmt
                 Dim r = CType(st, ReturnStmt)
-                If r.Expr IsNot Nothing Then add(Tr(r.Expr, "SELECT ", ""))
+                If r.Expr IsNot Nothing Then Tr(r.Expr, "SELECT ", "")
         End Select
     End Sub
-
-    ''' <summary>Compiles every statement of every stored procedure against the tables and views loaded
-    ''' so far (SQLite checks the names); one line per statement it refuses. For finding broken scripts.</summary>
-    Public Function CheckProcedures() As List(Of String)
-        SyncLock _lock
-            Dim res As New List(Of String)
-            For Each def In _procs.Values.OrderBy(Function(d) d.Name, StringComparer.OrdinalIgnoreCase)
-                Dim all As New List(Of (Line As Integer, Tr As TranslatedSql))
-                For Each st In def.Body
-                    PrepareAll(st, all)
-                Next
-                For Each x In all
-                    Try
-                        Using cmd = _conn.CreateCommand()
-                            cmd.CommandText = x.Tr.Text
-                            cmd.Prepare()
-                        End Using
-                    Catch ex As Microsoft.Data.Sqlite.SqliteException
-                        res.Add($"{def.Name} (line {x.Line}): {SqliteMessage(ex)}")
-                    End Try
-                Next
-            Next
-            Return res
-        End SyncLock
-    End Function
-
-
-
-    ''' <summary>The result sets that a stored procedure's SELECT statements give, as columns only:
-    ''' each column's type when the schema tells it (a table column, a CAST, COUNT, ISNULL(column)...),
-    ''' Nothing when only the values will tell. For finding script columns the library reads with a
-    ''' typed getter (GetDecimal, GetDateTime...) that lack a CAST. Runs nothing but SELECTs, with NULLs.</summary>
-    Public Function DescribeResults(name As String) As List(Of ResultSet)
-        SyncLock _lock
-            Dim res As New List(Of ResultSet)
-            Dim def As ProcDef = Nothing
-            If Not _procs.TryGetValue(ProcName(name), def) Then Return res
-            Dim sels As New List(Of TranslatedSql)
-            Dim walk As Action(Of Stmt) = Nothing
-            walk = Sub(st As Stmt)
-                       Select Case True
-                           Case TypeOf st Is BlockStmt
-                               For Each s In CType(st, BlockStmt).Body : walk(s) : Next
-                           Case TypeOf st Is IfStmt
-                               walk(CType(st, IfStmt).ThenPart)
-                               If CType(st, IfStmt).ElsePart IsNot Nothing Then walk(CType(st, IfStmt).ElsePart)
-                           Case TypeOf st Is SqlStmt
-                               If CType(st, SqlStmt).Kind = "SELECT" Then sels.Add(Tr(CType(st, SqlStmt).Query))
-                       End Select
-                   End Sub
-            For Each st In def.Body : walk(st) : Next
-            For Each q In sels
-                Dim rs As New ResultSet
-                Using cmd = _conn.CreateCommand()
-                    cmd.CommandText = q.Text
-                    For Each v In q.Vars
-                        cmd.Parameters.AddWithValue(v, DBNull.Value)
-                    Next
-                    Using r = cmd.ExecuteReader()
-                        Dim types = DeclaredTypes(r, q)
-                        For i = 0 To r.FieldCount - 1
-                            Dim declared = types(i)
-                            If declared IsNot Nothing AndAlso declared.StartsWith("@var:") Then
-                                Dim pp = def.Params.FirstOrDefault(Function(z) z.Name.Equals(declared.Substring(5), StringComparison.OrdinalIgnoreCase))
-                                declared = If(pp IsNot Nothing, pp.TypeName, FindDeclared(def.Body, declared.Substring(5)))
-                            End If
-                            rs.Columns.Add(New ResultColumn With {.Name = r.GetName(i), .TypeName = TSqlTypes.MapType(declared)})
-                        Next
-                    End Using
-                End Using
-                res.Add(rs)
-            Next
-            Return res
-        End SyncLock
-    End Function
-
-    Private Shared Function FindDeclared(body As IEnumerable(Of Stmt), name As String) As String
-        For Each st In body
-            Dim found As String = Nothing
-            Select Case True
-                Case TypeOf st Is DeclareStmt
-                    found = CType(st, DeclareStmt).Vars.Where(Function(v) v.Name.Equals(name, StringComparison.OrdinalIgnoreCase)).Select(Function(v) v.TypeName).FirstOrDefault()
-                Case TypeOf st Is BlockStmt
-                    found = FindDeclared(CType(st, BlockStmt).Body, name)
-                Case TypeOf st Is IfStmt
-                    Dim i = CType(st, IfStmt)
-                    found = FindDeclared(If(i.ElsePart Is Nothing, {i.ThenPart}, {i.ThenPart, i.ElsePart}), name)
-            End Select
-            If found IsNot Nothing Then Return found
-        Next
-        Return Nothing
-    End Function
 
     Private Function Drop(t As List(Of Tok), q As Integer) As Integer
         If q >= t.Count Then Throw New TSqlException("DROP what?")
