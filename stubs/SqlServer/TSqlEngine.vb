@@ -1,7 +1,6 @@
 ' Stand-in for SQL Server, for the tests and the example: runs the T-SQL subset that the library
 ' and src/Database/*.sql use on SQLite (Microsoft.Data.Sqlite). One connection; every public method
 ' takes a lock, so requests are serialised. No canned answers: every result comes from SQLite data.
-' Set the environment variable SQLSTANDIN_TRACE=1 to have failing statements written to stderr.
 Public Class TSqlEngine
 
     Private ReadOnly _lock As New Object
@@ -17,7 +16,6 @@ Public Class TSqlEngine
     Private ReadOnly _viewNames As New Dictionary(Of String, HashSet(Of String))(StringComparer.OrdinalIgnoreCase)
     ''' <summary>Parsed text of ExecuteSql/ExecuteBatch requests.</summary>
     Private ReadOnly _textCache As New Dictionary(Of String, List(Of Stmt))(StringComparer.Ordinal)
-    Private ReadOnly _trace As Boolean = Environment.GetEnvironmentVariable("SQLSTANDIN_TRACE") = "1"
 
     Private Class ProcParam
         Public Name As String
@@ -44,8 +42,6 @@ Public Class TSqlEngine
         Public Result As New ExecResult
         Public Returned As Boolean
         Public RowCount As Long
-        Public ProcName As String
-        Public CurrentLine As Integer
     End Class
 
     ''' <summary>databasePath Nothing or empty: an in-memory database; else a SQLite file.</summary>
@@ -184,7 +180,6 @@ Public Class TSqlEngine
     End Function
 
     Private Sub Exec(sql As String)
-        If _trace Then Console.Error.WriteLine("[sqlite] " & sql)
         Using cmd = _conn.CreateCommand()
             cmd.CommandText = sql
             cmd.ExecuteNonQuery()
@@ -565,7 +560,7 @@ Public Class TSqlEngine
                     Next
                 End If
             Catch ex As Exception
-                Fail(ctx, ex, sql)
+                Fail(ctx, ex)
             End Try
             Return ctx.Result
         End SyncLock
@@ -577,13 +572,11 @@ Public Class TSqlEngine
             Dim ctx As New ExecContext
             Try
                 Dim pname = ProcName(name)
-                ctx.ProcName = pname
                 Dim def As ProcDef = Nothing
                 If Not _procs.TryGetValue(pname, def) Then
                     ctx.Result.ErrorMessage = $"Could not find stored procedure '{pname}'."
                     Return ctx.Result
                 End If
-                ctx.ProcName = def.Name
                 Dim sent As New Dictionary(Of String, SqlParam)(StringComparer.OrdinalIgnoreCase)
                 Dim positional As New List(Of SqlParam)
                 If params IsNot Nothing Then
@@ -617,7 +610,7 @@ Public Class TSqlEngine
                     ctx.Result.OutputValues(d.Name) = TSqlTypes.ConvertVar(ctx.Vars(d.Name).Value, d.TypeName)
                 Next
             Catch ex As Exception
-                Fail(ctx, ex, name)
+                Fail(ctx, ex)
             End Try
             Return ctx.Result
         End SyncLock
@@ -633,7 +626,7 @@ Public Class TSqlEngine
         Return n
     End Function
 
-    Private Sub Fail(ctx As ExecContext, ex As Exception, what As String)
+    Private Sub Fail(ctx As ExecContext, ex As Exception)
         Dim msg As String
         If TypeOf ex Is Microsoft.Data.Sqlite.SqliteException Then
             msg = SqliteMessage(CType(ex, Microsoft.Data.Sqlite.SqliteException))
@@ -643,9 +636,6 @@ Public Class TSqlEngine
             msg = ex.GetType().Name & ": " & ex.Message
         End If
         ctx.Result.ErrorMessage = msg
-        If _trace Then
-            Console.Error.WriteLine($"[stand-in] {If(ctx.ProcName, "text")} line {ctx.CurrentLine}: {msg}{vbLf}  {If(ctx.ProcName Is Nothing, what, "")}")
-        End If
     End Sub
 
     Private Function SqliteMessage(ex As Microsoft.Data.Sqlite.SqliteException) As String
@@ -691,7 +681,6 @@ Public Class TSqlEngine
     End Sub
 
     Private Sub RunStatement(st As Stmt, ctx As ExecContext)
-        ctx.CurrentLine = st.Line
         Select Case True
             Case TypeOf st Is BlockStmt
                 RunList(CType(st, BlockStmt).Body, ctx)
@@ -785,7 +774,6 @@ Public Class TSqlEngine
             End If
             cmd.Parameters.AddWithValue(v, value)
         Next
-        If _trace Then Console.Error.WriteLine("[sqlite] " & tr.Text)
         Return cmd
     End Function
 
