@@ -41,7 +41,6 @@ Public Class TSqlEngine
         Public ReadOnly Vars As New Dictionary(Of String, VarSlot)(StringComparer.OrdinalIgnoreCase)
         Public Result As New ExecResult
         Public Returned As Boolean
-        Public RowCount As Long
     End Class
 
     ''' <summary>databasePath Nothing or empty: an in-memory database; else a SQLite file.</summary>
@@ -122,14 +121,11 @@ Public Class TSqlEngine
         While p < t.Count
             If t(p).IsOp(";") Then p += 1 : Continue While
             Dim x = t(p)
-            If x.IsWord("CREATE") OrElse x.IsWord("ALTER") Then
+            If x.IsWord("CREATE") Then
                 Dim q = p + 1
-                Dim isAlter = x.IsWord("ALTER")
-                If q + 1 < t.Count AndAlso t(q).IsWord("OR") AndAlso t(q + 1).IsWord("ALTER") Then q += 2 : isAlter = True
                 If q >= t.Count Then Throw New TSqlException("CREATE what?")
                 Select Case t(q).Upper
                     Case "TABLE"
-                        If isAlter Then Throw New TSqlException("ALTER TABLE is outside the stand-in's T-SQL subset.")
                         what = "CREATE TABLE " & PeekObjectName(t, q + 1)
                         p = CreateTable(t, q + 1)
                     Case "UNIQUE", "CLUSTERED", "NONCLUSTERED", "INDEX"
@@ -137,7 +133,7 @@ Public Class TSqlEngine
                         p = CreateIndex(t, q)
                     Case "VIEW"
                         what = "CREATE VIEW " & PeekObjectName(t, q + 1)
-                        CreateView(t, q + 1, isAlter)
+                        CreateView(t, q + 1)
                         p = t.Count
                     Case "PROC", "PROCEDURE"
                         what = "CREATE PROCEDURE " & PeekObjectName(t, q + 1)
@@ -146,8 +142,6 @@ Public Class TSqlEngine
                     Case Else
                         Throw New TSqlException($"CREATE {t(q).Text} is outside the stand-in's T-SQL subset.")
                 End Select
-            ElseIf x.IsWord("DROP") Then
-                p = Drop(t, p + 1)
             Else
                 what = "statement on line " & x.Line
                 Dim parser As New TSqlParser(t, p)
@@ -196,7 +190,6 @@ Public Class TSqlEngine
         Dim c = MatchParen(t, q)
         Dim defs As New List(Of String)
         Dim types As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
-        Dim identities As New List(Of (Col As String, Seed As String, Incr As String))
         Dim pkName As String = Nothing
         For Each item In SplitTopLevel(t, q + 1, c)
             If item.E <= item.S Then Throw New TSqlException("An empty column definition.")
@@ -215,25 +208,11 @@ Public Class TSqlEngine
             types(f.Text) = typ
             Dim sb As New StringBuilder(QName(f.Text) & " " & TSqlTypes.SqliteDeclType(typ))
             If TSqlTypes.IsTextType(typ) Then sb.Append(" COLLATE NOCASE")
-            Dim identity = False, notNull = False
+            Dim notNull = False
             Dim extra As New StringBuilder
             While j < item.E
                 Dim w = t(j)
                 Select Case If(w.Kind = TokKind.Word, w.Upper, "")
-                    Case "IDENTITY"
-                        identity = True
-                        j += 1
-                        Dim seed = "1", incr = "1"
-                        If j < item.E AndAlso t(j).IsOp("(") Then
-                            Dim cc = MatchParen(t, j)
-                            Dim a = SplitTopLevel(t, j + 1, cc)
-                            If a.Count = 2 Then
-                                seed = String.Join("", t.GetRange(a(0).S, a(0).E - a(0).S).Select(Function(z) z.Text))
-                                incr = String.Join("", t.GetRange(a(1).S, a(1).E - a(1).S).Select(Function(z) z.Text))
-                            End If
-                            j = cc + 1
-                        End If
-                        identities.Add((f.Text, seed, incr))
                     Case "NOT"
                         If j + 1 >= item.E OrElse Not t(j + 1).IsWord("NULL") Then Throw New TSqlException($"NOT without NULL in column {f.Text}.")
                         notNull = True
@@ -284,7 +263,7 @@ Public Class TSqlEngine
                         Throw New TSqlException($"'{w}' in column {f.Text} is outside the stand-in's T-SQL subset.")
                 End Select
             End While
-            If notNull AndAlso Not identity Then sb.Append(" NOT NULL")
+            If notNull Then sb.Append(" NOT NULL")
             sb.Append(extra)
             defs.Add(sb.ToString())
         Next
@@ -299,10 +278,6 @@ Public Class TSqlEngine
             End If
         End While
         Exec("CREATE TABLE " & QName(name) & " (" & String.Join(", ", defs) & ")")
-        For Each idn In identities
-            Exec($"CREATE TRIGGER {QName(name & "__identity_" & idn.Col)} AFTER INSERT ON {QName(name)} FOR EACH ROW WHEN NEW.{QName(idn.Col)} IS NULL " &
-                 $"BEGIN UPDATE {QName(name)} SET {QName(idn.Col)} = (SELECT IFNULL(MAX({QName(idn.Col)}) + ({idn.Incr}), {idn.Seed}) FROM {QName(name)}) WHERE rowid = NEW.rowid; END")
-        Next
         _tableTypes(name) = types
         If pkName IsNot Nothing Then _pkNames(name) = pkName
         Return p
@@ -375,7 +350,7 @@ Public Class TSqlEngine
         Return p
     End Function
 
-    Private Sub CreateView(t As List(Of Tok), q As Integer, isAlter As Boolean)
+    Private Sub CreateView(t As List(Of Tok), q As Integer)
         Dim name = ReadObjectName(t, q)
         Dim colList As String = Nothing
         Dim colNames As New List(Of String)
@@ -396,7 +371,6 @@ Public Class TSqlEngine
         While e > q AndAlso t(e - 1).IsOp(";") : e -= 1 : End While
         Dim body = t.GetRange(q, e - q)
         Dim tr = TSqlTranslator.Translate(body)
-        If isAlter Then Exec("DROP VIEW IF EXISTS " & QName(name))
         Exec("CREATE VIEW " & QName(name) & If(colList IsNot Nothing, " " & colList, "") & " AS " & tr.Text)
         Dim casts As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
         For Each kv In tr.CastByName
@@ -501,28 +475,6 @@ Public Class TSqlEngine
                 If r.Expr IsNot Nothing Then Tr(r.Expr, "SELECT ", "")
         End Select
     End Sub
-
-    Private Function Drop(t As List(Of Tok), q As Integer) As Integer
-        If q >= t.Count Then Throw New TSqlException("DROP what?")
-        Dim kind = t(q).Upper
-        If kind = "PROC" Then kind = "PROCEDURE"
-        q += 1
-        Dim ifExists = False
-        If q + 1 < t.Count AndAlso t(q).IsWord("IF") AndAlso t(q + 1).IsWord("EXISTS") Then ifExists = True : q += 2
-        Dim name = ReadObjectName(t, q)
-        Select Case kind
-            Case "PROCEDURE"
-                If Not _procs.Remove(name) AndAlso Not ifExists Then Throw New TSqlException($"Cannot drop the procedure '{name}', because it does not exist.")
-            Case "TABLE", "VIEW"
-                Exec($"DROP {kind} {If(ifExists, "IF EXISTS ", "")}{QName(name)}")
-                _tableTypes.Remove(name)
-                _viewCasts.Remove(name)
-            Case Else
-                Throw New TSqlException($"DROP {kind} is outside the stand-in's T-SQL subset.")
-        End Select
-        _textCache.Clear()
-        Return q
-    End Function
 
     ' =========================================================================================
     ' Requests
@@ -708,18 +660,15 @@ Public Class TSqlEngine
                 Dim s = CType(st, SelectAssignStmt)
                 Dim slots = s.Names.Select(Function(n) GetVar(ctx, n)).ToList()
                 Dim last As Object() = Nothing
-                Dim count = 0
                 Using cmd = NewCommand(Tr(s.Query), ctx)
                     Using r = cmd.ExecuteReader()
                         While r.Read()
                             Dim row(r.FieldCount - 1) As Object
                             r.GetValues(row)
                             last = row
-                            count += 1
                         End While
                     End Using
                 End Using
-                ctx.RowCount = count
                 If last IsNot Nothing Then
                     For i = 0 To slots.Count - 1
                         slots(i).Value = TSqlTypes.ConvertVar(last(i), slots(i).TypeName)
@@ -731,11 +680,9 @@ Public Class TSqlEngine
                 Using cmd = NewCommand(tr, ctx)
                     If s.Kind = "SELECT" Then
                         Dim rs = ReadResultSet(cmd, tr, ctx)
-                        ctx.RowCount = rs.Rows.Count
                         ctx.Result.Items.Add(New ResultItem With {.ResultSet = rs, .RowCount = rs.Rows.Count})
                     Else
                         Dim n = cmd.ExecuteNonQuery()
-                        ctx.RowCount = n
                         ctx.Result.Items.Add(New ResultItem With {.RowCount = n})
                     End If
                 End Using
@@ -766,13 +713,7 @@ Public Class TSqlEngine
         Dim cmd = _conn.CreateCommand()
         cmd.CommandText = tr.Text
         For Each v In tr.Vars
-            Dim value As Object
-            If v = "@__rowcount" Then
-                value = ctx.RowCount
-            Else
-                value = TSqlTypes.ToSqlite(GetVar(ctx, v).Value)
-            End If
-            cmd.Parameters.AddWithValue(v, value)
+            cmd.Parameters.AddWithValue(v, TSqlTypes.ToSqlite(GetVar(ctx, v).Value))
         Next
         Return cmd
     End Function

@@ -58,14 +58,7 @@ Friend Class TSqlTranslator
             Case TokKind.Hex : Return "X'" & If(x.Text.Length Mod 2 = 1, "0", "") & x.Text & "'"
             Case TokKind.Variable
                 Dim name = x.Text.ToLowerInvariant()
-                If name.StartsWith("@@") Then
-                    Select Case name
-                        Case "@@rowcount" : name = "@__rowcount"
-                        Case "@@error" : Return "0"
-                        Case "@@trancount" : Return "0"
-                        Case Else : Throw New TSqlException($"{x.Text} is outside the stand-in's T-SQL subset.")
-                    End Select
-                End If
+                If name.StartsWith("@@") Then Throw New TSqlException($"{x.Text} is outside the stand-in's T-SQL subset.")
                 If varSet.Add(name) Then res.Vars.Add(name)
                 Return name
             Case Else : Return x.Text
