@@ -43,7 +43,8 @@ Public Class TSqlEngine
         Public Returned As Boolean
     End Class
 
-    ''' <summary>databasePath Nothing or empty: an in-memory database; else a SQLite file.</summary>
+    ''' <summary>databasePath Nothing or empty: an in-memory database; else a SQLite file, whose tables and
+    ''' data outlast a restart (the scripts make only what it lacks).</summary>
     Public Sub New(Optional databasePath As String = Nothing)
         Dim cs = If(String.IsNullOrEmpty(databasePath), "Data Source=:memory:", "Data Source=" & databasePath)
         _conn = New Microsoft.Data.Sqlite.SqliteConnection(cs)
@@ -277,7 +278,7 @@ Public Class TSqlEngine
                 Exit While
             End If
         End While
-        Exec("CREATE TABLE " & QName(name) & " (" & String.Join(", ", defs) & ")")
+        Exec("CREATE TABLE IF NOT EXISTS " & QName(name) & " (" & String.Join(", ", defs) & ")")
         _tableTypes(name) = types
         If pkName IsNot Nothing Then _pkNames(name) = pkName
         Return p
@@ -346,7 +347,7 @@ Public Class TSqlEngine
                 Exit While
             End If
         End While
-        Exec("CREATE " & If(unique, "UNIQUE ", "") & "INDEX " & QName(table & "__" & idx) & " ON " & QName(table) & " (" & cols & ")")
+        Exec("CREATE " & If(unique, "UNIQUE ", "") & "INDEX IF NOT EXISTS " & QName(table & "__" & idx) & " ON " & QName(table) & " (" & cols & ")")
         Return p
     End Function
 
@@ -371,7 +372,7 @@ Public Class TSqlEngine
         While e > q AndAlso t(e - 1).IsOp(";") : e -= 1 : End While
         Dim body = t.GetRange(q, e - q)
         Dim tr = TSqlTranslator.Translate(body)
-        Exec("CREATE VIEW " & QName(name) & If(colList IsNot Nothing, " " & colList, "") & " AS " & tr.Text)
+        Exec("CREATE VIEW IF NOT EXISTS " & QName(name) & If(colList IsNot Nothing, " " & colList, "") & " AS " & tr.Text)
         Dim casts As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
         For Each kv In tr.CastByName
             casts(kv.Key) = kv.Value
