@@ -17,7 +17,7 @@ Public Class DataSetTests
     <Fact>
     Public Sub EachTypedDataSet_HoldsATypedRowInEveryTable()
         Dim sets = GetType(DatabaseUtilities).Assembly.GetTypes().Where(Function(t) t.IsSubclassOf(GetType(DataSet)) AndAlso Not t.IsAbstract).ToList()
-        Assert.True(sets.Count >= 40, $"{sets.Count} typed DataSets")
+        Assert.Equal(40, sets.Count)
         For Each setType In sets
             Dim ds = CType(Activator.CreateInstance(setType), DataSet)
             Assert.True(ds.Tables.Count > 0, setType.Name)
