@@ -8,10 +8,6 @@ Module Program
             Select Case args(i)
                 Case "--port" : i += 1 : port = Integer.Parse(args(i))
                 Case "--database" : i += 1 : database = args(i)
-                Case "--help", "-h", "/?"
-                    Console.WriteLine("Stand-in for SQL Server (tests and example).")
-                    Console.WriteLine("Usage: SqlServer [--port 14330] [--database PATH] script-or-folder...")
-                    Return 0
                 Case Else : scripts.Add(args(i))
             End Select
             i += 1
