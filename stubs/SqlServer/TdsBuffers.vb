@@ -95,11 +95,6 @@ Friend Class TdsReader
         Return ReadUnicode(ReadByte())
     End Function
 
-    ''' <summary>US_VARCHAR: a USHORT length (characters), then UCS-2.</summary>
-    Public Function ReadUSVarChar() As String
-        Return ReadUnicode(ReadUInt16())
-    End Function
-
     ''' <summary>A PLP value: ULONGLONG total length (all ones = NULL), then chunks ended by a zero chunk. Nothing when NULL.</summary>
     Public Function ReadPlp() As Byte()
         Dim total = ReadUInt64()
