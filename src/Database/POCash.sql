@@ -443,29 +443,8 @@ CREATE PROCEDURE POUsedPOCash
     @HaveUsed bigint OUTPUT
 AS
 BEGIN
-    -- How many rows of other documents refer to this document: the documents made from it
-    -- (their DocIDRef: orders, cash and credit purchases, returns, deposits, payments, stock
-    -- receipts) and the payment and deposit-deduction lines that take it (DocIDDT). Its own
-    -- detail, description, cheque and VAT lines are part of the document, not a use of it.
-    DECLARE @n bigint;
-    SET @HaveUsed = 0;
-    SELECT @n = COUNT(*) FROM POOrder WHERE DocIDRef = @DocID AND DocID <> @DocID;
-    SET @HaveUsed = @HaveUsed + @n;
-    SELECT @n = COUNT(*) FROM POCash WHERE DocIDRef = @DocID AND DocID <> @DocID;
-    SET @HaveUsed = @HaveUsed + @n;
-    SELECT @n = COUNT(*) FROM POCredit WHERE DocIDRef = @DocID AND DocID <> @DocID;
-    SET @HaveUsed = @HaveUsed + @n;
-    SELECT @n = COUNT(*) FROM PODec WHERE DocIDRef = @DocID AND DocID <> @DocID;
-    SET @HaveUsed = @HaveUsed + @n;
-    SELECT @n = COUNT(*) FROM PODeposit WHERE DocIDRef = @DocID AND DocID <> @DocID;
-    SET @HaveUsed = @HaveUsed + @n;
-    SELECT @n = COUNT(*) FROM POPayment WHERE DocIDRef = @DocID AND DocID <> @DocID;
-    SET @HaveUsed = @HaveUsed + @n;
-    SELECT @n = COUNT(*) FROM ICReceipt WHERE DocIDRef = @DocID AND DocID <> @DocID;
-    SET @HaveUsed = @HaveUsed + @n;
-    SELECT @n = COUNT(*) FROM POPaymentDT WHERE DocIDDT = @DocID;
-    SET @HaveUsed = @HaveUsed + @n;
-    SELECT @n = COUNT(*) FROM PODepositTrans WHERE DocIDDT = @DocID;
-    SET @HaveUsed = @HaveUsed + @n;
+    -- How many rows of other documents refer to this document (vPODocUse).
+    SELECT @HaveUsed = COUNT(*) FROM vPODocUse
+    WHERE DocID = @DocID AND (UsedByDocID IS NULL OR UsedByDocID <> @DocID);
 END
 GO
