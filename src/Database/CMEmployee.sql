@@ -201,7 +201,8 @@ BEGIN
     SELECT COUNT(*) FROM CMEmployee WHERE EmpNameEng = @EmpNameEng AND EmpID <> @EmpID;
 END
 GO
--- How many rows of other tables refer to this EmpID: AMUserLogin, ICTrans, POCash, POCredit, PODec, POPayment, SOSale.
+-- How many rows of other tables refer to this EmpID: AMUserLogin, ICIssue (IssueEmpID), ICReceipt (ReceiptEmpID),
+-- ICTrans, POCash, POCredit, PODec, POPayment, SOSale.
 CREATE PROCEDURE CMUsedCMEmployee
     @EmpID nvarchar(50),
     @HaveUsed bigint OUTPUT
@@ -211,6 +212,12 @@ BEGIN
     SET @HaveUsed = 0;
     SET @Count = 0;
     SELECT @Count = COUNT(*) FROM AMUserLogin WHERE EmpID = @EmpID;
+    SET @HaveUsed = @HaveUsed + @Count;
+    SET @Count = 0;
+    SELECT @Count = COUNT(*) FROM ICIssue WHERE IssueEmpID = @EmpID;
+    SET @HaveUsed = @HaveUsed + @Count;
+    SET @Count = 0;
+    SELECT @Count = COUNT(*) FROM ICReceipt WHERE ReceiptEmpID = @EmpID;
     SET @HaveUsed = @HaveUsed + @Count;
     SET @Count = 0;
     SELECT @Count = COUNT(*) FROM ICTrans WHERE EmpID = @EmpID;

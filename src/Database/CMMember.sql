@@ -231,8 +231,7 @@ CREATE PROCEDURE CMUsedCMMember
     @HaveUsed bigint OUTPUT
 AS
 BEGIN
-    -- How many rows refer to this member. No other table of this database keeps a member id (the
-    -- sales tables scripted here carry none), so the count is 0.
-    SET @HaveUsed = 0;
+    -- How many sales name this member.
+    SET @HaveUsed = (SELECT COUNT(*) FROM SOSale WHERE MemberID = @MemberID);
 END
 GO

@@ -409,6 +409,7 @@ BEGIN
         + (SELECT COUNT(*) FROM POCreditDT WHERE ProductID = @ProductID)
         + (SELECT COUNT(*) FROM PODecDT WHERE ProductID = @ProductID)
         + (SELECT COUNT(*) FROM POOrderDT WHERE ProductID = @ProductID)
-        + (SELECT COUNT(*) FROM POSTouchPanelDT WHERE ProductID = @ProductID);
+        + (SELECT COUNT(*) FROM POSTouchPanelDT WHERE ProductID = @ProductID)
+        + (SELECT COUNT(*) FROM SOSaleDT WHERE ProductID = @ProductID);
 END
 GO

@@ -173,7 +173,8 @@ BEGIN
         + (SELECT COUNT(*) FROM POCashDT WHERE UnitID = @UnitID)
         + (SELECT COUNT(*) FROM POCreditDT WHERE UnitID = @UnitID)
         + (SELECT COUNT(*) FROM PODecDT WHERE UnitID = @UnitID)
-        + (SELECT COUNT(*) FROM POOrderDT WHERE UnitID = @UnitID);
+        + (SELECT COUNT(*) FROM POOrderDT WHERE UnitID = @UnitID)
+        + (SELECT COUNT(*) FROM SOSaleDT WHERE UnitID = @UnitID);
 END
 GO
 

@@ -29,6 +29,19 @@ Public Class DatabaseFixture
         Return s
     End Function
 
+    ''' <summary>Runs a test's own statement on tables that have no class in this library; values go in as @p0, @p1...</summary>
+    Public Shared Sub Execute(sql As String, ParamArray values() As Object)
+        Using cn As New Microsoft.Data.SqlClient.SqlConnection(DatabaseUtilities.ConnectionString)
+            cn.Open()
+            Using cmd As New Microsoft.Data.SqlClient.SqlCommand(sql, cn)
+                For i = 0 To values.Length - 1
+                    cmd.Parameters.AddWithValue("@p" & i, values(i))
+                Next
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
     ''' <summary>A fresh key for a test's own records.</summary>
     Public Shared Function NewKey() As String
         Return Guid.NewGuid.ToString()

@@ -504,6 +504,17 @@ Public Class MoneyOrgStaffTests
         Assert.True(CMEmployee.UsedEmpID(id))
         AMUserLogin.Remove(userID)
         Assert.False(CMEmployee.UsedEmpID(id))
+        ' So does a stock issue, or a stock receipt, that the employee made.
+        Dim issue = ICIssue.NewID()
+        Assert.True(New ICIssue With {.DocID = issue, .DocCode = NewCode("ISS"), .DocDate = Stamp, .IssueEmpID = id, .IsNew = True}.Save())
+        Assert.True(CMEmployee.UsedEmpID(id))
+        ICIssue.Remove(issue)
+        Assert.False(CMEmployee.UsedEmpID(id))
+        Dim receipt = ICReceipt.NewID()
+        Assert.True(New ICReceipt With {.DocID = receipt, .DocCode = NewCode("REC"), .DocDate = Stamp, .ReceiptEmpID = id, .IsNew = True}.Save())
+        Assert.True(CMEmployee.UsedEmpID(id))
+        ICReceipt.Remove(receipt)
+        Assert.False(CMEmployee.UsedEmpID(id))
 
         CMEmployee.Remove(id)
         Assert.False(CMEmployee.Existe(id))

@@ -347,8 +347,12 @@ Public Class PeopleTests
         Assert.False(CMMember.ExisteByMemberCardID(id, cardID))
         Assert.True(CMMember.ExisteByMemberCardID(other, cardID))
         Assert.False(CMMember.ExisteByMemberCardID(other, NewCode("ID")))
-        ' No other table of this database refers to a member.
+        ' A sale that names the member makes it used.
         Assert.False(CMMember.UsedMemberID(id))
+        Dim sale = DatabaseFixture.NewKey()
+        DatabaseFixture.Execute("INSERT INTO SOSale (DocID, MemberID) VALUES (@p0, @p1)", sale, id)
+        Assert.True(CMMember.UsedMemberID(id))
+        DatabaseFixture.Execute("DELETE FROM SOSale WHERE DocID = @p0", sale)
 
         CMMember.Remove(id)
         CMMemberType.Remove(typeID)

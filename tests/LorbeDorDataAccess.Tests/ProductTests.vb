@@ -214,6 +214,11 @@ Public Class CMProductTests
         Assert.False(CMProduct.UsedProductID(id))
         Assert.True(New POSTouchPanelDT With {.DTID = DatabaseFixture.NewKey(), .CategoryID = DatabaseFixture.NewKey(), .ProductID = id, .ListNo = 1, .IsNew = True}.Save())
         Assert.True(CMProduct.UsedProductID(id))
+
+        ' A product that stands only on a sales line.
+        Dim sold = NewProduct()
+        DatabaseFixture.Execute("INSERT INTO SOSaleDT (DTID, DocID, ProductID) VALUES (@p0, @p1, @p2)", DatabaseFixture.NewKey(), DatabaseFixture.NewKey(), sold)
+        Assert.True(CMProduct.UsedProductID(sold))
     End Sub
 
 End Class
@@ -359,6 +364,11 @@ Public Class CMProductUnitTests
         Dim productID = NewProduct(unitID:=id)
         Assert.True(CMProductUnit.UsedUnitID(id))
         CMProduct.Remove(productID)
+        Assert.False(CMProductUnit.UsedUnitID(id))
+        Dim saleLine = DatabaseFixture.NewKey()
+        DatabaseFixture.Execute("INSERT INTO SOSaleDT (DTID, DocID, ProductID, UnitID) VALUES (@p0, @p1, @p2, @p3)", saleLine, DatabaseFixture.NewKey(), DatabaseFixture.NewKey(), id)
+        Assert.True(CMProductUnit.UsedUnitID(id))
+        DatabaseFixture.Execute("DELETE FROM SOSaleDT WHERE DTID = @p0", saleLine)
         Assert.False(CMProductUnit.UsedUnitID(id))
         Assert.True(New CMProductBarcode With {.BCID = DatabaseFixture.NewKey(), .ProductID = NewProduct(), .BarCode = "B" & id, .UnitID = id, .IsNew = True}.Save())
         Assert.True(CMProductUnit.UsedUnitID(id))
