@@ -202,9 +202,8 @@ END
 GO
 
 -- @Result = 1 when the cash in the till's drawer on the day of @DocDate is above the till's
--- MaxMoney: the cash taken by the till's sales documents (SOSale.Cash) of that day plus the
--- money put in (+) or taken out (-) of the till by those documents (POSTransferMoney.Amount);
--- cancelled documents do not count.
+-- MaxMoney: the cash taken by the till's sales documents (SOSale.Cash) of that day; cancelled
+-- documents do not count. Payments by transfer (POSTransferMoney) go to a bank book, not the drawer.
 CREATE PROCEDURE POSDrawerMoneyExceed
     @POSID nvarchar(50),
     @DocDate datetime,
@@ -213,23 +212,15 @@ AS
 BEGIN
     DECLARE @MaxMoney decimal(18,4);
     DECLARE @Cash decimal(18,4);
-    DECLARE @Moved decimal(18,4);
     SET @MaxMoney = 0;
     SET @Cash = 0;
-    SET @Moved = 0;
     SELECT @MaxMoney = ISNULL(MaxMoney, 0) FROM POSMachine WHERE POSID = @POSID;
     SELECT @Cash = ISNULL(SUM(s.Cash), 0)
     FROM SOSale s
     WHERE s.POSID = @POSID
         AND YEAR(s.DocDate) = YEAR(@DocDate) AND MONTH(s.DocDate) = MONTH(@DocDate) AND DAY(s.DocDate) = DAY(@DocDate)
         AND ISNULL(s.IsCanceled, 'N') <> 'Y';
-    SELECT @Moved = ISNULL(SUM(t.Amount), 0)
-    FROM POSTransferMoney t
-    INNER JOIN SOSale s ON s.DocID = t.DocID
-    WHERE s.POSID = @POSID
-        AND YEAR(s.DocDate) = YEAR(@DocDate) AND MONTH(s.DocDate) = MONTH(@DocDate) AND DAY(s.DocDate) = DAY(@DocDate)
-        AND ISNULL(s.IsCanceled, 'N') <> 'Y';
-    IF @Cash + @Moved > @MaxMoney
+    IF @Cash > @MaxMoney
     BEGIN
         SET @Result = 1;
     END

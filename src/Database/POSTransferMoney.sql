@@ -1,5 +1,5 @@
--- Money put into (positive Amount) or taken out of (negative Amount) a till, as lines of a
--- document DocID (POSTransferMoney / POSTransferMoneyBase).
+-- Payments of a document DocID by bank transfer / PromptPay into a bank book (BookID), one line
+-- each (POSTransferMoney / POSTransferMoneyBase). This money never enters a till's drawer.
 CREATE TABLE POSTransferMoney (
     ID nvarchar(50) NOT NULL PRIMARY KEY,
     DocID nvarchar(50) NULL,

@@ -86,7 +86,7 @@ Public Class PointOfSaleTests
     End Sub
 
     <Fact>
-    Public Sub POSMachine_DrawerMoneyExceed_FromDaysCashAndMoneyMoved()
+    Public Sub POSMachine_DrawerMoneyExceed_FromDaysCash()
         Dim till = SaveTill(NewCode(), 1000D)
         Dim day = New Date(2026, 5, 20, 9, 30, 0)
         Assert.False(POSMachine.DrawerMoneyExceed(till, day))
@@ -97,14 +97,13 @@ Public Class PointOfSaleTests
         AddSale(SaveTill(NewCode(), 1000D), day, 5000D)         ' another till
         Assert.False(POSMachine.DrawerMoneyExceed(till, day.AddHours(8)))
 
-        ' money put into the till that day: 800 + 300 > 1000
-        Dim moneyIn = POSTransferMoney.NewID()
-        Assert.True(New POSTransferMoney With {.ID = moneyIn, .DocID = AddSale(till, day.AddHours(1), 0D), .Amount = 300D, .IsNew = True}.Save())
-        Assert.True(POSMachine.DrawerMoneyExceed(till, day))
-
-        ' money taken out: 800 + 300 - 200 <= 1000
-        Assert.True(New POSTransferMoney With {.ID = POSTransferMoney.NewID(), .DocID = AddSale(till, day.AddHours(3), 0D), .Amount = -200D, .IsNew = True}.Save())
+        ' 3000 of that sale paid by transfer goes to a bank book, not the drawer: 800 <= 1000
+        Assert.True(New POSTransferMoney With {.ID = POSTransferMoney.NewID(), .DocID = sale, .Amount = 3000D, .IsNew = True}.Save())
         Assert.False(POSMachine.DrawerMoneyExceed(till, day))
+
+        ' more cash that day: 800 + 300 > 1000
+        AddSale(till, day.AddHours(1), 300D)
+        Assert.True(POSMachine.DrawerMoneyExceed(till, day))
         Assert.False(POSMachine.DrawerMoneyExceed(till, day.AddDays(1)))
     End Sub
 

@@ -589,7 +589,7 @@ Public Class POPaymentTests
     End Sub
 
     <Fact>
-    Public Sub ReceiptChecks_CountLinesAndFullyPaidSaleBills()
+    Public Sub ReceiptChecks_CountLinesAndFullyPaidBills()
         Dim bill1 = DatabaseFixture.NewKey(), bill2 = DatabaseFixture.NewKey()
         SaveSaleBill(bill1, 250D)
         SaveSaleBill(bill2, 400D)
@@ -610,6 +610,15 @@ Public Class POPaymentTests
         Assert.False(POPayment.ReceiptFullOnceByDocID(two))
         Assert.False(POPayment.ReceiptOneItem($"POPayment.DocCode = '{code2}'"))
         Assert.False(POPayment.ReceiptFullOnce($"DocCode = '{code2}'"))
+        ' Purchase payments: their lines point at credit purchases, paid in full, and in part.
+        Dim vendor = DatabaseFixture.NewKey()
+        Dim full = SavePayment(vendor)
+        SavePaymentLine(full, SaveCredit(vendor, 1000D), 1000D)
+        Assert.True(POPayment.ReceiptFullOnceByDocID(full))
+        Dim code3 = NewCode("PM"), part = SavePayment(vendor, code3)
+        SavePaymentLine(part, SaveCredit(vendor, 1000D), 400D)
+        Assert.False(POPayment.ReceiptFullOnceByDocID(part))
+        Assert.False(POPayment.ReceiptFullOnce($"DocCode = '{code3}'"))
         ' A payment that matches nothing.
         Assert.False(POPayment.ReceiptOneItemByDocID(DatabaseFixture.NewKey()))
     End Sub
