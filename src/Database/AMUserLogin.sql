@@ -108,14 +108,15 @@ BEGIN
 END
 GO
 
--- How many users have this name and password (more than 0: sign-in accepted).
+-- How many users have this name (in any case) and this password (exactly; more than 0: sign-in accepted).
 CREATE PROCEDURE AMAuthenUserLogin
     @UserName nvarchar(100),
     @UserPassword nvarchar(100)
 AS
 BEGIN
     SELECT COUNT(*) FROM AMUserLogin
-    WHERE UserName = @UserName AND UserPassword = @UserPassword;
+    WHERE UserName = @UserName
+        AND CAST(UserPassword AS varbinary(200)) = CAST(@UserPassword AS varbinary(200));
 END
 GO
 

@@ -50,7 +50,13 @@ Public Class TSqlEngine
         _conn = New Microsoft.Data.Sqlite.SqliteConnection(cs)
         _conn.Open()
         _conn.CreateFunction(Of Object, Object, Object)("tsql_add", AddressOf TSqlAdd, True)
+        _conn.CreateCollation("TSQL_CI", AddressOf CompareText)
     End Sub
+
+    ''' <summary>The text columns' collation: as SQL Server's default, case and trailing blanks do not count.</summary>
+    Private Shared Function CompareText(a As String, b As String) As Integer
+        Return String.CompareOrdinal(a.TrimEnd(" "c).ToLowerInvariant(), b.TrimEnd(" "c).ToLowerInvariant())
+    End Function
 
     ''' <summary>T-SQL's "+": joins two strings, adds numbers (a string beside a number is read as a
     ''' number), adds days to a date; NULL when either side is NULL.</summary>
@@ -208,7 +214,7 @@ Public Class TSqlEngine
             j = tp.P
             types(f.Text) = typ
             Dim sb As New StringBuilder(QName(f.Text) & " " & TSqlTypes.SqliteDeclType(typ))
-            If TSqlTypes.IsTextType(typ) Then sb.Append(" COLLATE NOCASE")
+            If TSqlTypes.IsTextType(typ) Then sb.Append(" COLLATE TSQL_CI")
             Dim notNull = False
             Dim extra As New StringBuilder
             While j < item.E

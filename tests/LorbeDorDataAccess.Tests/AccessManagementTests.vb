@@ -130,6 +130,9 @@ Public Class AccessManagementTests
         Assert.True(AMUserLogin.Authenticate(name, "Secret2"))
         Assert.False(AMUserLogin.Authenticate(name, "Secret1"))
         Assert.False(AMUserLogin.Authenticate(name & "x", "Secret2"))
+        ' the password in another case is refused; the name's case does not count
+        Assert.False(AMUserLogin.Authenticate(name, "SECRET2"))
+        Assert.True(AMUserLogin.Authenticate(name.ToUpperInvariant(), "Secret2"))
 
         ' the sign-in details: the user with the group's and the employee's names
         Assert.True(New CMEmployee With {.EmpID = emp, .EmpCode = "E" & name, .EmpName = "Joe Cashier", .IsNew = True}.Save())

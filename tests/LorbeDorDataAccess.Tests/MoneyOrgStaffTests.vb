@@ -48,6 +48,9 @@ Public Class MoneyOrgStaffTests
         Assert.True(CMBank.ExisteByBankNameEng(DatabaseFixture.NewKey(), name & " Eng"))
         Assert.False(CMBank.ExisteByBankNameEng(id, name & " Eng"))
         Assert.Equal(id, CMBank.ExisteByBankCodeOnly(code))
+        ' As in SQL Server, trailing blanks do not count.
+        Assert.True(CMBank.ExisteByBankCode(DatabaseFixture.NewKey(), code & " "))
+        Assert.Equal(id, CMBank.ExisteByBankCodeOnly(code & " "))
         Assert.Equal("", CMBank.ExisteByBankCodeOnly(NewCode("none")))
 
         CMBank.Remove(id)
