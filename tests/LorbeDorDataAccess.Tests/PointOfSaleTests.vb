@@ -1,5 +1,3 @@
-Imports Microsoft.Data.SqlClient
-
 ''' <summary>
 ''' Point of sale set-up (tills, options, touch screen, money in and out of a till), cheques and
 ''' transfers, VAT records.
@@ -17,18 +15,8 @@ Public Class PointOfSaleTests
     ''' <summary>A sales document header: the library has no class for SOSale, so the test writes it.</summary>
     Private Shared Function AddSale(posID As String, docDate As Date, cash As Decimal, Optional canceled As String = "N") As String
         Dim docID = DatabaseFixture.NewKey()
-        Using cn As New SqlConnection(DatabaseUtilities.ConnectionString)
-            cn.Open()
-            Using cmd As New SqlCommand("INSERT INTO SOSale (DocID, DocType, DocDate, POSID, Cash, GrandTotal, IsCanceled) VALUES (@DocID, @DocType, @DocDate, @POSID, @Cash, @Cash, @IsCanceled)", cn)
-                cmd.Parameters.AddWithValue("@DocID", docID)
-                cmd.Parameters.AddWithValue("@DocType", "POS")
-                cmd.Parameters.AddWithValue("@DocDate", docDate)
-                cmd.Parameters.AddWithValue("@POSID", posID)
-                cmd.Parameters.AddWithValue("@Cash", cash)
-                cmd.Parameters.AddWithValue("@IsCanceled", canceled)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
+        DatabaseFixture.Execute("INSERT INTO SOSale (DocID, DocType, DocDate, POSID, Cash, GrandTotal, IsCanceled) VALUES (@p0, @p1, @p2, @p3, @p4, @p4, @p5)",
+                                docID, "POS", docDate, posID, cash, canceled)
         Return docID
     End Function
 

@@ -10,17 +10,8 @@ Friend Module ProductTestData
     ''' their rows with a parameterised INSERT.
     ''' </summary>
     Public Sub AddMultiUnit(productID As String, unitID As String, unitRate As Decimal, forBuy As String)
-        Using cn As New Microsoft.Data.SqlClient.SqlConnection(DatabaseUtilities.ConnectionString)
-            cn.Open()
-            Using cm As New Microsoft.Data.SqlClient.SqlCommand(
-                "INSERT INTO CMProductMultiUnit (ProductID, UnitID, UnitRate, ForBuy) VALUES (@ProductID, @UnitID, @UnitRate, @ForBuy)", cn)
-                cm.Parameters.AddWithValue("@ProductID", productID)
-                cm.Parameters.AddWithValue("@UnitID", unitID)
-                cm.Parameters.AddWithValue("@UnitRate", unitRate)
-                cm.Parameters.AddWithValue("@ForBuy", forBuy)
-                cm.ExecuteNonQuery()
-            End Using
-        End Using
+        DatabaseFixture.Execute("INSERT INTO CMProductMultiUnit (ProductID, UnitID, UnitRate, ForBuy) VALUES (@p0, @p1, @p2, @p3)",
+                                productID, unitID, unitRate, forBuy)
     End Sub
 
     Public Function NewUnit(name As String) As String

@@ -625,16 +625,8 @@ Public Class POPaymentTests
 
     ''' <summary>Sale bills have no class in this library: the test writes one row of SOSale, which vSOSaleBill shows.</summary>
     Private Shared Sub SaveSaleBill(docID As String, grandTotal As Decimal)
-        Using connection As New Microsoft.Data.SqlClient.SqlConnection(DatabaseUtilities.ConnectionString)
-            connection.Open()
-            Using command As New Microsoft.Data.SqlClient.SqlCommand("INSERT INTO SOSale (DocID, DocCode, DocDate, GrandTotal) VALUES (@DocID, @DocCode, @DocDate, @GrandTotal)", connection)
-                command.Parameters.AddWithValue("@DocID", docID)
-                command.Parameters.AddWithValue("@DocCode", NewCode("SB"))
-                command.Parameters.AddWithValue("@DocDate", New Date(2026, 12, 7))
-                command.Parameters.AddWithValue("@GrandTotal", grandTotal)
-                command.ExecuteNonQuery()
-            End Using
-        End Using
+        DatabaseFixture.Execute("INSERT INTO SOSale (DocID, DocCode, DocDate, GrandTotal) VALUES (@p0, @p1, @p2, @p3)",
+                                docID, NewCode("SB"), New Date(2026, 12, 7), grandTotal)
     End Sub
 
 End Class

@@ -428,51 +428,19 @@ Public Class StockTests
                                     Optional isCanceled As String = "N", Optional stockEffect As String = "Y",
                                     Optional isCalStock As String = "Y") As String
         Dim dtID = NewKey()
-        Using cn As New Microsoft.Data.SqlClient.SqlConnection(DatabaseUtilities.ConnectionString)
-            cn.Open()
-            Using cm As New Microsoft.Data.SqlClient.SqlCommand(
-                "INSERT INTO SOSale (DocID, DocType, DocCode, DocDate, EmpID, StockEffect, GrandTotal, IsCanceled, Remark) " &
-                "VALUES (@DocID, @DocType, @DocCode, @DocDate, @EmpID, @StockEffect, @GrandTotal, @IsCanceled, @Remark)", cn)
-                cm.Parameters.AddWithValue("@DocID", docID)
-                cm.Parameters.AddWithValue("@DocType", docType)
-                cm.Parameters.AddWithValue("@DocCode", Code("SO"))
-                cm.Parameters.AddWithValue("@DocDate", New Date(2026, 7, 1, 12, 0, 0))
-                cm.Parameters.AddWithValue("@EmpID", "EMP9")
-                cm.Parameters.AddWithValue("@StockEffect", stockEffect)
-                cm.Parameters.AddWithValue("@GrandTotal", qty * 20D)
-                cm.Parameters.AddWithValue("@IsCanceled", isCanceled)
-                cm.Parameters.AddWithValue("@Remark", "sale")
-                cm.ExecuteNonQuery()
-            End Using
-            Using cm As New Microsoft.Data.SqlClient.SqlCommand(
-                "INSERT INTO SOSaleDT (DTID, DocID, ProductID, ProductName, UnitID, WHID, IsCalStock, AmtQty, AmtPrice, AmtTotal, ListNo) " &
-                "VALUES (@DTID, @DocID, @ProductID, @ProductName, @UnitID, @WHID, @IsCalStock, @AmtQty, @AmtPrice, @AmtTotal, @ListNo)", cn)
-                cm.Parameters.AddWithValue("@DTID", dtID)
-                cm.Parameters.AddWithValue("@DocID", docID)
-                cm.Parameters.AddWithValue("@ProductID", productID)
-                cm.Parameters.AddWithValue("@ProductName", "Sold item")
-                cm.Parameters.AddWithValue("@UnitID", "PCS")
-                cm.Parameters.AddWithValue("@WHID", "WH1")
-                cm.Parameters.AddWithValue("@IsCalStock", isCalStock)
-                cm.Parameters.AddWithValue("@AmtQty", qty)
-                cm.Parameters.AddWithValue("@AmtPrice", 20D)
-                cm.Parameters.AddWithValue("@AmtTotal", qty * 20D)
-                cm.Parameters.Add("@ListNo", SqlDbType.SmallInt).Value = 1S
-                cm.ExecuteNonQuery()
-            End Using
-        End Using
+        DatabaseFixture.Execute(
+            "INSERT INTO SOSale (DocID, DocType, DocCode, DocDate, EmpID, StockEffect, GrandTotal, IsCanceled, Remark) " &
+            "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8)",
+            docID, docType, Code("SO"), New Date(2026, 7, 1, 12, 0, 0), "EMP9", stockEffect, qty * 20D, isCanceled, "sale")
+        DatabaseFixture.Execute(
+            "INSERT INTO SOSaleDT (DTID, DocID, ProductID, ProductName, UnitID, WHID, IsCalStock, AmtQty, AmtPrice, AmtTotal, ListNo) " &
+            "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10)",
+            dtID, docID, productID, "Sold item", "PCS", "WH1", isCalStock, qty, 20D, qty * 20D, 1S)
         Return dtID
     End Function
 
     Private Shared Sub SetSaleQty(dtID As String, qty As Decimal)
-        Using cn As New Microsoft.Data.SqlClient.SqlConnection(DatabaseUtilities.ConnectionString)
-            cn.Open()
-            Using cm As New Microsoft.Data.SqlClient.SqlCommand("UPDATE SOSaleDT SET AmtQty = @AmtQty WHERE DTID = @DTID", cn)
-                cm.Parameters.AddWithValue("@AmtQty", qty)
-                cm.Parameters.AddWithValue("@DTID", dtID)
-                cm.ExecuteNonQuery()
-            End Using
-        End Using
+        DatabaseFixture.Execute("UPDATE SOSaleDT SET AmtQty = @p0 WHERE DTID = @p1", qty, dtID)
     End Sub
 
     <Fact>
