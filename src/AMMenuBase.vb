@@ -205,12 +205,13 @@ Public MustInherit Class AMMenuBase
     End Sub
 
     ''' <summary>
-    ''' Neither branch changes IsNew, so a second Save on the same new object runs the insert
-    ''' again.
+    ''' A successful insert clears IsNew, so a later Save on the same object runs the update.
     ''' </summary>
     Public Function Save() As Boolean
         If IsNew Then
-            Return Insert()
+            Dim ok As Boolean = Insert()
+            If ok Then IsNew = False
+            Return ok
         Else
             Return Update()
         End If
