@@ -249,9 +249,11 @@ Public MustInherit Class AMUserGroupBase
     ' IsNew defaults to False, so a freshly built object runs Update unless the caller sets
     ' IsNew to True first.
     If IsNew Then
-      ' IsNew is not cleared after a successful insert, so calling Save again on the same object
-      ' runs Insert again.
-      Return Insert()
+      ' IsNew is cleared after a successful insert, so calling Save again on the same object
+      ' runs Update.
+      Dim inserted As Boolean = Insert()
+      If inserted Then IsNew = False
+      Return inserted
     Else
       Return Update()
     End If
