@@ -224,6 +224,7 @@ Public MustInherit Class AMUserLoginBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 
@@ -315,6 +316,7 @@ Public MustInherit Class AMUserLoginBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
 
