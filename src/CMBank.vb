@@ -235,8 +235,8 @@ Public Class CMBank
                     cmd.ExecuteNonQuery()
 
                     Dim CountUsed = cmd.Parameters("@HaveUsed").Value
-                    ' A NULL count, and any error, both give False. A failed check therefore reads
-                    ' as "not in use".
+                    ' A NULL count gives False. An error gives True, so a failed check reads
+                    ' as "in use".
                     If (CountUsed IsNot DBNull.Value) Then
                         Return (Convert.ToInt64(CountUsed) > 0)
                     Else
@@ -247,7 +247,7 @@ Public Class CMBank
 
         Catch e As Exception
             log.Error("UsedBankID", e)
-            Return (False)
+            Return (True)
         End Try
 
     End Function
