@@ -76,15 +76,17 @@ Public MustInherit Class CMBankBookBase
     ''' </summary>
     Public Shared Function GetAllCMBankBook() As DataTable
         Try
-            Dim connection As New SqlConnection(DatabaseUtilities.ConnectionString)
-            connection.Open()
-            Dim command As New SqlCommand("CMGetAllCMBankBook", connection)
-            command.CommandType = CommandType.StoredProcedure
             Dim ds As New DataSet()
-            Using adapter As New SqlDataAdapter(command)
-                adapter.Fill(ds)
+            Using connection As New SqlConnection(DatabaseUtilities.ConnectionString)
+                connection.Open()
+                Using command As New SqlCommand("CMGetAllCMBankBook", connection)
+                    command.CommandType = CommandType.StoredProcedure
+                    Using adapter As New SqlDataAdapter(command)
+                        adapter.Fill(ds)
+                    End Using
+                End Using
+                connection.Close()
             End Using
-            connection.Close()
             Dim dt As DataTable = ds.Tables(0)
             ' Setting the key throws if BookID is missing or holds null or duplicate values.
             ' That error also ends in a Nothing return.
