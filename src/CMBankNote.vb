@@ -209,8 +209,8 @@ Public Class CMBankNote
             End Using
         Catch ex As Exception
             log.Error("UsedBankNoteID", ex)
-            ' A failure reports "not used", the same as a real zero.
-            Return False
+            ' A failure reports "used", so the note is not treated as free to change.
+            Return True
         Finally
         End Try
     End Function
