@@ -114,7 +114,7 @@ Public Class CMCustType
 
 		Catch ex As Exception
 			log.Error("ExisteByTypeCode", ex)
-			Return False
+			Return True
 		End Try
 	End Function
 	''' <summary>
@@ -159,7 +159,7 @@ Public Class CMCustType
 					sqlcommand.CommandType = CommandType.StoredProcedure
 					sqlcommand.Parameters.AddWithValue("@TypeID", TypeID)
 					' Trim throws on Nothing. The exception is logged and the method returns
-					' False, as if the name were free.
+					' True, treating the name as taken.
 					sqlcommand.Parameters.AddWithValue("@TypeName", TypeName.Trim())
 					Dim ret As Object = sqlcommand.ExecuteScalar()
 					' A NULL or missing result counts as not existing.
@@ -175,7 +175,7 @@ Public Class CMCustType
 
 		Catch ex As Exception
 			log.Error("ExisteByTypeName", ex)
-			Return False
+			Return True
 		End Try
 	End Function
 
@@ -219,8 +219,8 @@ Public Class CMCustType
 					sqlcommand.Parameters.Add("@HaveUsed", SqlDbType.BigInt).Direction = ParameterDirection.Output
 					sqlcommand.ExecuteNonQuery()
 					Dim useNum As Object = sqlcommand.Parameters("@HaveUsed").Value
-					' A NULL count or any error returns False, which reads the same as "type
-					' not used".
+					' A NULL count returns False, which reads the same as "type not used".
+					' Any error returns True, treating the type as in use.
 					If useNum IsNot DBNull.Value Then
 						Return Convert.ToInt64(useNum) > 0
 					Else
@@ -233,7 +233,7 @@ Public Class CMCustType
 
 		Catch ex As Exception
 			log.Error("UsedTypeID", ex)
-			Return False
+			Return True
 		End Try
 	End Function
 
