@@ -7,8 +7,8 @@ Public MustInherit Class CMCustomerBase
 
 	''' <summary>
 	''' One logger named after the base class is shared by all derived classes, so their entries
-	''' appear under this name. Every data method below logs its exception here and then swallows
-	''' it.
+	''' appear under this name. Every data method below logs its exception here; Existe and Load
+	''' then rethrow it, and the others swallow it.
 	''' </summary>
 	Protected Shared ReadOnly log As log4net.ILog = log4net.LogManager.GetLogger(GetType(CMCustomerBase))
 
@@ -307,9 +307,9 @@ Public MustInherit Class CMCustomerBase
 #End Region
 
 	''' <summary>
-	''' Save relies on this flag to choose between insert and update. It starts False and nothing in
-	''' this class sets it, so callers must set it to True before saving a record that is not yet in
-	''' the database.
+	''' Save relies on this flag to choose between insert and update. It starts False and Save only
+	''' clears it after a successful insert, so callers must set it to True before saving a record
+	''' that is not yet in the database.
 	''' </summary>
 	Private _IsNew As Boolean
 	Public Property IsNew As Boolean
@@ -368,8 +368,7 @@ Public MustInherit Class CMCustomerBase
 	''' <param name="CustID"></param>
 	''' <returns>If CMCustomer exists, return true; otherwise, return false.</returns>
 	Public Shared Function Existe(CustID As String) As Boolean
-		' Errors are logged and reported as Nothing, which for Boolean is False. A failed query
-		' therefore looks the same as a customer that does not exist.
+		' Errors are logged and rethrown, so a failed query is not reported as a missing customer.
 		Try
 			Using con As New SqlConnection(DatabaseUtilities.ConnectionString)
 				con.Open()
@@ -384,7 +383,7 @@ Public MustInherit Class CMCustomerBase
 			End Using
 		Catch ex As Exception
 			log.Error("Existe", ex)
-			Return Nothing
+			Throw
 		End Try
 	End Function
 
@@ -426,8 +425,8 @@ Public MustInherit Class CMCustomerBase
 	''' </summary>
 	''' <param name="CustID"></param>
 	Public Overridable Sub Load(CustID As String)
-		' Failures are logged and swallowed. When no row matches, the fields keep their previous
-		' values, so the caller cannot tell a miss or an error from a successful load. IsNew is
+		' Failures are logged and rethrown. When no row matches, the fields keep their previous
+		' values, so the caller cannot tell a miss from a successful load. IsNew is
 		' not changed here.
 		Try
 			Using con As New SqlConnection(DatabaseUtilities.ConnectionString)
@@ -477,16 +476,19 @@ Public MustInherit Class CMCustomerBase
 			End Using
 		Catch ex As Exception
 			log.Error("Load", ex)
+			Throw
 		End Try
 	End Sub
 
 	''' <summary>
-	''' Chooses only by IsNew. The flag is not cleared after a successful insert, so saving the same
-	''' object again calls Insert again.
+	''' Chooses only by IsNew. The flag is cleared after a successful insert, so saving the same
+	''' object again calls Update.
 	''' </summary>
 	Public Function Save() As Boolean
 		If IsNew Then
-			Return Insert()
+			Dim inserted As Boolean = Insert()
+			If inserted Then IsNew = False
+			Return inserted
 		Else
 			Return Update()
 		End If
