@@ -8,9 +8,9 @@ Public MustInherit Class CMCustomerShipmentBase
 #Region "	Members "
 
 	''' <summary>
-	''' Every database method here catches its own exceptions, logs them and returns a default
-	''' (False, Nothing, or no value at all). Callers see a failure only through the return
-	''' value or the log.
+	''' Every database method here catches its own exceptions and logs them. Load then rethrows;
+	''' the others return a default (False, Nothing, or no value at all), and their callers see a
+	''' failure only through the return value or the log.
 	''' </summary>
 	Protected Shared ReadOnly log As log4net.ILog = log4net.LogManager.GetLogger(GetType(CMCustomerShipmentBase))
 
@@ -284,6 +284,7 @@ Public MustInherit Class CMCustomerShipmentBase
 
 		Catch ex As Exception
 			log.Error("Load", ex)
+			Throw
 		End Try
 
 	End Sub
