@@ -213,8 +213,8 @@ Public MustInherit Class CMDepartmentBase
     End Sub
 
     Public Function Save() As Boolean
-        ' IsNew is not cleared after a successful insert, so saving the same object again
-        ' takes the Insert path again.
+        ' IsNew is cleared after a successful insert, so saving the same object again
+        ' takes the Update path.
         If _IsNew Then
             Return Insert()
         Else
@@ -243,6 +243,7 @@ Public MustInherit Class CMDepartmentBase
                     cm.ExecuteNonQuery()
                 End Using
             End Using
+            _IsNew = False
             ' True means only that no exception occurred; the row count from ExecuteNonQuery
             ' is ignored, so a statement that changes nothing still returns True.
             Return True
