@@ -6,9 +6,9 @@ Imports log4net
 
 
 ''' <summary>
-''' Base for employee records persisted through stored procedures. Every database method catches
-''' its own exceptions, logs them and returns a neutral result, so callers only see False,
-''' Nothing or unchanged fields, never an exception.
+''' Base for employee records persisted through stored procedures. Most database methods catch
+''' their own exceptions, log them and return a neutral result, so callers see False or
+''' Nothing; Load and Remove log the exception and then rethrow it.
 ''' </summary>
 Public MustInherit Class CMEmployeeBase
        ''' <summary>
@@ -414,6 +414,7 @@ Public MustInherit Class CMEmployeeBase
 			End Using
            Catch ex As Exception
                log.[Error]("Load", ex)
+               Throw
 		End Try
 	End Sub
 
@@ -535,8 +536,8 @@ Public MustInherit Class CMEmployeeBase
 	End Function
 
 	''' <summary>
-	''' Gives no result. A missing EmpID and a failed delete both look like success to the
-	''' caller; failures only reach the log.
+	''' Gives no result. A missing EmpID looks like success to the caller; a failed delete is
+	''' logged and then rethrown.
 	''' </summary>
 	Public Shared Sub Remove(EmpID As String)
 		Try
@@ -550,6 +551,7 @@ Public MustInherit Class CMEmployeeBase
 			End Using
            Catch ex As Exception
                log.[Error]("Remove", ex)
+               Throw
 		End Try
 	End Sub
 
