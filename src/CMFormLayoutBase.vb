@@ -64,7 +64,7 @@ Public MustInherit Class CMFormLayoutBase
     ''' <param name="FormID">The CMFormLayout identifier.</param>
     ''' <returns>True if the record exists in the database, else false.</returns>
     Public Shared Function Existe(ByVal FormID As String) As Boolean
-        ' False is also returned when the query fails, so an unreachable database looks the
+        ' A failed query is logged and rethrown, so an unreachable database does not look the
         ' same as a missing record.
         Try
             Using conn As New SqlConnection(DatabaseUtilities.ConnectionString)
@@ -80,7 +80,7 @@ Public MustInherit Class CMFormLayoutBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 
@@ -158,6 +158,7 @@ Public MustInherit Class CMFormLayoutBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 
@@ -255,7 +256,7 @@ Public MustInherit Class CMFormLayoutBase
     ''' </summary>
     ''' <param name="FormID">The CMFormLayout identifier.</param>
     Public Shared Sub Remove(ByVal FormID As String)
-        ' Errors are only logged; the caller gets no result to tell whether the delete ran.
+        ' Errors are logged and rethrown, so the caller knows when the delete did not run.
         Try
             Using conn As New SqlConnection(DatabaseUtilities.ConnectionString)
                 conn.Open()
@@ -267,6 +268,7 @@ Public MustInherit Class CMFormLayoutBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
 
