@@ -2,7 +2,8 @@ Imports Microsoft.Data.SqlClient
 
 ''' <summary>
 ''' Data access for CMMember rows. Every method logs and swallows its own exceptions, then
-''' returns a fallback (0, Nothing, empty string or False), so callers cannot tell a database
+''' returns a fallback (0, Nothing, empty string, False, or True for the member code and
+''' in-use checks), so callers cannot tell a database
 ''' failure from an empty result.
 ''' </summary>
 Public Class CMMember
@@ -103,7 +104,7 @@ Using _Connection As New SqlConnection(DatabaseUtilities.ConnectionString)
 End Using
 Catch ex As Exception
             CMMemberBase.log.Error("ExisteByMemberCode", ex)
-Return False
+Return True
 End Try
 End Function
 
@@ -256,7 +257,7 @@ Using _Connection As New SqlConnection(DatabaseUtilities.ConnectionString)
             End Using
         Catch ex As Exception
             CMMemberBase.log.Error("UsedMemberID", ex)
-            Return False
+            Return True
         End Try
     End Function
 
