@@ -3,8 +3,8 @@ Imports log4net
 
 ''' <summary>
 ''' Base for a member record: one instance holds one row and maps it to the CM*CMMember stored
-''' procedures. Every data method catches its own exceptions, logs them and reports failure
-''' through its return value (or not at all), so callers never see the exception.
+''' procedures. Every data method catches its own exceptions and logs them. Load and Remove
+''' then rethrow; the others report failure through their return value.
 ''' </summary>
 Public MustInherit Class CMMemberBase
     
@@ -492,7 +492,8 @@ IsNew = False
                 End Using
             End Using
         Catch ex As Exception
-            log.Error("Load", ex)                
+            log.Error("Load", ex)
+            Throw
         End Try
     End Sub
     
@@ -622,7 +623,7 @@ IsNew = False
     End Function
             
     ''' <summary>
-    ''' Failures are logged and swallowed, and nothing reports whether a row was deleted.
+    ''' Failures are logged and rethrown, and nothing reports whether a row was deleted.
     ''' </summary>
     Public Shared Sub Remove(ByVal MemberID As String)
         Try
@@ -638,7 +639,8 @@ IsNew = False
                 End Using
             End Using
         Catch ex As Exception
-            log.Error("Remove", ex)                
+            log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
     
