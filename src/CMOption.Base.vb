@@ -1019,8 +1019,8 @@ Public MustInherit Class CMOptionBase
 
     ''' <summary>
     ''' Fills this object from the row that matches OptionID. If no row matches, every property
-    ''' keeps its previous value, and the caller is not told. Errors are logged and swallowed in
-    ''' the same way. IsNew is not changed, so an object that was marked new stays new after a
+    ''' keeps its previous value, and the caller is not told. Errors are logged and thrown again.
+    ''' IsNew is not changed, so an object that was marked new stays new after a
     ''' successful Load.
     ''' </summary>
     Public Overridable Sub Load(ByVal OptionID As String)
@@ -1137,8 +1137,9 @@ Public MustInherit Class CMOptionBase
             End Using
         Catch ex As Exception
             ' A failed Load leaves the object in whatever state it reached, either untouched
-            ' or partly filled. The caller gets no signal beyond the log entry.
+            ' or partly filled. The error is logged and thrown again to the caller.
             log.Error("Load", ex)
+            Throw
         End Try
 
     End Sub
