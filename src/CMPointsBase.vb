@@ -18,13 +18,14 @@ Public Class CMPoints
 				conn.Open()
 				Using cmd As New SqlCommand("CMDeleteCMPointsAll", conn)
 					cmd.CommandType = CommandType.StoredProcedure
-					' Deletes every points rule. Errors are logged and swallowed, so the
-					' caller gets no sign of failure.
+					' Deletes every points rule. Errors are logged and passed on to the
+					' caller.
 					cmd.ExecuteNonQuery()
 				End Using
 			End Using
 		Catch ex As Exception
 			log.Error("RemoveAll", ex)
+			Throw
 		End Try
 	End Sub
 
@@ -240,15 +241,15 @@ Public MustInherit Class CMPointsBase
 					cmd.CommandType = CommandType.StoredProcedure
 					cmd.Parameters.AddWithValue("@ID", ID)
 					' An empty result makes ExecuteScalar return Nothing, which converts to 0
-					' and gives False. A DBNull result throws and also ends in False.
+					' and gives False. A DBNull result throws.
 					Dim count = Convert.ToInt32(cmd.ExecuteScalar)
 					Return (count > 0)
 				End Using
 			End Using
 		Catch ex As Exception
 			log.Error("Existe", ex)
-			' False covers both "not found" and "query failed".
-			Return False
+			' A failed query is passed on, so False means only "not found".
+			Throw
 		End Try
 	End Function
 
@@ -286,8 +287,7 @@ Public MustInherit Class CMPointsBase
 					cmd.Parameters.AddWithValue("@ID", ID)
 					Using dr As SqlDataReader = cmd.ExecuteReader
 						' If no row matches, nothing is assigned and the object keeps its
-						' earlier values. The caller cannot tell this apart from a failed
-						' read.
+						' earlier values. A failed read raises an exception instead.
 						If dr.Read Then
 							' ID is read without a null check, so the procedure must return a
 							' non-null ID.
@@ -318,8 +318,9 @@ Public MustInherit Class CMPointsBase
 				End Using
 			End Using
 		Catch ex As Exception
-			' Errors are logged and not rethrown, so Load never signals failure to its caller.
+			' Errors are logged and rethrown, so the caller sees a failed load.
 			log.Error("Load", ex)
+			Throw
 		End Try
 	End Sub
 
@@ -419,6 +420,7 @@ Public MustInherit Class CMPointsBase
 			End Using
 		Catch ex As Exception
 			log.Error("Remove", ex)
+			Throw
 		End Try
 	End Sub
 
