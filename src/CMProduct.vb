@@ -116,7 +116,7 @@ As String
 
     ''' <summary>
     ''' The current ProductID is sent along with the code; any count above zero is reported as a
-    ''' duplicate. A failed call returns False, which reads as "no duplicate".
+    ''' duplicate. A failed call returns True, so the code is treated as taken.
     ''' </summary>
     Public Shared Function ExisteByProductCode(ByVal ProductID As String,
                ByVal ProductCode As String) As Boolean
@@ -133,7 +133,7 @@ As String
             End Using
         Catch ex As Exception
             log.Error("ExisteByProductCode", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -390,14 +390,14 @@ As String
                     If ivalue IsNot DBNull.Value Then
                         Return Convert.ToInt64(ivalue) > 0
                     Else
-                        ' A null count is treated as not used, and so is a failed call.
+                        ' A null count is treated as not used; a failed call is treated as used.
                         Return False
                     End If
                 End Using
             End Using
         Catch ex As Exception
             log.Error("UsedProductID", ex)
-            Return False
+            Return True
         End Try
     End Function
 
