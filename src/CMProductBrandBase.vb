@@ -222,7 +222,7 @@ Public MustInherit Class CMProductBrandBase
     ''' <param name="BrandID">string</param>
     ''' <remarks></remarks>
     Public Overridable Sub Load(BrandID As String)
-        ' Failures are logged and swallowed, so the caller cannot tell an error from a missing
+        ' Failures are logged and rethrown, so the caller can tell an error from a missing
         ' row.
         Try
             Using cn As New SqlConnection(DatabaseUtilities.ConnectionString)
@@ -262,6 +262,7 @@ Public MustInherit Class CMProductBrandBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 
@@ -362,8 +363,7 @@ Public MustInherit Class CMProductBrandBase
     ''' <param name="BrandID">string</param>
     ''' <remarks></remarks>
     Public Shared Sub Remove(BrandID As String)
-        ' Errors are logged only, and there is no return value, so the caller cannot see a
-        ' failed delete.
+        ' Errors are logged and rethrown, so the caller can see a failed delete.
         Try
             Using cn As New SqlConnection(DatabaseUtilities.ConnectionString)
                 cn.Open()
@@ -377,6 +377,7 @@ Public MustInherit Class CMProductBrandBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
 
