@@ -172,8 +172,8 @@ Public Class CMProductCategory
     End Function
 
     ''' <summary>
-    ''' True when the BigInt output is above zero. A NULL output and any error both return False, so
-    ''' a failure reads as not in use.
+    ''' True when the BigInt output is above zero. A NULL output returns False; any error returns
+    ''' True, so a failure reads as in use.
     ''' </summary>
     Public Shared Function UsedCategoryID(ByVal CategoryID As String) As Boolean
         Try
@@ -193,7 +193,7 @@ Public Class CMProductCategory
             End Using
         Catch ex As Exception
             log.Error("UsedCategoryID", ex)
-            Return False
+            Return True
         End Try
     End Function
 End Class
