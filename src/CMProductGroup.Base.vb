@@ -2,8 +2,8 @@ Imports Microsoft.Data.SqlClient
 Imports log4net
 
 ''' <summary>
-''' Base for a product group row. IsNew decides whether Save inserts or updates, and every database
-''' error is logged and turned into a default result rather than thrown.
+''' Base for a product group row. IsNew decides whether Save inserts or updates. Every database
+''' error is logged. Existe, Load and Remove then rethrow it, and the other methods return a default result.
 ''' </summary>
 Public MustInherit Class CMProductGroupBase
 
@@ -168,7 +168,7 @@ Public MustInherit Class CMProductGroupBase
 
   ''' <summary>
   ''' True only when the procedure's scalar is above 0. No row gives Nothing, which converts to 0. A
-  ''' DBNull scalar or any error is caught and also returns False, so a failure looks the same as
+  ''' DBNull scalar or any error is logged and rethrown, so a failure is not taken as
   ''' "does not exist".
   ''' </summary>
   Public Shared Function Existe(ByVal GroupID As String) As Boolean
@@ -188,7 +188,7 @@ Public MustInherit Class CMProductGroupBase
     Catch ex As Exception
       log.Error("Existe", ex)
 
-      Return False
+      Throw
 
     End Try
 
@@ -239,8 +239,8 @@ Public MustInherit Class CMProductGroupBase
 #Region " Load "
 
   ''' <summary>
-  ''' If no row matches, or an error is logged, the object keeps its previous values and the caller
-  ''' is not told. Load never changes IsNew.
+  ''' If no row matches, the object keeps its previous values and the caller is not told. An error
+  ''' is logged and rethrown. Load never changes IsNew.
   ''' </summary>
   Public Overridable Sub Load(ByVal GroupID As String)
 
@@ -279,6 +279,7 @@ Public MustInherit Class CMProductGroupBase
 
     Catch ex As Exception
       log.Error("Load", ex)
+      Throw
 
     End Try
 
@@ -403,7 +404,7 @@ Public MustInherit Class CMProductGroupBase
 #Region " Delete "
 
   ''' <summary>
-  ''' Errors are only logged. The caller cannot tell whether the row was deleted.
+  ''' Errors are logged and rethrown, so the caller can tell when the delete failed.
   ''' </summary>
   Public Shared Sub Remove(ByVal GroupID As String)
 
@@ -422,6 +423,7 @@ Public MustInherit Class CMProductGroupBase
 
     Catch ex As Exception
       log.Error("Remove", ex)
+      Throw
 
     End Try
 
