@@ -3,9 +3,8 @@ Imports System.Text
 Imports log4net
 
 ''' <summary>
-''' Base for a product model record. Every database method here catches its own exceptions, logs
-''' them and returns a fallback value, so a failure looks the same to the caller as "not found"
-''' or "nothing to do".
+''' Base for a product model record. Insert, Update and GetAllCMProductModel catch their own
+''' exceptions, log them and return a fallback value; Existe, Load and Remove log and rethrow.
 ''' </summary>
 Public MustInherit Class CMProductModelBase
 
@@ -140,8 +139,8 @@ Public MustInherit Class CMProductModelBase
 #Region "Shared Methods"
     ''' <summary>
     ''' Returns True only when the procedure's scalar is greater than zero. A Nothing result
-    ''' converts to 0 and gives False. A DBNull result or any database error is logged and also
-    ''' returns False, so a failed query reads as "does not exist".
+    ''' converts to 0 and gives False. A DBNull result or any database error is logged and
+    ''' rethrown to the caller.
     ''' </summary>
     Public Shared Function Existe(ByVal ModelID As String) As Boolean
         Try
@@ -160,7 +159,7 @@ Public MustInherit Class CMProductModelBase
             End Using
         Catch ex As Exception
             Log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 
@@ -196,8 +195,8 @@ Public MustInherit Class CMProductModelBase
         End Try
     End Function
     ''' <summary>
-    ''' Fills the properties only when a row comes back. If there is no row or an error occurs,
-    ''' the object keeps its previous values and the caller gets no signal. IsNew is never
+    ''' Fills the properties only when a row comes back. If there is no row, the object keeps
+    ''' its previous values and the caller gets no signal; an error is logged and rethrown. IsNew is never
     ''' changed here.
     ''' </summary>
     Public Overridable Sub Load(ByVal ModelID As String)
@@ -234,6 +233,7 @@ Public MustInherit Class CMProductModelBase
             End Using
         Catch ex As Exception
             Log.Error("Load", ex)
+            Throw
         End Try
     End Sub
     ''' <summary>
@@ -314,7 +314,7 @@ Public MustInherit Class CMProductModelBase
         End Try
     End Function
     ''' <summary>
-    ''' Errors are only logged, so the caller cannot tell whether the delete happened.
+    ''' Errors are logged and rethrown to the caller.
     ''' </summary>
     Public Shared Sub Remove(ByVal ModelID As String)
         Try
@@ -330,6 +330,7 @@ Public MustInherit Class CMProductModelBase
             End Using
         Catch ex As Exception
             Log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
     ''' <summary>
