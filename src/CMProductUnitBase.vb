@@ -3,7 +3,8 @@ Imports log4net
 
 ''' <summary>
 ''' Holds one product unit of measure and its audit fields. Every database call here catches its
-''' own exceptions and logs them, so callers see failures only as return values.
+''' own exceptions and logs them. Existe and Load then rethrow; the other calls see failures only
+''' as return values.
 ''' </summary>
 Public MustInherit Class CMProductUnitBase
     Public Property UnitID As String
@@ -61,9 +62,7 @@ Public MustInherit Class CMProductUnitBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            ' Nothing converts to False for a Boolean, so a failed query cannot be told apart
-            ' from a missing unit.
-            Return Nothing
+            Throw
         End Try
     End Function
 
@@ -134,6 +133,7 @@ Public MustInherit Class CMProductUnitBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 
