@@ -8,8 +8,8 @@ Imports Microsoft.Data.SqlClient
 #Region "CMVendorBase Class"
 ''' <summary>
 ''' Base record for one supplier row, to be subclassed. Every database call runs a stored
-''' procedure on its own short-lived connection. Failures are logged and not thrown, so callers
-''' see only False, Nothing or unchanged properties.
+''' procedure on its own short-lived connection. Failures are logged and, except in Load, not
+''' thrown, so callers see only False or Nothing.
 ''' </summary>
 Public MustInherit Class CMVendorBase
 
@@ -402,7 +402,7 @@ Public MustInherit Class CMVendorBase
     ''' <summary>
     ''' Fills this instance from the first row only. If no row matches, every property keeps its
     ''' previous value. If a read fails partway, the fields already assigned keep their new
-    ''' values and the rest keep their old ones.
+    ''' values, the rest keep their old ones, and the exception is rethrown after logging.
     ''' </summary>
     Public Overridable Sub Load(VendorID As String)
         Try
@@ -455,6 +455,7 @@ Public MustInherit Class CMVendorBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 
