@@ -110,8 +110,8 @@ Public Class CMVendorContact
 
 		Catch ex As Exception
 			log.Error("UsedContactID", ex)
-			' A failed check returns False, the same answer as "not in use".
-			Result = False
+			' A failed check returns True, so the contact is treated as in use.
+			Result = True
 		End Try
 
 		Return Result
@@ -119,8 +119,8 @@ Public Class CMVendorContact
 	End Function
 
 	''' <summary>
-	''' Deletes every contact of the vendor in one call. Errors are only logged, so the caller
-	''' cannot tell whether anything was removed.
+	''' Deletes every contact of the vendor in one call. Errors are logged and then rethrown to
+	''' the caller.
 	''' </summary>
 	Public Shared Sub RemoveByVendorID(ByVal VendorID As String)
 
@@ -139,6 +139,7 @@ Public Class CMVendorContact
 
 		Catch ex As Exception
 			log.Error("RemoveByVendorID", ex)
+			Throw
 		End Try
 
 	End Sub
