@@ -270,7 +270,7 @@ Public MustInherit Class CMVendorContactBase
 							Me.IsDefault = If(dr.IsDBNull(dr.GetOrdinal("IsDefault")), String.Empty, dr.GetString(dr.GetOrdinal("IsDefault")))
 							' GetInt16 needs a smallint column. Any other type throws after the
 							' text fields are already overwritten, leaving a partly loaded object;
-							' the error is only logged.
+							' the error is logged and rethrown.
 							Me.ListNo = If(dr.IsDBNull(dr.GetOrdinal("ListNo")), CType(0, Int16), dr.GetInt16(dr.GetOrdinal("ListNo")))
 						End If
 
@@ -282,6 +282,7 @@ Public MustInherit Class CMVendorContactBase
 
 		Catch ex As Exception
 			log.Error("Load", ex)
+			Throw
 		End Try
 
 	End Sub
@@ -291,10 +292,14 @@ Public MustInherit Class CMVendorContactBase
 	''' </summary>
 	Public Function Save() As Boolean
 
-		' IsNew is not cleared after a successful insert, so calling Save again on the same object
-		' runs Insert again.
+		' IsNew is cleared after a successful insert, so calling Save again on the same object
+		' runs Update.
 		If (IsNew) Then
-			Return Insert()
+			Dim Result As Boolean = Insert()
+			If (Result) Then
+				IsNew = False
+			End If
+			Return Result
 		Else
 			Return Update()
 		End If
