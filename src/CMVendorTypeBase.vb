@@ -229,12 +229,13 @@ Public MustInherit Class CMVendorTypeBase
 
 #Region "Save()"
     ''' <summary>
-    ''' IsNew is not cleared after a successful insert, so saving the same object twice calls Insert
-    ''' twice.
+    ''' IsNew is cleared after a successful insert, so saving the same object again calls Update.
     ''' </summary>
     Public Function Save() As Boolean
         If IsNew Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then IsNew = False
+            Return inserted
         Else
             Return Update()
         End If
