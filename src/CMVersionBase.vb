@@ -135,11 +135,13 @@ Public MustInherit Class CMVersionBase
 
 #Region "Save()"
     ''' <summary>
-    ''' IsNew stays True after a successful insert, so a second Save inserts again.
+    ''' IsNew is set to False after a successful insert, so a later Save runs Update.
     ''' </summary>
     Public Function Save() As Boolean
         If IsNew Then
-            Return Insert()
+            Dim ok As Boolean = Insert()
+            If ok Then IsNew = False
+            Return ok
         Else
             Return Update()
         End If
