@@ -236,7 +236,7 @@ Public MustInherit Class CQTransferBase
     ''' </summary>
     Public Overridable Sub Load(TFID As String)
 
-        ' Errors are logged and not rethrown. After a failure the object may be partly filled, or
+        ' Errors are logged and rethrown. After a failure the object may be partly filled, or
         ' may still hold its earlier values.
         Try
             Using cn As New SqlConnection(DatabaseUtilities.ConnectionString)
@@ -276,6 +276,7 @@ Public MustInherit Class CQTransferBase
 
         Catch e As Exception
             log.Error("Load", e)
+            Throw
         End Try
 
     End Sub
@@ -378,7 +379,7 @@ Public MustInherit Class CQTransferBase
 
     Public Shared Sub Remove(TFID As String)
 
-        ' Errors are logged and swallowed, so the caller cannot tell whether the delete happened.
+        ' Errors are logged and rethrown, so the caller can tell when the delete failed.
         Try
 
             Using cn As New SqlConnection(DatabaseUtilities.ConnectionString)
@@ -395,6 +396,7 @@ Public MustInherit Class CQTransferBase
 
         Catch e As Exception
             log.Error("Remove", e)
+            Throw
         End Try
 
     End Sub
