@@ -46,9 +46,9 @@ Public MustInherit Class ICAdjustBase
       End Using
     Catch ex As Exception
       log.Error("Existe", ex)
-      ' A failure also returns False, so callers cannot tell a missing document from a database
+      ' A failure is rethrown, so callers can tell a missing document from a database
       ' error.
-      Return False
+      Throw
     End Try
   End Function
 
@@ -111,18 +111,21 @@ Public MustInherit Class ICAdjustBase
         End Using
       End Using
     Catch ex As Exception
-      ' Errors are logged and swallowed. A failure partway through the row leaves the earlier
+      ' Errors are logged and rethrown. A failure partway through the row leaves the earlier
       ' properties updated and the rest unchanged.
       log.Error("Load", ex)
+      Throw
     End Try
   End Sub
 
   Public Function Save() As Boolean
     ' The constructor leaves IsNew False, so a new document must set IsNew to True before saving
-    ' or it reaches Update instead of Insert. Insert does not reset the flag, so a second Save
-    ' inserts again.
+    ' or it reaches Update instead of Insert. A successful Insert clears the flag, so a second
+    ' Save updates.
     If _IsNew Then
-      Return Insert()
+      Dim inserted As Boolean = Insert()
+      If inserted Then _IsNew = False
+      Return inserted
     Else
       Return Update()
     End If
@@ -208,8 +211,9 @@ Public MustInherit Class ICAdjustBase
         End Using
       End Using
     Catch ex As Exception
-      ' A failure is only logged; the caller gets no sign that the delete did not run.
+      ' A failure is logged and rethrown to the caller.
       log.Error("Remove", ex)
+      Throw
     End Try
   End Sub
 
