@@ -73,14 +73,15 @@ Public Class ICBegin
                     comm.Parameters.AddWithValue("@DocID", DocID)
                     comm.Parameters.AddWithValue("@DocCode", DocCode)
 
-                    ' Any count above zero counts as existing. Errors also return False.
+                    ' Any count above zero counts as existing. Errors return True, so the code is
+                    ' treated as taken.
                     Dim exists As Integer = Convert.ToInt32(comm.ExecuteScalar())
                     Return exists > 0
                 End Using
             End Using
         Catch ex As Exception
             log.Error("ExisteByDocCode", ex)
-            Return False
+            Return True
         End Try
     End Function
 
