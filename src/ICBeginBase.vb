@@ -103,8 +103,7 @@ Public MustInherit Class ICBeginBase
 
     ''' <summary>
     ''' Reads only the first row. If no row matches, every property keeps its earlier value. Errors
-    ''' are logged and not rethrown, so the caller cannot tell a failed load from a missing
-    ''' document.
+    ''' are logged and rethrown.
     ''' </summary>
     Public Overridable Sub Load(DocID As String)
         Try
@@ -141,6 +140,7 @@ Public MustInherit Class ICBeginBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 
@@ -234,7 +234,7 @@ Public MustInherit Class ICBeginBase
 
     ''' <summary>
     ''' Deletes only the header row through ICDeleteICBegin. Detail lines are removed separately by
-    ''' ICBeginDT.RemoveByDocID. Errors are logged and swallowed.
+    ''' ICBeginDT.RemoveByDocID. Errors are logged and rethrown.
     ''' </summary>
     Public Shared Sub Remove(DocID As String)
         Try
@@ -253,6 +253,7 @@ Public MustInherit Class ICBeginBase
             ' success exit
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
 
     End Sub
