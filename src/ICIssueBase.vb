@@ -30,8 +30,8 @@ Public MustInherit Class ICIssueBase
 	''' </summary>
 	Private _IsNew As Boolean
 	''' <summary>
-	''' Every data method logs through this logger and swallows the exception, so callers learn of a
-	''' failure only from a False or Nothing result, and not at all for Load and Remove.
+	''' Every data method logs through this logger. Load then rethrows; the others swallow the
+	''' exception, so callers learn of a failure only from a False or Nothing result, and not at all for Remove.
 	''' </summary>
 	Protected Shared ReadOnly log As ILog = LogManager.GetLogger(GetType(ICIssueBase))
 	#End Region
@@ -264,7 +264,7 @@ Public MustInherit Class ICIssueBase
 						' keep their new values.
 						If reader.Read() Then
 							 ' DocID is read without a NULL check, so a NULL here throws before
-							 ' any field is assigned, and the error is only logged.
+							 ' any field is assigned, and the error is logged and rethrown.
 							 Me.DocID = reader.GetString(reader.GetOrdinal("DocID"))
 							 Me.DocCode = If(reader.IsDBNull(reader.GetOrdinal("DocCode")), String.Empty, reader.GetString(reader.GetOrdinal("DocCode")))
 							 ' Day and month are both 01, so the parse gives 1 January 1900 under
@@ -287,6 +287,7 @@ Public MustInherit Class ICIssueBase
 			End Using
 		Catch ex As Exception
 			log.Error("Load", ex)
+			Throw
 		End Try
 	End Sub
 
