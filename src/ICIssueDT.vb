@@ -21,7 +21,7 @@ Public Class ICIssueDT
 	''' RemoveByDocID
 	''' </summary>
 	Public Shared Sub RemoveByDocID(ByVal DocID As String)
-		' Deletes every detail line of the given issue. Failures are only logged, never raised.
+		' Deletes every detail line of the given issue. Failures are logged and raised to the caller.
 		Try
 			Using connection As New SqlConnection(ConnectionString)
 				connection.Open()
@@ -34,6 +34,7 @@ Public Class ICIssueDT
 			End Using
 		Catch ex As Exception
 			ICIssueDTBase.log.Error("RemoveByDocID", ex)
+			Throw
 		End Try
 	End Sub
 
