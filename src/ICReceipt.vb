@@ -59,9 +59,9 @@ Public Class ICReceipt
                 End Using
             End Using
         Catch ex As Exception
-            ' A failure returns False, which reads the same as "no receipt has this code".
+            ' A failure returns True, so it is not read as "no receipt has this code".
             ICReceiptBase.log.Error("ExisteByDocCode", ex)
-            Return False
+            Return True
         End Try
     End Function
     Public Shared Function ExisteByDocCodeOnly(ByVal DocCode As String) As String
@@ -179,14 +179,15 @@ Public MustInherit Class ICIssueDTBase
                 End Using
             End Using
         Catch ex As Exception
-            ' Errors are logged and swallowed. A failure partway through reading can leave the
+            ' Errors are logged and rethrown. A failure partway through reading can leave the
             ' object partly filled.
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
     Public Function Save() As Boolean
         ' IsNew defaults to False, so a new line must set IsNew to True or Save will run Update
-        ' instead. Insert does not clear IsNew, so a second Save inserts again.
+        ' instead. A successful Insert clears IsNew, so a second Save runs Update.
         If IsNew Then
             Return Insert()
         Else
@@ -218,6 +219,7 @@ Public MustInherit Class ICIssueDTBase
                     cm.ExecuteNonQuery()
                 End Using
             End Using
+            IsNew = False
             Return True
         Catch ex As Exception
             log.Error("Insert", ex)
@@ -264,8 +266,9 @@ Public MustInherit Class ICIssueDTBase
                 End Using
             End Using
         Catch ex As Exception
-            ' Errors are only logged, so the caller is not told when a delete fails.
+            ' Errors are logged and rethrown, so the caller is told when a delete fails.
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
     Private Function SetNullValue(ByVal isNullValue As Boolean, ByVal value As Object) As Object
