@@ -215,7 +215,9 @@ Public MustInherit Class ICSerialBase
   Public Function Save() As Boolean
 
     If Me.IsNew Then
-      Return Me.Insert
+      If Not Me.Insert Then Return False
+      Me.IsNew = False
+      Return True
     Else
       Return Me.Update
     End If
