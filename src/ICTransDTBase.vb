@@ -249,7 +249,11 @@ Public MustInherit Class ICTransDTBase
     Public Function Save() As Boolean
         ' IsNew starts False, so a freshly constructed line goes to Update unless IsNew is set
         ' to True first.
-        If _IsNew Then Return Insert()
+        If _IsNew Then
+            If Not Insert() Then Return False
+            _IsNew = False
+            Return True
+        End If
         Return Update()
     End Function
 
