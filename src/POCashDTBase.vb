@@ -149,12 +149,14 @@ Public MustInherit Class POCashDTBase
     End Sub
 
     ''' <summary>
-    ''' Neither Save nor Insert changes IsNew, so each Save of an object with IsNew True calls
-    ''' Insert again.
+    ''' Save clears IsNew after a successful Insert, so later saves of the same object call
+    ''' Update.
     ''' </summary>
     Public Function Save() As Boolean
         If IsNew Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then IsNew = False
+            Return inserted
         Else
             Return Update()
         End If
