@@ -135,7 +135,8 @@ Public Class POCredit
             End Using
         Catch ex As Exception
             log.[Error]("UsedDocID", ex)
-            Return False
+            ' Treated as in use when the check cannot be made.
+            Return True
         End Try
     End Function
 End Class
