@@ -126,7 +126,7 @@ Public Class PODec
             End Using
         Catch ex As Exception
             log.Error("UsedDocID", ex)
-            Return False
+            Return True
         End Try
     End Function
 
