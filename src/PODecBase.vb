@@ -19,8 +19,8 @@ Public Class POCreditDT
     End Function
 
     ''' <summary>
-    ''' Deletes every credit line of one document in a single call. Failures are only logged, so the
-    ''' caller cannot tell whether any rows were deleted.
+    ''' Deletes every credit line of one document in a single call. Failures are logged and passed on
+    ''' to the caller.
     ''' </summary>
     Public Shared Sub RemoveByDocID(ByVal DocID As String)
         Try
@@ -34,14 +34,15 @@ Public Class POCreditDT
             End Using
         Catch ex As Exception
             log.Error("RemoveByDocID", ex)
+            Throw
         End Try
     End Sub
 
 End Class
 
 ''' <summary>
-''' Holds one credit line and saves, loads and deletes it through stored procedures. Every method
-''' logs errors and swallows them, returning False, Nothing or leaving state unchanged.
+''' Holds one credit line and saves, loads and deletes it through stored procedures. Load and Remove
+''' log errors and pass them on; the other methods log them and return False or Nothing.
 ''' </summary>
 Public MustInherit Class POCreditDTBase
     ''' <summary>
@@ -169,8 +170,8 @@ Public MustInherit Class POCreditDTBase
 #Region " Public Instance Methods "
 
     ''' <summary>
-    ''' When no row matches, or the call fails, the properties keep their previous values. The
-    ''' caller cannot tell these cases from a successful load.
+    ''' When no row matches, the properties keep their previous values. The caller cannot tell this
+    ''' case from a successful load. Failures are logged and passed on to the caller.
     ''' </summary>
     Public Overridable Sub Load(ByVal DTID As String)
         Try
@@ -205,17 +206,20 @@ Public MustInherit Class POCreditDTBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 
 
     ''' <summary>
-    ''' IsNew is not cleared after a successful insert, so a second Save on the same object calls
-    ''' Insert again.
+    ''' IsNew is cleared after a successful insert, so a later Save on the same object calls
+    ''' Update.
     ''' </summary>
     Public Function Save() As Boolean
         If Me.IsNew Then
-            Return Insert()
+            Dim ok As Boolean = Insert()
+            If ok Then Me.IsNew = False
+            Return ok
         Else
             Return Update()
         End If
@@ -301,7 +305,7 @@ Public MustInherit Class POCreditDTBase
     End Function
 
     ''' <summary>
-    ''' Failures are only logged, and the method gives no result either way.
+    ''' Failures are logged and passed on to the caller.
     ''' </summary>
     Public Shared Sub Remove(ByVal DTID As String)
         Try
@@ -315,6 +319,7 @@ Public MustInherit Class POCreditDTBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
 
