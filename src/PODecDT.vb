@@ -10,8 +10,8 @@ Public Class PODecDT
        End Function
 
 	''' <summary>
-	''' Deletes every detail line with this DocID. A failure is only logged, so the caller gets
-	''' no sign that the rows remain.
+	''' Deletes every detail line with this DocID. A failure is logged and then passed on
+	''' to the caller.
 	''' </summary>
 	Public Shared Overloads Sub RemoveByDocID(ByVal DocID As String)
 		Try
@@ -25,6 +25,7 @@ Public Class PODecDT
 			End Using
 		Catch ex As Exception
 			log.Error("RemoveByDocID", ex)
+			Throw
 		End Try
 	End Sub
 
