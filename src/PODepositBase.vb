@@ -3,7 +3,7 @@ Imports Microsoft.Data.SqlClient
 ''' <summary>
 ''' Base for purchase-order deposit records. Each public method opens its own connection and
 ''' calls one stored procedure. Failures are logged, then reported as False, Nothing or not at
-''' all, and are never rethrown.
+''' all, except in Existe and Load, which rethrow them after logging.
 ''' </summary>
 Public MustInherit Class PODepositBase
 
@@ -78,9 +78,8 @@ Public MustInherit Class PODepositBase
         Catch ex As Exception
 
             log.[Error]("Existe", ex)
-            ' False also comes back on any error, so False does not prove the document is
-            ' absent.
-            Return False
+            ' Errors are rethrown, so False always means the document is absent.
+            Throw
         End Try
     End Function
 
@@ -180,6 +179,7 @@ Public MustInherit Class PODepositBase
         Catch ex As Exception
 
             log.[Error]("Load", ex)
+            Throw
         End Try
     End Sub
 
