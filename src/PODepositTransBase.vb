@@ -138,7 +138,9 @@ Public MustInherit Class PODepositTransBase
     ''' </summary>
     Public Function Save() As Boolean
         If Me.IsNew Then
-            Return Insert()
+            Dim ok As Boolean = Insert()
+            If ok Then Me.IsNew = False
+            Return ok
         Else
             Return Update()
         End If
