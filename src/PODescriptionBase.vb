@@ -116,12 +116,16 @@ Public MustInherit Class PODescriptionBase
     End Sub
 
     ''' <summary>
-    ''' IsNew alone picks the procedure. Nothing here clears it after a successful insert, so a
-    ''' second Save on the same object inserts again.
+    ''' IsNew alone picks the procedure. A successful insert clears it, so a
+    ''' second Save on the same object updates.
     ''' </summary>
     Public Function Save() As Boolean
         If IsNew Then
-            Return Insert()
+            If Insert() Then
+                IsNew = False
+                Return True
+            End If
+            Return False
         Else
             Return Update()
         End If
