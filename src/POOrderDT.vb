@@ -19,7 +19,7 @@ Public Class POOrderDT
 
     ''' <summary>
     ''' Deletes every line that belongs to the given order in one procedure call. Errors are
-    ''' logged and swallowed, so the caller cannot tell whether anything was removed.
+    ''' logged and then passed on to the caller.
     ''' </summary>
     Public Shared Sub RemoveByDocID(ByVal DocID As String)
         Try
@@ -33,6 +33,7 @@ Public Class POOrderDT
             End Using
         Catch ex As Exception
             log.Error("RemoveByDocID", ex)
+            Throw
         End Try
     End Sub
 
