@@ -235,15 +235,15 @@ Public Property IsCalStock() As String
                 Using Command As New SqlCommand("POExistsPOOrderDT", connection)
                     Command.CommandType = CommandType.StoredProcedure
                     Command.Parameters.AddWithValue("@DTID", DTID)
-                    ' A missing scalar converts to 0, which gives False. Any exception also
-                    ' gives False, so False does not prove the line is absent.
+                    ' A missing scalar converts to 0, which gives False. Any exception is
+                    ' logged and raised again, so False means the line is absent.
                     Dim returnValue As Integer = Convert.ToInt32(Command.ExecuteScalar())
                     Return (returnValue > 0)
                 End Using
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 
@@ -287,7 +287,7 @@ Public Property IsCalStock() As String
                         ' object keeps whatever values it had before.
                         If (reader.Read = True) Then
                             ' DTID is read without a NULL check. A NULL value throws, and the
-                            ' catch below logs it.
+                            ' catch below logs it and throws it again.
                             _DTID = reader.GetString(reader.GetOrdinal("DTID"))
                             _DocID = If(reader.IsDBNull(reader.GetOrdinal("DocID")), String.Empty, reader.GetString(reader.GetOrdinal("DocID")))
                             _ProductID = If(reader.IsDBNull(reader.GetOrdinal("ProductID")), String.Empty, reader.GetString(reader.GetOrdinal("ProductID")))
@@ -312,13 +312,14 @@ Public Property IsCalStock() As String
             ' A failure partway through reading leaves the fields set before the error in
             ' place, with the rest unchanged.
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 
     ''' <summary>
     ''' IsNew chooses between insert and update. The constructor leaves IsNew False, so a new
-    ''' object goes to Update unless IsNew is set to True. Nothing here clears IsNew after a
-    ''' successful insert, so saving the same object again inserts again.
+    ''' object goes to Update unless IsNew is set to True. A successful insert clears IsNew,
+    ''' so saving the same object again updates it.
     ''' </summary>
     Public Function Save() As Boolean
         If (Me.IsNew = True) Then
@@ -362,6 +363,7 @@ Public Property IsCalStock() As String
                     Command.ExecuteNonQuery()
                 End Using
             End Using
+            _IsNew = False
             Return True
         Catch ex As Exception
             log.Error("Insert", ex)
@@ -409,7 +411,7 @@ Public Property IsCalStock() As String
 
 
     ''' <summary>
-    ''' Errors are logged and swallowed, so the caller cannot tell whether the delete failed.
+    ''' Errors are logged and raised again, so the caller can tell whether the delete failed.
     ''' </summary>
     Public Shared Sub Remove(ByVal DTID As String)
         Try
@@ -423,6 +425,7 @@ Public Property IsCalStock() As String
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
 
