@@ -94,7 +94,7 @@ Public Class POPayment
             End Using
         Catch ex As Exception
             log.Error("ExisteByDocCode", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -151,7 +151,7 @@ Public Class POPayment
             End Using
         Catch ex As Exception
             log.Error("UsedDocID", ex)
-            Return False
+            Return True
         End Try
     End Function
 
