@@ -431,7 +431,7 @@ Public MustInherit Class POPaymentBase
     End Function
     ''' <summary>
     ''' Overridable, so a derived class can extend loading. All columns named here must be in the
-    ''' result of POGetPOPayment, or GetOrdinal throws and the error is logged.
+    ''' result of POGetPOPayment, or GetOrdinal throws and the error is logged and rethrown.
     ''' </summary>
     Public Overridable Sub Load(ByVal DocID As String)
         Try
@@ -492,17 +492,20 @@ Public MustInherit Class POPaymentBase
                 End Using
             End Using
         Catch ex As Exception
-            ' Errors are logged and swallowed, so the caller cannot tell a failed load from a
+            ' Errors are logged and rethrown, so the caller can tell a failed load from a
             ' missing row. An exception partway through leaves the fields read before it already
             ' assigned.
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
     Public Function Save() As Boolean
         ' IsNew starts False, so Save runs Update unless the caller sets IsNew to True for a
         ' record that has not been stored yet.
         If (IsNew) Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then IsNew = False
+            Return inserted
         Else
             Return Update()
         End If
@@ -637,8 +640,8 @@ Public MustInherit Class POPaymentBase
     End Function
 
     ''' <summary>
-    ''' Nothing is returned and errors are only logged. A failed delete and a delete of a missing
-    ''' DocID look the same to the caller.
+    ''' Nothing is returned, and errors are logged and rethrown. A delete of a missing DocID ends
+    ''' without error.
     ''' </summary>
     Public Shared Sub Remove(ByVal DocID As String)
         Try
@@ -652,6 +655,7 @@ Public MustInherit Class POPaymentBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
     ''' <summary>
