@@ -96,6 +96,7 @@ Public Class POSMachine
                 End Using
             End Using
         Catch ex As Exception
+            log.Error("GetComputerActive", ex)
             Return String.Empty
         End Try
     End Function
