@@ -309,8 +309,8 @@ Public MustInherit Class POSMachineBase
     End Function
 
     ''' <summary>
-    ''' Fills this object from the row for POSID. If no row matches, or an error is logged, the
-    ''' properties keep their earlier values and nothing signals it.
+    ''' Fills this object from the row for POSID. If no row matches, the properties keep their
+    ''' earlier values and nothing signals it. An error is logged and then thrown again.
     ''' </summary>
     Public Overridable Sub Load(ByVal POSID As String)
         Try
@@ -355,6 +355,7 @@ Public MustInherit Class POSMachineBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 
