@@ -284,9 +284,9 @@ Public MustInherit Class POSOptionBase
 
         Catch e As Exception
             log.Error("Existe", e)
-            ' Any failure also returns False, so a connection error looks the same as a record
-            ' that does not exist.
-            Return False
+            ' Any failure is logged and raised to the caller, so a connection error is not
+            ' mistaken for a record that does not exist.
+            Throw
         End Try
     End Function
 
@@ -369,22 +369,26 @@ Public MustInherit Class POSOptionBase
             End Using
 
         Catch e As Exception
-            ' Errors are only logged. Fields assigned before the failing column keep their new
-            ' values, and later fields keep their old ones.
+            ' Errors are logged and raised to the caller. Fields assigned before the failing
+            ' column keep their new values, and later fields keep their old ones.
             log.Error("Load", e)
+            Throw
         End Try
 
     End Sub
 
     ''' <summary>
     ''' IsNew picks the procedure: True calls Insert, False calls Update. The constructor sets IsNew
-    ''' to False and nothing here clears it after a successful insert, so calling Save twice on a
-    ''' new object calls Insert twice.
+    ''' to False and a successful insert clears it, so a second Save on that object calls Update.
     ''' </summary>
     Public Function Save() As Boolean
 
         If Me.IsNew Then
-            Return Insert()
+            If Insert() Then
+                Me.IsNew = False
+                Return True
+            End If
+            Return False
         Else
             Return Update()
         End If
@@ -485,7 +489,7 @@ Public MustInherit Class POSOptionBase
     End Function
 
     ''' <summary>
-    ''' Remove gives no result, so a failed delete is visible only in the log.
+    ''' Remove gives no result, so a failed delete is logged and raised to the caller.
     ''' </summary>
     Public Shared Sub Remove(ByVal OptionID As String)
 
@@ -501,9 +505,10 @@ Public MustInherit Class POSOptionBase
             End Using
 
         Catch e As Exception
-            ' Errors are swallowed, and a missing OptionID cannot be told apart from a successful
-            ' delete.
+            ' Errors are logged and raised, but a missing OptionID cannot be told apart from a
+            ' successful delete.
             log.Error("Remove", e)
+            Throw
         End Try
 
     End Sub
