@@ -4,7 +4,7 @@ Imports Microsoft.Data.SqlClient
 ''' <summary>
 ''' Adds lookups the base class lacks: a row count, a search list, duplicate checks by code or
 ''' by name, and an in-use check. Every method opens its own connection. On error it logs and
-''' returns a neutral value instead of throwing.
+''' returns a fallback value instead of throwing.
 ''' </summary>
 Public Class POSTouchPanel
     Inherits POSTouchPanelBase
@@ -58,8 +58,8 @@ Public Class POSTouchPanel
     End Function
 
     ''' <summary>
-    ''' True only when the procedure's scalar is above zero. A database error also returns
-    ''' False, the same as no match.
+    ''' True when the procedure's scalar is above zero. A database error returns True, so the
+    ''' code is treated as taken.
     ''' </summary>
     Public Shared Function ExisteByCategoryCode(ByVal CategoryID As String, ByVal CategoryCode As String) As Boolean
         Try
@@ -78,7 +78,7 @@ Public Class POSTouchPanel
             End Using
         Catch ex As Exception
             log.Error("ExisteByCategoryCode", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -139,8 +139,8 @@ Public Class POSTouchPanel
 
                     cmd.Parameters.AddWithValue("@CategoryID", CategoryID)
 
-                    ' The output is BigInt, so it is read with ToInt64. NULL or any error
-                    ' reads as not used.
+                    ' The output is BigInt, so it is read with ToInt64. NULL reads as not
+                    ' used; any error reads as used.
                     Dim prmHaveUsed = cmd.Parameters.Add("@HaveUsed", SqlDbType.BigInt)
                     prmHaveUsed.Direction = ParameterDirection.Output
                     cmd.ExecuteNonQuery()
@@ -155,7 +155,7 @@ Public Class POSTouchPanel
             End Using
         Catch ex As Exception
             log.Error("UsedCategoryID", ex)
-            Return False
+            Return True
         End Try
     End Function
 
