@@ -227,8 +227,8 @@ Public MustInherit Class POSTouchPanelBase
     End Function
 
     ''' <summary>
-    ''' Fills fields from the first row only. With no row, or on an error that is only logged,
-    ''' the fields not yet set keep their previous values. The caller gets no signal either way.
+    ''' Fills fields from the first row only. With no row, the fields keep their previous values
+    ''' and the caller gets no signal. An error is logged and thrown again to the caller.
     ''' </summary>
     Public Overridable Sub Load(ByVal CategoryID As String)
         Try
@@ -267,6 +267,7 @@ Public MustInherit Class POSTouchPanelBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 
@@ -380,7 +381,7 @@ Public MustInherit Class POSTouchPanelBase
     End Function
 
     ''' <summary>
-    ''' Errors are logged and swallowed, so the caller gets no result either way. Detail rows
+    ''' Errors are logged and thrown again to the caller. Detail rows
     ''' are removed separately through POSTouchPanelDT.RemoveByCategoryID.
     ''' </summary>
     Public Shared Sub Remove(ByVal CategoryID As String)
@@ -398,6 +399,7 @@ Public MustInherit Class POSTouchPanelBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
 
