@@ -2,8 +2,9 @@ Imports Microsoft.Data.SqlClient
 Imports log4net
 
 ''' <summary>
-''' Base for one VAT transaction row. Every database call logs its error and returns a default
-''' instead of throwing, so callers cannot tell a failure from an empty result.
+''' Base for one VAT transaction row. Existe, Load and Remove log an error and rethrow it. The other
+''' database calls log their error and return a default instead of throwing, so their callers
+''' cannot tell a failure from an empty result.
 ''' </summary>
 Public MustInherit Class VATTransBase
   Private _TaxID As String
@@ -205,13 +206,14 @@ Public MustInherit Class VATTransBase
           cmd.CommandType = CommandType.StoredProcedure
           cmd.Parameters.AddWithValue("@TaxID", TaxID)
           ' No row makes ExecuteScalar return Nothing, which Convert.ToInt32 turns into 0 and so
-          ' False. A lookup that fails with an error also returns False.
+          ' False. A lookup that fails with an error is logged and rethrown.
           Existe = Convert.ToInt32(cmd.ExecuteScalar()) > 0
         End Using
       End Using
     Catch ex As Exception
       log.Error("Existe", ex)
       Existe = False
+      Throw
     End Try
 
   End Function
@@ -243,8 +245,8 @@ Public MustInherit Class VATTransBase
   End Function
 
   ''' <summary>
-  ''' When no row matches, or an error occurs, the properties keep their earlier values. An error
-  ''' partway through leaves the object partly filled. IsNew is never changed here.
+  ''' When no row matches, the properties keep their earlier values. An error partway through
+  ''' leaves the object partly filled and is rethrown. IsNew is never changed here.
   ''' </summary>
   Public Overridable Sub Load(TaxID As String)
 
@@ -281,6 +283,7 @@ Public MustInherit Class VATTransBase
       End Using
     Catch ex As Exception
       log.Error("Load", ex)
+      Throw
     End Try
 
   End Sub
@@ -378,7 +381,7 @@ Public MustInherit Class VATTransBase
   End Function
 
   ''' <summary>
-  ''' Errors are only logged, so the caller gets no sign of whether a row was deleted.
+  ''' Errors are logged and rethrown to the caller.
   ''' </summary>
   Public Shared Sub Remove(TaxID As String)
 
@@ -393,6 +396,7 @@ Public MustInherit Class VATTransBase
       End Using
     Catch ex As Exception
       log.Error("Remove", ex)
+      Throw
     End Try
 
   End Sub
