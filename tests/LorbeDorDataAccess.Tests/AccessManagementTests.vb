@@ -58,15 +58,19 @@ Public Class AccessManagementTests
         Dim code = NewCode()
         Dim id = AMUserGroup.NewID()
         Dim created = New Date(2026, 3, 4, 5, 6, 7)
-        Assert.True(New AMUserGroup With {.GroupID = id, .GroupCode = code, .GroupName = "Cashiers " & code,
-                                          .AllowCash = "Y", .AllowVoidBill = "N", .CreateBy = "admin", .CreateDate = created,
-                                          .IsNew = True}.Save())
+        Dim added As New AMUserGroup With {.GroupID = id, .GroupCode = code, .GroupName = "Cashier " & code,
+                                           .AllowCash = "Y", .AllowVoidBill = "N", .CreateBy = "admin", .CreateDate = created,
+                                           .IsNew = True}
+        Assert.True(added.Save())
+        added.GroupName = "Cashiers " & code
+        Assert.True(added.Save())   ' the same new object saved again updates its row
         Assert.True(AMUserGroup.Existe(id))
         Assert.Equal(count + 1, AMUserGroup.RowCount())
 
         Dim g As New AMUserGroup
         g.Load(id)
         Assert.Equal(code, g.GroupCode)
+        Assert.Equal("Cashiers " & code, g.GroupName)
         Assert.Equal("Y", g.AllowCash)
         Assert.Equal("N", g.AllowVoidBill)
         Assert.Equal("", g.AllowRefund)
