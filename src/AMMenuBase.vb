@@ -3,8 +3,8 @@ Imports Microsoft.Data.SqlClient
 
 ''' <summary>
 ''' Base for one menu entry. Every database call goes through a stored procedure. Every failure
-''' is logged and then becomes False, Nothing or a silent return, so callers cannot tell "no
-''' data" apart from "call failed".
+''' is logged. Existe, Load and Remove then rethrow it; the others turn it into False or Nothing,
+''' so their callers cannot tell "no data" apart from "call failed".
 ''' </summary>
 Public MustInherit Class AMMenuBase
 
@@ -121,8 +121,8 @@ Public MustInherit Class AMMenuBase
     End Sub
 
     ''' <summary>
-    ''' Returns False both when the menu is absent and when the query fails. A Nothing scalar
-    ''' converts to 0 and gives False.
+    ''' Returns False when the menu is absent. A failed query is logged and rethrown. A Nothing
+    ''' scalar converts to 0 and gives False.
     ''' </summary>
     Public Shared Function Existe(ByVal MenuID As String) As Boolean
         Try
@@ -136,7 +136,7 @@ Public MustInherit Class AMMenuBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 
@@ -201,6 +201,7 @@ Public MustInherit Class AMMenuBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 
@@ -275,7 +276,7 @@ Public MustInherit Class AMMenuBase
     End Function
 
     ''' <summary>
-    ''' Gives no sign of whether a row was deleted or whether the call failed.
+    ''' Gives no sign of whether a row was deleted. A failed call is logged and rethrown.
     ''' </summary>
     Public Shared Sub Remove(ByVal MenuID As String)
         Try
@@ -289,6 +290,7 @@ Public MustInherit Class AMMenuBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
 

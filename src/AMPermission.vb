@@ -106,8 +106,8 @@ Public Class AMPermission
     End Function
 
     ''' <summary>
-    ''' A failure is only logged, so the caller cannot tell whether the group's permissions were
-    ''' removed.
+    ''' A failure is logged and rethrown, so the caller knows when the group's permissions were
+    ''' not removed.
     ''' </summary>
     Public Shared Sub RemoveByGroupID(ByVal GroupID As String)
         Try
@@ -121,6 +121,7 @@ Public Class AMPermission
             End Using
         Catch ex As Exception
             log.Error("RemoveByGroupID", ex)
+            Throw
         End Try
     End Sub
 End Class

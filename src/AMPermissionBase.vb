@@ -2,7 +2,8 @@ Imports Microsoft.Data.SqlClient
 
 ''' <summary>
 ''' Base for one permission row, linking a group to a menu with string flags. Every database error
-''' is logged and swallowed, so callers see only a False, Nothing, empty or unchanged result.
+''' is logged. Existe, Load and Remove rethrow it; the others swallow it, so their callers see only
+''' a False or Nothing result.
 ''' </summary>
 Public MustInherit Class AMPermissionBase
 
@@ -143,8 +144,8 @@ Public MustInherit Class AMPermissionBase
     End Sub
 
     ''' <summary>
-    ''' A NULL scalar converts to 0. A DBNull scalar throws and is caught. Both give False, so False
-    ''' does not prove the row is absent.
+    ''' A NULL scalar converts to 0 and gives False. A DBNull scalar throws, and like any other
+    ''' error it is logged and rethrown.
     ''' </summary>
     Public Shared Function Existe(ByVal PerID As String) As Boolean
         Try
@@ -158,7 +159,7 @@ Public MustInherit Class AMPermissionBase
             End Using
         Catch e As Exception
             log.Error("Existe", e)
-            Return False
+            Throw
         End Try
     End Function
 
@@ -222,6 +223,7 @@ Public MustInherit Class AMPermissionBase
             End Using
         Catch e As Exception
             log.Error("Load", e)
+            Throw
         End Try
     End Sub
 
@@ -230,7 +232,9 @@ Public MustInherit Class AMPermissionBase
     ''' </summary>
     Public Function Save() As Boolean
         If IsNew = True Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then IsNew = False
+            Return inserted
         Else
             Return Update()
         End If
@@ -301,7 +305,7 @@ Public MustInherit Class AMPermissionBase
     End Function
 
     ''' <summary>
-    ''' Failures are only logged, so the caller cannot tell a removed row from a failed call.
+    ''' Failures are logged and rethrown, so the caller can tell a removed row from a failed call.
     ''' </summary>
     Public Shared Sub Remove(ByVal PerID As String)
         Try
@@ -315,6 +319,7 @@ Public MustInherit Class AMPermissionBase
             End Using
         Catch e As Exception
             log.Error("Remove", e)
+            Throw
         End Try
     End Sub
 

@@ -51,7 +51,7 @@ Public Class AMUserGroup
     End Function
 
     ''' <summary>
-    ''' False comes both from a zero count and from any error.
+    ''' False comes from a zero count. Any error gives True, so a failed check reads as taken.
     ''' </summary>
     Public Shared Function ExisteByGroupCode(ByVal GroupID As String, ByVal GroupCode As String) As Boolean
         Try
@@ -66,7 +66,7 @@ Public Class AMUserGroup
             End Using
         Catch e As Exception
             log.Error("ExisteByGroupCode", e)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -105,7 +105,7 @@ Public Class AMUserGroup
                     cmd.CommandType = CommandType.StoredProcedure
                     cmd.Parameters.AddWithValue("@GroupID", GroupID)
                     ' Only surrounding spaces are trimmed. A Nothing name throws here and gives
-                    ' False.
+                    ' True.
                     cmd.Parameters.AddWithValue("@GroupName", GroupName.Trim)
                     Dim obj As Object = cmd.ExecuteScalar
                     ' A missing row or a NULL result counts as not existing.
@@ -118,7 +118,7 @@ Public Class AMUserGroup
             End Using
         Catch e As Exception
             log.Error("ExisteByGroupName", e)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -133,8 +133,8 @@ Public Class AMUserGroup
                     cmd.Parameters.Add("@HaveUsed", SqlDbType.BigInt).Direction = ParameterDirection.Output
                     cmd.ExecuteNonQuery()
                     Dim XX As Object = cmd.Parameters("@HaveUsed").Value
-                    ' NULL means not used. Errors also return False, so False does not prove the
-                    ' group is unused.
+                    ' NULL means not used. Errors return True, so a failed check reads as "in
+                    ' use".
                     If XX IsNot DBNull.Value Then
                         Return (Convert.ToInt64(XX) > 0)
                     Else
@@ -144,7 +144,7 @@ Public Class AMUserGroup
             End Using
         Catch e As Exception
             log.Error("UsedGroupID", e)
-            Return False
+            Return True
         End Try
     End Function
 End Class

@@ -5,7 +5,8 @@ Imports System.Data
 
 ''' <summary>
 ''' A MustInherit base holding one AMUserGroup row as properties. Every database call opens its
-''' own connection and closes it when done, and every method logs errors instead of throwing them.
+''' own connection and closes it when done, and every method logs errors. Existe, Load and Remove
+''' then rethrow them; the others do not throw.
 ''' </summary>
 Public MustInherit Class AMUserGroupBase
   '****************************************************
@@ -125,15 +126,14 @@ Public MustInherit Class AMUserGroupBase
 
           ' When the procedure returns no rows, ExecuteScalar gives Nothing and Convert.ToInt32
           ' turns that into 0, so the result is False. A DBNull result throws instead, and the
-          ' Catch below also returns False.
+          ' Catch below logs and rethrows it.
           Return Convert.ToInt32(cmd.ExecuteScalar) > 0
         End Using
       End Using
     Catch ex As Exception
       log.Error("Existe", ex)
-      ' Any error reads the same as "not found". Callers cannot tell a missing group from a
-      ' failed connection.
-      Return False
+      ' Any error is rethrown, so callers can tell a missing group from a failed connection.
+      Throw
     End Try
   End Function
 #End Region
@@ -189,8 +189,8 @@ Public MustInherit Class AMUserGroupBase
             ' earlier values and nothing signals the miss.
             If rdr.Read() Then
               ' GroupID is read without a DBNull check, so the procedure must return it
-              ' non-null. A NULL here throws, is logged, and leaves every later property
-              ' unchanged.
+              ' non-null. A NULL here throws, is logged and rethrown, and leaves every later
+              ' property unchanged.
               Me.GroupID = rdr.GetString(rdr.GetOrdinal("GroupID"))
 
 
@@ -237,9 +237,10 @@ Public MustInherit Class AMUserGroupBase
         End Using
       End Using
     Catch ex As Exception
-      ' Errors are logged and swallowed. Properties assigned before the failure keep their new
+      ' Errors are logged and rethrown. Properties assigned before the failure keep their new
       ' values, and the rest keep their old ones, so a failed Load can leave a mixed object.
       log.Error("Load", ex)
+      Throw
     End Try
   End Sub
 #End Region
@@ -394,8 +395,8 @@ Public MustInherit Class AMUserGroupBase
 
 #Region "Remove"
   ''' <summary>
-  ''' Remove reports nothing back. Failures are only logged, and deleting an ID that does not
-  ''' exist also passes silently.
+  ''' Remove reports nothing back. Failures are logged and rethrown, but deleting an ID that does
+  ''' not exist passes silently.
   ''' </summary>
   Public Shared Sub Remove(ByVal GroupID As String)
     Try
@@ -414,6 +415,7 @@ Public MustInherit Class AMUserGroupBase
 
     Catch ex As Exception
       log.Error("Remove", ex)
+      Throw
     End Try
   End Sub
 #End Region

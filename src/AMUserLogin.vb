@@ -121,7 +121,7 @@ Public Class AMUserLogin
             End Using
         Catch ex As Exception
             log.Error("ExisteByEmpID", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -141,7 +141,7 @@ Public Class AMUserLogin
             End Using
         Catch ex As Exception
             log.Error("ExisteByUserLogin", ex)
-            Return False
+            Return True
         End Try
     End Function
 

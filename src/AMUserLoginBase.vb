@@ -168,7 +168,7 @@ Public MustInherit Class AMUserLoginBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 
@@ -233,7 +233,9 @@ Public MustInherit Class AMUserLoginBase
     ''' </summary>
     Public Function Save() As Boolean
         If IsNew Then
-            Return Insert
+            Dim inserted As Boolean = Insert()
+            If inserted Then IsNew = False
+            Return inserted
         Else
             Return Update
         End If
