@@ -134,7 +134,7 @@ Public Class CMBank
 
         Catch e As Exception
             log.Error("ExisteByBankCode", e)
-            Return (False)
+            Return (True)
         End Try
 
     End Function
@@ -180,7 +180,7 @@ Public Class CMBank
                     cmd.CommandType = CommandType.StoredProcedure
                     cmd.Parameters.AddWithValue("@BankID", BankID)
                     ' Trim removes leading and trailing spaces before the check. A Nothing name
-                    ' throws here and the method returns False.
+                    ' throws here and the method returns True.
                     cmd.Parameters.AddWithValue("@BankName", BankName.Trim())
                     Dim result = cmd.ExecuteScalar()
                     ' With this guard, no row or a NULL count gives False instead of going through
@@ -193,7 +193,7 @@ Public Class CMBank
             End Using
         Catch e As Exception
             log.Error("ExisteByBankName", e)
-            Return (False)
+            Return (True)
         End Try
     End Function
 
@@ -216,7 +216,7 @@ Public Class CMBank
             End Using
         Catch e As Exception
             log.Error("ExisteByBankNameEng", e)
-            Return (False)
+            Return (True)
         End Try
     End Function
 

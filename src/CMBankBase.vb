@@ -4,8 +4,8 @@ Imports log4net
 
 ''' <summary>
 ''' Base for bank records. Every database call goes through a stored procedure, and failures are
-''' logged rather than thrown, so callers see only a fallback value such as False, Nothing or an
-''' empty string.
+''' logged. Existe, Load and Remove then rethrow them; the others return a fallback value such as
+''' False or Nothing.
 ''' </summary>
 Public MustInherit Class CMBankBase
     Protected Shared ReadOnly log As ILog = LogManager.GetLogger(GetType(CMBankBase))
@@ -142,8 +142,8 @@ Public MustInherit Class CMBankBase
     End Sub
 
     ''' <summary>
-    ''' Returns True only when the scalar is above zero. No row gives 0, and a NULL scalar or any
-    ''' error gives False, so a lost connection reads the same as "not found".
+    ''' Returns True only when the scalar is above zero. No row gives 0 and False. A NULL scalar or
+    ''' any error is logged and rethrown, so a lost connection does not read as "not found".
     ''' </summary>
     Public Shared Function Existe(ByVal BankID As String) As Boolean
         Try
@@ -156,7 +156,7 @@ Public MustInherit Class CMBankBase
                 End Using
             End Using
         Catch ex As Exception
-            log.Error("Existe", ex) : Return False
+            log.Error("Existe", ex) : Throw
         End Try
     End Function
 
@@ -185,8 +185,8 @@ Public MustInherit Class CMBankBase
     End Function
 
     ''' <summary>
-    ''' If no row comes back, every property keeps its previous value. Errors are only logged, so
-    ''' callers cannot tell "not found" or "failed" from success.
+    ''' If no row comes back, every property keeps its previous value, so callers cannot tell "not
+    ''' found" from success. Errors are logged and rethrown.
     ''' </summary>
     Public Overridable Sub Load(ByVal BankID As String)
         Try
@@ -220,16 +220,19 @@ Public MustInherit Class CMBankBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 
     ''' <summary>
-    ''' Nothing here sets IsNew back to False after an insert, so the caller must clear it before
-    ''' saving the same object again.
+    ''' A successful insert sets IsNew back to False, so saving the same object again runs the
+    ''' update.
     ''' </summary>
     Public Function Save() As Boolean
         If Me.IsNew Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then Me.IsNew = False
+            Return inserted
         Else
             Return Update()
         End If
@@ -299,7 +302,7 @@ Public MustInherit Class CMBankBase
     End Function
 
     ''' <summary>
-    ''' Failures are only logged, and the caller gets no result to check.
+    ''' Failures are logged and rethrown; the caller gets no result to check.
     ''' </summary>
     Public Shared Sub Remove(ByVal BankID As String)
         Try
@@ -313,6 +316,7 @@ Public MustInherit Class CMBankBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
 

@@ -5,7 +5,8 @@ Imports log4net
 
 ''' <summary>
 ''' Base class for one bank passbook record. Every data call opens its own connection, and any
-''' failure is logged and turned into a default return value instead of being thrown.
+''' failure is logged. Existe, Load and Remove then rethrow it; the others turn it into a default
+''' return value instead of throwing it.
 ''' </summary>
 Public MustInherit Class CMBankBookBase
 
@@ -51,8 +52,8 @@ Public MustInherit Class CMBankBookBase
 
 #Region "Methods: Public Shared"
     ''' <summary>
-    ''' True only when the procedure's scalar is above zero. A connection or SQL error also
-    ''' returns False, so callers cannot tell "not found" from "failed".
+    ''' True only when the procedure's scalar is above zero. A connection or SQL error is logged
+    ''' and rethrown, so callers can tell "not found" from "failed".
     ''' </summary>
     Public Shared Function Existe(ByVal BookID As String) As Boolean
         Try
@@ -66,7 +67,7 @@ Public MustInherit Class CMBankBookBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 
@@ -102,8 +103,8 @@ Public MustInherit Class CMBankBookBase
 #Region "Methods: Public"
     ''' <summary>
     ''' Copies the first returned row into the properties. When no row comes back, the
-    ''' properties keep their previous values. Errors are only logged, so a miss, a failure and
-    ''' a success all return the same way.
+    ''' properties keep their previous values, so a miss and a success return the same way.
+    ''' Errors are logged and rethrown.
     ''' </summary>
     Public Overridable Sub Load(ByVal BookID As String)
         Try
@@ -116,7 +117,7 @@ Public MustInherit Class CMBankBookBase
                     Using reader As SqlDataReader = command.ExecuteReader()
                         If reader.Read() Then
                             ' BookID is read without a null check. A null here throws before
-                            ' any property is set, and the error is only logged.
+                            ' any property is set, and the error is logged and rethrown.
                             Me.BookID = reader.GetString(reader.GetOrdinal("BookID"))
                             Me.BookCode = If(reader.IsDBNull(reader.GetOrdinal("BookCode")), String.Empty, reader.GetString(reader.GetOrdinal("BookCode")))
                             Me.BookName = If(reader.IsDBNull(reader.GetOrdinal("BookName")), String.Empty, reader.GetString(reader.GetOrdinal("BookName")))
@@ -137,18 +138,21 @@ Public MustInherit Class CMBankBookBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 #End Region
 
 #Region "Methods: Public Virtual"
     ''' <summary>
-    ''' Save does not clear IsNew after an Insert, so the flag keeps selecting Insert until the
-    ''' caller resets it.
+    ''' Save clears IsNew after a successful Insert, so a later Save on the same object runs
+    ''' Update.
     ''' </summary>
     Public Function Save() As Boolean
         If IsNew Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then IsNew = False
+            Return inserted
         Else
             Return Update()
         End If
@@ -227,8 +231,8 @@ Public MustInherit Class CMBankBookBase
     End Function
 
     ''' <summary>
-    ''' Shared, so no loaded object is needed. Errors are only logged, and deleting a BookID
-    ''' that does not exist is not reported.
+    ''' Shared, so no loaded object is needed. Errors are logged and rethrown, but deleting a
+    ''' BookID that does not exist is not reported.
     ''' </summary>
     Public Shared Sub [Remove](ByVal BookID As String)
         Try
@@ -242,6 +246,7 @@ Public MustInherit Class CMBankBookBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
 #End Region

@@ -109,7 +109,7 @@ Public Class CMBankBook
     End Function
 
     ''' <summary>
-    ''' A failed check returns False, which reads as "no duplicate code".
+    ''' A failed check returns True, which reads as "duplicate code".
     ''' </summary>
     Public Shared Function ExisteByBookCode(ByVal BookID As String, ByVal BookCode As String) As Boolean
         Try
@@ -123,7 +123,7 @@ Public Class CMBankBook
                 End Using
             End Using
         Catch ex As Exception
-            log.Error("ExisteByBookCode", ex) : Return False
+            log.Error("ExisteByBookCode", ex) : Return True
         End Try
     End Function
     ''' <summary>
@@ -151,7 +151,7 @@ Public Class CMBankBook
         End Try
     End Function
     ''' <summary>
-    ''' Like ExisteByBookCode, an error returns False, which reads as "not taken".
+    ''' Like ExisteByBookCode, an error returns True, which reads as "taken".
     ''' </summary>
     Public Shared Function ExisteByPromptPay(ByVal BookID As String, ByVal PromptPay As String) As Boolean
         Try
@@ -165,7 +165,7 @@ Public Class CMBankBook
                 End Using
             End Using
         Catch ex As Exception
-            log.Error("ExisteByPromptPay", ex) : Return False
+            log.Error("ExisteByPromptPay", ex) : Return True
         End Try
     End Function
     Public Shared Function ExisteByBookName(ByVal BookID As String, ByVal BookName As String) As Boolean
@@ -176,7 +176,7 @@ Public Class CMBankBook
                     Command.CommandType = CommandType.StoredProcedure
                     Command.Parameters.AddWithValue("@BookID", BookID)
                     ' The name is trimmed, so leading or trailing spaces do not hide a duplicate.
-                    ' A Nothing name throws inside the Try and yields False.
+                    ' A Nothing name throws inside the Try and yields True.
                     Command.Parameters.AddWithValue("@BookName", BookName.Trim)
                     Dim vCount As Object = Command.ExecuteScalar()
                     ' ExecuteScalar gives Nothing when there are no rows and DBNull when the first
@@ -189,7 +189,7 @@ Public Class CMBankBook
                 End Using
             End Using
         Catch ex As Exception
-            log.Error("ExisteByBookName", ex) : Return False
+            log.Error("ExisteByBookName", ex) : Return True
         End Try
     End Function
 
@@ -211,13 +211,13 @@ Public Class CMBankBook
                 End Using
             End Using
         Catch ex As Exception
-            log.Error("ExisteByBookNameEng", ex) : Return False
+            log.Error("ExisteByBookNameEng", ex) : Return True
         End Try
     End Function
 
     ''' <summary>
-    ''' HaveUsed is a BigInt, so it is read as Int64. NULL and errors both return False, so a failed
-    ''' check reports the book as unused.
+    ''' HaveUsed is a BigInt, so it is read as Int64. NULL returns False; an error returns True, so
+    ''' a failed check reports the book as used.
     ''' </summary>
     Public Shared Function UsedBookID(BookID As String) As Boolean
         Try
@@ -237,7 +237,7 @@ Public Class CMBankBook
                 End Using
             End Using
         Catch ex As Exception
-            log.Error("UsedBookID", ex) : Return False
+            log.Error("UsedBookID", ex) : Return True
         End Try
     End Function
 End Class

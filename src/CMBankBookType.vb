@@ -5,7 +5,7 @@ Imports log4net
 
 ''' <summary>
 ''' Account type data access with shared lookups and duplicate checks. Each call opens its own
-''' connection, and failures are logged and mapped to 0, False or an empty string.
+''' connection, and failures are logged and mapped to 0, True or an empty string.
 ''' </summary>
 Public Class CMBankBookType
     Inherits CMBankBookTypeBase
@@ -66,8 +66,8 @@ Public Class CMBankBookType
 
     ''' <summary>
     ''' True when the procedure counts a match for this TypeID and TypeCode. TypeCode is not
-    ''' trimmed here, unlike the name checks. An error returns False, the same answer as "no
-    ''' duplicate".
+    ''' trimmed here, unlike the name checks. An error returns True, the same answer as
+    ''' "duplicate".
     ''' </summary>
     Public Shared Function ExisteByTypeCode(ByVal TypeID As String, ByVal TypeCode As String) As Boolean
         Try
@@ -82,7 +82,7 @@ Public Class CMBankBookType
             End Using
         Catch ex As Exception
             log.Error("ExisteByTypeCode", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -119,7 +119,7 @@ Public Class CMBankBookType
                     command.CommandType = CommandType.StoredProcedure
                     command.Parameters.AddWithValue("@TypeID", TypeID)
                     ' The name is trimmed before comparison. A Nothing TypeName throws on
-                    ' Trim, and the catch turns that into False.
+                    ' Trim, and the catch turns that into True.
                     command.Parameters.AddWithValue("@TypeName", TypeName.Trim())
                     Dim result As Object = command.ExecuteScalar()
                     ' A missing or null scalar reads as "no match" here instead of reaching
@@ -132,7 +132,7 @@ Public Class CMBankBookType
             End Using
         Catch ex As Exception
             log.Error("ExisteByTypeName", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -154,13 +154,13 @@ Public Class CMBankBookType
             End Using
         Catch ex As Exception
             log.Error("ExisteByTypeNameEng", ex)
-            Return False
+            Return True
         End Try
     End Function
 
     ''' <summary>
-    ''' Any positive HaveUsed count means the type is referenced. A null output or an error both
-    ''' return False, the same answer as "unused".
+    ''' Any positive HaveUsed count means the type is referenced. A null output returns False; an
+    ''' error returns True, the same answer as "used".
     ''' </summary>
     Public Shared Function UsedTypeID(ByVal TypeID As String) As Boolean
         Try
@@ -180,7 +180,7 @@ Public Class CMBankBookType
             End Using
         Catch ex As Exception
             log.Error("UsedTypeID", ex)
-            Return False
+            Return True
         End Try
     End Function
 

@@ -6,7 +6,8 @@ Imports log4net
 
 ''' <summary>
 ''' Base for bank book type records. Every database call opens its own connection and runs a
-''' stored procedure. Failures are logged and turned into a default result rather than thrown.
+''' stored procedure. Failures are logged. Existe, Load and Remove then rethrow them; the others
+''' turn them into a default result rather than throwing.
 ''' </summary>
 Public MustInherit Class CMBankBookTypeBase
 
@@ -149,8 +150,8 @@ Public MustInherit Class CMBankBookTypeBase
 #Region " Public Shared Methods "
 
     ''' <summary>
-    ''' True only when the procedure returns a count above zero. Any failure is logged and also
-    ''' yields False, so False can mean "absent" or "check failed".
+    ''' True only when the procedure returns a count above zero. Any failure is logged and
+    ''' rethrown, so False means only "absent".
     ''' </summary>
     Public Shared Function Existe(ByVal TypeID As String) As Boolean
 
@@ -167,6 +168,7 @@ Public MustInherit Class CMBankBookTypeBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
+            Throw
         Finally
         End Try
         Return False
@@ -236,17 +238,20 @@ Public MustInherit Class CMBankBookTypeBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         Finally
         End Try
     End Sub
 
     ''' <summary>
-    ''' IsNew is not cleared after a successful insert, so saving the same object again calls
-    ''' Insert again.
+    ''' IsNew is cleared after a successful insert, so saving the same object again calls
+    ''' Update.
     ''' </summary>
     Public Function Save() As Boolean
         If IsNew Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then IsNew = False
+            Return inserted
         End If
         Return Update()
     End Function
@@ -318,7 +323,7 @@ Public MustInherit Class CMBankBookTypeBase
     End Function
 
     ''' <summary>
-    ''' Errors are logged and not rethrown, so a caller cannot tell whether the delete happened.
+    ''' Errors are logged and rethrown, so a caller can tell when the delete failed.
     ''' </summary>
     Public Shared Sub Remove(ByVal TypeID As String)
         Try
@@ -332,6 +337,7 @@ Public MustInherit Class CMBankBookTypeBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         Finally
         End Try
     End Sub

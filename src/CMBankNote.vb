@@ -92,7 +92,7 @@ Public Class CMBankNote
     End Function
 
     ''' <summary>
-    ''' True only when the procedure's count is above zero. Errors give False.
+    ''' True when the procedure's count is above zero, and also on an error.
     ''' </summary>
     Public Shared Function ExisteByBankNoteCode(BankNoteID As String, BankNoteCode As String) As Boolean
         Try
@@ -107,7 +107,7 @@ Public Class CMBankNote
             End Using
         Catch ex As Exception
             log.Error("ExisteByBankNoteCode", ex)
-            Return False
+            Return True
         Finally
         End Try
     End Function
@@ -148,7 +148,7 @@ Public Class CMBankNote
                     command.CommandType = CommandType.StoredProcedure
                     command.Parameters.AddWithValue("@BankNoteID", BankNoteID)
                     ' The name is trimmed before the lookup, so " A " is checked as "A". A
-                    ' Nothing name throws here and the method returns False.
+                    ' Nothing name throws here and the method returns True.
                     command.Parameters.AddWithValue("@BankNoteName", BankNoteName.Trim())
                     Dim result = command.ExecuteScalar()
                     ' Guards against no row (Nothing) and a NULL count before the conversion.
@@ -160,7 +160,7 @@ Public Class CMBankNote
             End Using
         Catch ex As Exception
             log.Error("ExisteByBankNoteName", ex)
-            Return False
+            Return True
         Finally
         End Try
     End Function
@@ -184,7 +184,7 @@ Public Class CMBankNote
             End Using
         Catch ex As Exception
             log.Error("ExisteByBankNoteNameEng", ex)
-            Return False
+            Return True
         Finally
         End Try
     End Function

@@ -2,15 +2,16 @@ Imports Microsoft.Data.SqlClient
 
 ''' <summary>
 ''' Base for a denomination record. Shared members check, list and delete records; instance members
-''' load and save one record. Every database call catches its own exceptions, logs them and returns
-''' a fallback value, so callers cannot tell a failure from an empty or negative result.
+''' load and save one record. Every database call catches its own exceptions and logs them.
+''' Existe, Load and Remove then rethrow them; the others return a fallback value, so their callers
+''' cannot tell a failure from an empty or negative result.
 ''' </summary>
 Public MustInherit Class CMBankNoteBase
     Protected Shared ReadOnly log As log4net.ILog = log4net.LogManager.GetLogger(GetType(CMBankNoteBase))
 
     ''' <summary>
-    ''' Returns False both when no record matches and when the call fails. An empty scalar converts
-    ''' to 0 and so counts as absent.
+    ''' Returns False when no record matches; a failed call is logged and rethrown. An empty scalar
+    ''' converts to 0 and so counts as absent.
     ''' </summary>
     Public Shared Function Existe(ByVal BankNoteID As String) As Boolean
         Try
@@ -25,7 +26,7 @@ Public MustInherit Class CMBankNoteBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 
@@ -79,8 +80,8 @@ Public MustInherit Class CMBankNoteBase
 
 
     ''' <summary>
-    ''' If no row matches, every property keeps its previous value. Errors are logged and swallowed,
-    ''' so the caller cannot tell a miss from a failure.
+    ''' If no row matches, every property keeps its previous value. Errors are logged and rethrown,
+    ''' so the caller can tell a miss from a failure.
     ''' </summary>
     Public Overridable Sub Load(ByVal BankNoteID As String)
         Try
@@ -110,6 +111,7 @@ Public MustInherit Class CMBankNoteBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 
@@ -118,7 +120,9 @@ Public MustInherit Class CMBankNoteBase
     ''' </summary>
     Public Function Save() As Boolean
         If IsNew Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then IsNew = False
+            Return inserted
         Else
             Return Update()
         End If
@@ -193,7 +197,7 @@ Public MustInherit Class CMBankNoteBase
     End Function
 
     ''' <summary>
-    ''' Returns nothing and swallows errors, so the caller cannot tell whether a row was deleted.
+    ''' Returns nothing. Errors are logged and rethrown, so the caller can tell a failed delete.
     ''' </summary>
     Public Shared Sub Remove(ByVal BankNoteID As String)
         Try
@@ -207,6 +211,7 @@ Public MustInherit Class CMBankNoteBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
 

@@ -2,7 +2,7 @@ Imports Microsoft.Data.SqlClient
 Imports log4net
 
 ''' <summary>
-''' Shared queries for card records. Each one logs its failure and returns a fallback: 0, False,
+''' Shared queries for card records. Each one logs its failure and returns a fallback: 0, True,
 ''' String.Empty or Nothing.
 ''' </summary>
 Public Class CMCreditCard
@@ -96,15 +96,15 @@ Public Class CMCreditCard
                     m.CommandType = CommandType.StoredProcedure
                     m.Parameters.AddWithValue("@CardID", CardID)
                     m.Parameters.AddWithValue("@CardCode", CardCode)
-                    ' An empty result converts to 0 (False). A DBNull result throws, and that also
-                    ' ends in False.
+                    ' An empty result converts to 0 (False). A DBNull result throws, and that
+                    ' ends in True.
                     Dim result As Integer = Convert.ToInt32(m.ExecuteScalar)
                     Return result > 0
                 End Using
             End Using
         Catch ex As Exception
             log.Error("ExisteByCardCode", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -146,7 +146,7 @@ Public Class CMCreditCard
                     m.CommandType = CommandType.StoredProcedure
                     m.Parameters.AddWithValue("@CardID", CardID)
                     ' The name is trimmed but the CardID is not. A Nothing name throws here and
-                    ' the method returns False.
+                    ' the method returns True.
                     m.Parameters.AddWithValue("@CardName", CardName.Trim())
                     Dim result = m.ExecuteScalar
                     ' ExecuteScalar gives Nothing when there are no rows and DBNull for a NULL
@@ -160,7 +160,7 @@ Public Class CMCreditCard
             End Using
         Catch ex As Exception
             log.Error("ExisteByCardName", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -183,7 +183,7 @@ Public Class CMCreditCard
             End Using
         Catch ex As Exception
             log.Error("ExisteByCardNameEng", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -213,8 +213,8 @@ Public Class CMCreditCard
             End Using
         Catch ex As Exception
             log.Error("UsedCardID", ex)
-            ' An error returns False, the same value as "not in use".
-            Return False
+            ' An error returns True, the same value as "in use".
+            Return True
         End Try
     End Function
 #End Region

@@ -5,8 +5,8 @@ Imports log4net
 
 ''' <summary>
 ''' Base class for one row of the card type master. Every database call goes through a stored
-''' procedure on its own connection. Failures are logged and swallowed, never thrown, so callers
-''' only see False, Nothing or an unchanged object.
+''' procedure on its own connection. Failures are logged. Existe, Load and Remove then rethrow
+''' them; the others swallow them, so their callers only see False or Nothing.
 ''' </summary>
 Public MustInherit Class CMCreditCardBase
 
@@ -172,14 +172,14 @@ Public MustInherit Class CMCreditCardBase
 
                     cmd.Parameters.AddWithValue("@CardID", CardID)
 
-                    ' This returns False both when no row matches and when the query fails. A
-                    ' caller cannot tell "absent" from "error".
+                    ' This returns False when no row matches. A failed query is logged and
+                    ' rethrown, so a caller can tell "absent" from "error".
                     Return Convert.ToInt32(cmd.ExecuteScalar()) > 0
                 End Using
             End Using
         Catch ex As Exception
             log.[Error]("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 
@@ -224,12 +224,12 @@ Public MustInherit Class CMCreditCardBase
 
 
                     ' If no row matches, every property keeps its previous value and IsNew is
-                    ' not touched. A failed load is indistinguishable from a missing row.
+                    ' not touched. A failed load is logged and rethrown.
                     Using reader As SqlDataReader = cmd.ExecuteReader()
                         If reader.Read() Then
                             ' CardID is read without a DBNull check, so the procedure must
-                            ' return it non-null. Otherwise the exception is logged and no
-                            ' property changes, because this is the first assignment.
+                            ' return it non-null. Otherwise the exception is logged and
+                            ' rethrown before any property changes (this is the first one).
                             Me.CardID = reader.GetString(reader.GetOrdinal("CardID"))
                             Me.CardCode = If(reader.IsDBNull(reader.GetOrdinal("CardCode")), String.Empty, reader.GetString(reader.GetOrdinal("CardCode")))
                             Me.CardName = If(reader.IsDBNull(reader.GetOrdinal("CardName")), String.Empty, reader.GetString(reader.GetOrdinal("CardName")))
@@ -254,15 +254,18 @@ Public MustInherit Class CMCreditCardBase
 
         Catch ex As Exception
             log.[Error]("Load", ex)
+            Throw
         End Try
     End Sub
 
     ''' <summary>
-    ''' IsNew alone decides between insert and update. Save does not reset IsNew afterwards.
+    ''' IsNew alone decides between insert and update. Save clears IsNew after a successful insert.
     ''' </summary>
     Public Function Save() As Boolean
         If Me.IsNew Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then Me.IsNew = False
+            Return inserted
         Else
             Return Update()
         End If
@@ -337,8 +340,8 @@ Public MustInherit Class CMCreditCardBase
         End Try
     End Function
     ''' <summary>
-    ''' This reports nothing back. Errors are only logged, and deleting a CardID that does not
-    ''' exist gives no signal.
+    ''' This reports nothing back. Errors are logged and rethrown, but deleting a CardID that does
+    ''' not exist gives no signal.
     ''' </summary>
     Public Shared Sub Remove(ByVal CardID As String)
         Try
@@ -353,6 +356,7 @@ Public MustInherit Class CMCreditCardBase
             End Using
         Catch ex As Exception
             log.[Error]("Remove", ex)
+            Throw
         End Try
     End Sub
     ''' <summary>

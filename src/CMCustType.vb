@@ -204,7 +204,7 @@ Public Class CMCustType
 
 		Catch ex As Exception
 			log.Error("ExisteByTypeNameEng", ex)
-			Return False
+			Return True
 		End Try
 	End Function
 

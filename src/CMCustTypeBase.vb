@@ -145,13 +145,13 @@ Public MustInherit Class CMCustTypeBase
                     comm.CommandType = CommandType.StoredProcedure
                     comm.Parameters.AddWithValue("@TypeID", TypeID)
 
-                    ' No row converts to 0 and reads as not found. A failure also returns False.
+                    ' No row converts to 0 and reads as not found. A failure is rethrown.
                     Return Convert.ToInt32(comm.ExecuteScalar()) > 0
                 End Using
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 
@@ -190,8 +190,8 @@ Public MustInherit Class CMCustTypeBase
 #Region "Public methods"
 
     ''' <summary>
-    ''' Reads only the first matching row. When no row is found, or an error is logged, the
-    ''' properties keep whatever values they held before. IsNew is never changed here.
+    ''' Reads only the first matching row. When no row is found, the properties keep whatever
+    ''' values they held before. An error is logged and rethrown. IsNew is never changed here.
     ''' </summary>
     Public Overridable Sub Load(TypeID As String)
         Try
@@ -223,15 +223,18 @@ Public MustInherit Class CMCustTypeBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 
     ''' <summary>
-    ''' Neither path clears IsNew, so saving a new object twice calls Insert twice.
+    ''' A successful insert clears IsNew, so saving a new object twice calls Insert, then Update.
     ''' </summary>
     Public Function Save() As Boolean
         If Me.IsNew Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then Me.IsNew = False
+            Return inserted
         Else
             Return Update()
         End If
@@ -304,7 +307,7 @@ Public MustInherit Class CMCustTypeBase
     End Function
 
     ''' <summary>
-    ''' Failures are only logged, and the caller gets no result to check.
+    ''' Failures are logged and rethrown; the caller gets no result to check.
     ''' </summary>
     Public Shared Sub Remove(TypeID As String)
         Try
@@ -320,6 +323,7 @@ Public MustInherit Class CMCustTypeBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
 

@@ -1,8 +1,9 @@
 Imports Microsoft.Data.SqlClient
 ''' <summary>
 ''' Every method opens its own connection, calls one stored procedure and disposes both. Any
-''' exception is logged and turned into a fallback value (0, Nothing, empty string or False), so
-''' callers cannot tell a database failure from an empty result.
+''' exception is logged and turned into a fallback value (0, Nothing or empty string), so
+''' callers cannot tell a database failure from an empty result. The duplicate and in-use
+''' checks return True on a failure.
 ''' </summary>
 Public Class CMCustomer
     Inherits LorbeDor.DataAccess.CMCustomerBase
@@ -135,13 +136,13 @@ Public Class CMCustomer
 					cmd.Parameters.AddWithValue("@CustCode", CustCode)
                     ' If the procedure returns no row, ExecuteScalar gives Nothing and
                     ' Convert.ToInt32 turns it into 0, so the result is False. A DBNull would
-                    ' throw and also end as False through the catch.
+                    ' throw and end as True through the catch.
                     Return Convert.ToInt32(cmd.ExecuteScalar()) > 0
                 End Using
 			End Using
 		Catch ex As Exception
 			log.Error("ExisteByCustCode", ex)
-			Return False
+			Return True
 		End Try
 	End Function
 
@@ -180,7 +181,7 @@ Public Class CMCustomer
                     cmd.CommandType = CommandType.StoredProcedure
                     cmd.Parameters.AddWithValue("@CustID", CustID)
                     ' The name is trimmed so that leading or trailing spaces do not hide a
-                    ' duplicate. A Nothing name throws here and is reported as False.
+                    ' duplicate. A Nothing name throws here and is reported as True.
                     cmd.Parameters.AddWithValue("@CustName", CustName.Trim())
                     Dim result As Object = cmd.ExecuteScalar()
                     If result IsNot Nothing AndAlso result IsNot DBNull.Value Then
@@ -191,7 +192,7 @@ Public Class CMCustomer
             End Using
         Catch ex As Exception
             log.Error("ExisteByCustName", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -213,7 +214,7 @@ Public Class CMCustomer
             End Using
         Catch ex As Exception
             log.Error("ExisteByCustNameEng", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -226,13 +227,13 @@ Public Class CMCustomer
 					cmd.Parameters.AddWithValue("@CustID", CustID)
 					cmd.Parameters.AddWithValue("@CustTaxID", CustTaxID)
 					cmd.Parameters.AddWithValue("@BranchNo", BranchNo)
-                    ' A failed query also gives False, the same answer as "no duplicate".
+                    ' A failed query gives True, the same answer as "duplicate".
                     Return Convert.ToInt32(cmd.ExecuteScalar()) > 0
                 End Using
 			End Using
 		Catch ex As Exception
 			log.Error("ExisteByCustTaxID", ex)
-            Return False
+            Return True
 		End Try
     End Function
 
@@ -257,7 +258,7 @@ Public Class CMCustomer
 			End Using
 		Catch ex As Exception
 			log.Error("UsedCustID", ex)
-            Return False
+            Return True
 		End Try
 	End Function
 End Class

@@ -7,8 +7,8 @@ Public MustInherit Class CMCustomerBase
 
 	''' <summary>
 	''' One logger named after the base class is shared by all derived classes, so their entries
-	''' appear under this name. Every data method below logs its exception here; Existe and Load
-	''' then rethrow it, and the others swallow it.
+	''' appear under this name. Every data method below logs its exception here; Existe, Load and
+	''' Remove then rethrow it, and the others swallow it.
 	''' </summary>
 	Protected Shared ReadOnly log As log4net.ILog = log4net.LogManager.GetLogger(GetType(CMCustomerBase))
 
@@ -610,8 +610,8 @@ Public MustInherit Class CMCustomerBase
 	''' </summary>
 	''' <param name="CustID"></param>
 	Public Shared Sub Remove(CustID As String)
-		' Errors are logged and swallowed, and nothing is returned, so callers cannot tell whether
-		' a row was deleted.
+		' Errors are logged and rethrown. Nothing is returned, so callers cannot tell whether a
+		' row was deleted.
 		Try
 			Using con As New SqlConnection(DatabaseUtilities.ConnectionString)
 				con.Open()
@@ -625,6 +625,7 @@ Public MustInherit Class CMCustomerBase
 			End Using
 		Catch ex As Exception
 			log.Error("Remove", ex)
+			Throw
 		End Try
 	End Sub
 

@@ -2,8 +2,8 @@ Imports log4net
 Imports Microsoft.Data.SqlClient
 
 ''' <summary>
-''' Static helpers for shipment rows. Each method logs its exceptions and returns a default instead
-''' of throwing.
+''' Static helpers for shipment rows. Each method logs its exceptions; RemoveByCustID then rethrows,
+''' the others return a default (True for UsedShipmentID) instead of throwing.
 ''' </summary>
 Public Class CMCustomerShipment
     Inherits CMCustomerShipmentBase
@@ -60,8 +60,8 @@ Public Class CMCustomerShipment
     End Function
 
     ''' <summary>
-    ''' False means unused, a null output value, or a failed call. The output can be read only after
-    ''' ExecuteNonQuery.
+    ''' False means unused or a null output value; a failed call gives True. The output can be
+    ''' read only after ExecuteNonQuery.
     ''' </summary>
     Public Shared Function UsedShipmentID(ByVal ShipmentID As String) As Boolean
         Try
@@ -85,11 +85,11 @@ Public Class CMCustomerShipment
             End Using
         Catch ex As Exception
             CMCustomerShipmentBase.log.Error("UsedShipmentID", ex)
-            Return False
+            Return True
         End Try
     End Function
     ''' <summary>
-    ''' Failures are only logged. The caller cannot tell whether anything was deleted.
+    ''' Failures are logged and rethrown. The caller cannot tell whether anything was deleted.
     ''' </summary>
     Public Shared Sub RemoveByCustID(ByVal CustID As String)
         Try
@@ -103,6 +103,7 @@ Public Class CMCustomerShipment
             End Using
         Catch ex As Exception
             CMCustomerShipmentBase.log.Error("RemoveByCustID", ex)
+            Throw
         End Try
     End Sub
 

@@ -8,9 +8,9 @@ Public MustInherit Class CMCustomerShipmentBase
 #Region "	Members "
 
 	''' <summary>
-	''' Every database method here catches its own exceptions and logs them. Load then rethrows;
-	''' the others return a default (False, Nothing, or no value at all), and their callers see a
-	''' failure only through the return value or the log.
+	''' Every database method here catches its own exceptions and logs them. Load, Existe and
+	''' Remove then rethrow; the others return a default (False or Nothing), and their callers
+	''' see a failure only through the return value or the log.
 	''' </summary>
 	Protected Shared ReadOnly log As log4net.ILog = log4net.LogManager.GetLogger(GetType(CMCustomerShipmentBase))
 
@@ -188,8 +188,8 @@ Public MustInherit Class CMCustomerShipmentBase
 
 					sqlcommand.Parameters.AddWithValue("@ShipmentID", ShipmentID)
 
-					' A count of zero gives False. A database error also gives False, so "not
-					' found" and "failed" look the same to callers.
+					' A count of zero gives False. A database error is logged and rethrown, so
+					' "not found" and "failed" do not look the same to callers.
 					Return (Convert.ToInt32(sqlcommand.ExecuteScalar())) > 0
 
 				End Using
@@ -198,7 +198,7 @@ Public MustInherit Class CMCustomerShipmentBase
 
 		Catch ex As Exception
 			log.Error("Existe", ex)
-			Return False
+			Throw
 		End Try
 
 	End Function
@@ -290,11 +290,13 @@ Public MustInherit Class CMCustomerShipmentBase
 	End Sub
 
 	''' <summary>
-	''' Insert does not reset IsNew, so a second Save on the same object calls Insert again.
+	''' A successful Insert resets IsNew, so a second Save on the same object calls Update.
 	''' </summary>
 	Public Function Save() As Boolean
 		If IsNew Then
-			Return Insert()
+			Dim inserted As Boolean = Insert()
+			If inserted Then IsNew = False
+			Return inserted
 		Else
 			Return Update()
 		End If
@@ -383,8 +385,8 @@ Public MustInherit Class CMCustomerShipmentBase
 #Region "	Shared Remove Methods	"
 
 	''' <summary>
-	''' This returns no result, so callers cannot tell whether a row was deleted or the call
-	''' failed. Errors reach only the log.
+	''' This returns no result, so callers cannot tell whether a row was deleted. Errors are
+	''' logged and rethrown.
 	''' </summary>
 	Public Shared Sub Remove(ByVal ShipmentID As String)
 		Try
@@ -403,6 +405,7 @@ Public MustInherit Class CMCustomerShipmentBase
 
 		Catch ex As Exception
 			log.Error("Remove", ex)
+			Throw
 		End Try
 	End Sub
 #End Region

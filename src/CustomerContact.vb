@@ -2,8 +2,8 @@ Imports log4net
 Imports Microsoft.Data.SqlClient
 
 ''' <summary>
-''' Static helpers for contact rows. Every method catches its own exceptions, logs them and returns
-''' a default, so callers never see a database error thrown.
+''' Static helpers for contact rows. Every method catches its own exceptions and logs them.
+''' RemoveByCustID then rethrows; the others return a fallback value instead of throwing.
 ''' </summary>
 Public Class CMCustomerContact
     Inherits CMCustomerContactBase
@@ -86,11 +86,11 @@ Public Class CMCustomerContact
             End Using
         Catch ex As Exception
             CMCustomerContactBase.log.Error("UsedContactID", ex)
-            Return False
+            Return True
         End Try
     End Function
     ''' <summary>
-    ''' Failures are only logged. The caller cannot tell whether any rows were deleted.
+    ''' Failures are logged and rethrown to the caller.
     ''' </summary>
     Public Shared Sub RemoveByCustID(ByVal CustID As String)
         Try
@@ -104,6 +104,7 @@ Public Class CMCustomerContact
             End Using
         Catch ex As Exception
             CMCustomerContactBase.log.Error("RemoveByCustID", ex)
+            Throw
         End Try
     End Sub
 
@@ -245,7 +246,7 @@ Public MustInherit Class CMCustomerContactBase
     End Sub
 
     ''' <summary>
-    ''' Returns False when the call fails, as well as when no row matches.
+    ''' Returns False when no row matches. A failed call is logged and rethrown.
     ''' </summary>
     Public Shared Function Existe(ByVal ContactID As String) As Boolean
         Try
@@ -259,7 +260,7 @@ Public MustInherit Class CMCustomerContactBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 
@@ -305,7 +306,7 @@ Public MustInherit Class CMCustomerContactBase
                         ' column or a type mismatch, leaves the earlier fields already assigned.
                         If (oReader.Read) Then
                             ' ContactID has no null check. A NULL here throws, and the method then
-                            ' only logs it.
+                            ' logs and rethrows it.
                             Me.ContactID = oReader.GetString(oReader.GetOrdinal("ContactID"))
 
                             Me.CustID = If(oReader.IsDBNull(oReader.GetOrdinal("CustID")), String.Empty, oReader.GetString(oReader.GetOrdinal("CustID")))
@@ -332,17 +333,20 @@ Public MustInherit Class CMCustomerContactBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 
 
     ''' <summary>
-    ''' IsNew alone picks Insert or Update. Insert does not clear it, so a second Save on the same
-    ''' object calls Insert again.
+    ''' IsNew alone picks Insert or Update. A successful Insert clears it, so a second Save on the
+    ''' same object calls Update.
     ''' </summary>
     Public Function Save() As Boolean
         If (IsNew) Then
-            Save = Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then IsNew = False
+            Save = inserted
         Else
             Save = Update()
         End If
@@ -408,7 +412,7 @@ Public MustInherit Class CMCustomerContactBase
     End Function
 
     ''' <summary>
-    ''' Failures are only logged. The caller gets no result.
+    ''' Failures are logged and rethrown to the caller.
     ''' </summary>
     Public Shared Sub Remove(ByVal ContactID As String)
         Try
@@ -423,6 +427,7 @@ Public MustInherit Class CMCustomerContactBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
     ''' <summary>
