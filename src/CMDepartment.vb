@@ -112,8 +112,8 @@ Public Class CMDepartment
             End Using
         Catch ex As Exception
             log.Error("ExisteByDeptCode", ex)
-            ' A failure reads as "no duplicate", so a check built on this lets the value through.
-            Return False
+            ' A failure reads as a duplicate, so a check built on this stops the value.
+            Return True
         End Try
     End Function
 
@@ -155,7 +155,7 @@ Public Class CMDepartment
                     comm.CommandType = CommandType.StoredProcedure
                     comm.Parameters.AddWithValue("@DeptID", DeptID)
                     ' Surrounding spaces are trimmed before the comparison. A Nothing name throws
-                    ' here, and the method then returns False.
+                    ' here, and the method then returns True.
                     comm.Parameters.AddWithValue("@DeptName", DeptName.Trim())
 
                     Dim rValue As Object = comm.ExecuteScalar()
@@ -169,7 +169,7 @@ Public Class CMDepartment
             End Using
         Catch ex As Exception
             log.Error("ExisteByDeptName", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -193,7 +193,7 @@ Public Class CMDepartment
             End Using
         Catch ex As Exception
             log.Error("ExisteByDeptNameEng", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -221,8 +221,8 @@ Public Class CMDepartment
             End Using
         Catch ex As Exception
             log.Error("UsedDeptID", ex)
-            ' A failure reads as "not in use".
-            Return False
+            ' A failure reads as "in use".
+            Return True
         End Try
     End Function
 

@@ -137,13 +137,14 @@ Public MustInherit Class CMDepartmentBase
                 Using cm As New SqlCommand("CMExistsCMDepartment", cn)
                     cm.CommandType = CommandType.StoredProcedure
                     cm.Parameters.AddWithValue("@DeptID", DeptID)
-                    ' Any error is reported as the department not existing.
+                    ' Any error is logged and rethrown, not reported as the department missing.
                     result = Convert.ToInt32(cm.ExecuteScalar()) > 0
                 End Using
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
             result = False
+            Throw
         End Try
         Return result
     End Function
@@ -177,8 +178,8 @@ Public MustInherit Class CMDepartmentBase
     End Function
 
     ''' <summary>
-    ''' Load never touches IsNew and reports neither not-found nor failure, so the caller cannot
-    ''' tell either case from the call itself.
+    ''' Load never touches IsNew and does not report not-found, so the caller cannot tell that
+    ''' case from the call itself; a failure is logged and rethrown.
     ''' </summary>
     Public Overridable Sub Load(DeptID As String)
         Try
@@ -209,6 +210,7 @@ Public MustInherit Class CMDepartmentBase
             ' An exception part way through leaves the properties already assigned in place
             ' and the rest unchanged.
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 
@@ -281,7 +283,7 @@ Public MustInherit Class CMDepartmentBase
     End Function
 
     ''' <summary>
-    ''' Failures are logged and swallowed; the caller gets no sign of whether anything was
+    ''' Failures are logged and rethrown; the caller gets no sign of whether anything was
     ''' deleted.
     ''' </summary>
     Public Shared Sub Remove(DeptID As String)
@@ -296,6 +298,7 @@ Public MustInherit Class CMDepartmentBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
 

@@ -2,8 +2,8 @@ Imports Microsoft.Data.SqlClient
 
 ''' <summary>
 ''' Every query here opens its own connection, catches every exception, logs it and returns a
-''' fallback (0, False, String.Empty or Nothing), so a failed call and a genuine empty answer
-''' look the same to the caller.
+''' fallback (0, False, String.Empty or Nothing, or True for the duplicate and in-use checks), so
+''' a failed call and a genuine empty answer look the same to the caller.
 ''' </summary>
 Public Class CMEmployee
     Inherits CMEmployeeBase
@@ -104,7 +104,7 @@ Public Class CMEmployee
             End Using
         Catch ex As Exception
             log.Error("ExisteByEmpCode", ex)
-            result = False
+            result = True
         End Try
         Return result
     End Function
@@ -146,7 +146,7 @@ Public Class CMEmployee
                     cm.CommandType = CommandType.StoredProcedure
                     cm.Parameters.AddWithValue("@EmpID", EmpID)
                     ' Trimming stops leading or trailing spaces from hiding a duplicate; a
-                    ' Nothing name throws here and the method returns False.
+                    ' Nothing name throws here and the method returns True.
                     cm.Parameters.AddWithValue("@EmpName", EmpName.Trim())
                     Dim read As Object = cm.ExecuteScalar()
                     ' A missing or NULL scalar counts as no duplicate instead of reaching
@@ -160,7 +160,7 @@ Public Class CMEmployee
             End Using
         Catch ex As Exception
             log.Error("ExisteByEmpName", ex)
-            result = False
+            result = True
         End Try
         Return result
     End Function
@@ -185,7 +185,7 @@ Public Class CMEmployee
             End Using
         Catch ex As Exception
             log.Error("ExisteByEmpNameEng", ex)
-            result = False
+            result = True
         End Try
         Return result
     End Function
@@ -213,9 +213,9 @@ Public Class CMEmployee
             End Using
         Catch ex As Exception
             log.Error("UsedEmpID", ex)
-            ' A failed check reports the employee as unused, the same answer as a real "not
+            ' A failed check reports the employee as in use, so it is not taken for a real "not
             ' used".
-            result = False
+            result = True
         End Try
         Return result
     End Function

@@ -8,7 +8,7 @@ Imports log4net
 ''' <summary>
 ''' Base for employee records persisted through stored procedures. Most database methods catch
 ''' their own exceptions, log them and return a neutral result, so callers see False or
-''' Nothing; Load and Remove log the exception and then rethrow it.
+''' Nothing; Existe, Load and Remove log the exception and then rethrow it.
 ''' </summary>
 Public MustInherit Class CMEmployeeBase
        ''' <summary>
@@ -314,8 +314,8 @@ Public MustInherit Class CMEmployeeBase
 	End Sub
 
 	''' <summary>
-	''' False means either no matching row or a failed query; the two cases are not told apart.
-	''' A missing scalar gives Nothing, which Convert.ToInt32 turns into 0.
+	''' False means no matching row; a failed query is logged and rethrown. A missing scalar
+	''' gives Nothing, which Convert.ToInt32 turns into 0.
 	''' </summary>
 	Public Shared Function Existe(EmpID As String) As Boolean
 		Try
@@ -329,7 +329,7 @@ Public MustInherit Class CMEmployeeBase
 			End Using
            Catch ex As Exception
                log.[Error]("Existe", ex)
-               Return False
+               Throw
 		End Try
 	End Function
 
@@ -419,12 +419,14 @@ Public MustInherit Class CMEmployeeBase
 	End Sub
 
 	''' <summary>
-	''' IsNew is never cleared here or in Insert. After a successful insert, another Save
-	''' inserts again unless the caller sets IsNew to False.
+	''' IsNew is cleared here after a successful insert, so another Save on the same object
+	''' runs Update.
 	''' </summary>
 	Public Function Save() As Boolean
 		If Me.IsNew Then
-			Return Insert()
+			Dim inserted As Boolean = Insert()
+			If inserted Then Me.IsNew = False
+			Return inserted
 		Else
 			Return Update()
 		End If

@@ -16,7 +16,7 @@ Public Class CMFormLayout
     End Function
 
     ''' <summary>
-    ''' Errors are only logged and not passed on to the caller.
+    ''' Errors are logged and passed on to the caller.
     ''' </summary>
     Public Shared Sub RemoveByMenuID(ByVal MenuID As String)
         Try
@@ -30,6 +30,7 @@ Public Class CMFormLayout
             End Using
         Catch ex As Exception
             log.Error("RemoveByMenuID", ex)
+            Throw
         End Try
     End Sub
 

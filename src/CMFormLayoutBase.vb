@@ -168,10 +168,12 @@ Public MustInherit Class CMFormLayoutBase
     ''' </summary>
     ''' <returns>True if the operation has been successful, else false.</returns>
     Public Function Save() As Boolean
-        ' IsNew is not cleared here or in Insert, so calling Save again on the same object
-        ' with IsNew still True calls Insert again.
+        ' IsNew is cleared here after a successful insert, so calling Save again on the same
+        ' object calls Update.
         If _IsNew Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then _IsNew = False
+            Return inserted
         Else
             Return Update()
         End If

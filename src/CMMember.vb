@@ -2,7 +2,7 @@ Imports Microsoft.Data.SqlClient
 
 ''' <summary>
 ''' Data access for CMMember rows. Every method logs and swallows its own exceptions, then
-''' returns a fallback (0, Nothing, empty string, False, or True for the member code and
+''' returns a fallback (0, Nothing, empty string, False, or True for the duplicate and
 ''' in-use checks), so callers cannot tell a database
 ''' failure from an empty result.
 ''' </summary>
@@ -123,7 +123,7 @@ End Function
             End Using
         Catch ex As Exception
             CMMemberBase.log.Error("ExisteByCardCode", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -150,7 +150,7 @@ End Function
             End Using
         Catch ex As Exception
             CMMemberBase.log.Error("ExisteByMemberCardID", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -192,7 +192,7 @@ Using _Connection As New SqlConnection(DatabaseUtilities.ConnectionString)
 		_Command.CommandType = CommandType.StoredProcedure
 		_Command.Parameters.AddWithValue("@MemberID", MemberID)
 		' The name is trimmed so surrounding spaces cannot hide a duplicate. A
-		' Nothing name throws inside the Try and yields False.
+		' Nothing name throws inside the Try and yields True.
 		_Command.Parameters.AddWithValue("@MemberName", MemberName.Trim)
 
 		Dim result As Object = _Command.ExecuteScalar()
@@ -207,7 +207,7 @@ Using _Connection As New SqlConnection(DatabaseUtilities.ConnectionString)
 End Using
 Catch ex As Exception
             CMMemberBase.log.Error("ExisteByMemberName", ex)
-            Return False
+            Return True
         End Try
 End Function
 
@@ -231,7 +231,7 @@ Using _Connection As New SqlConnection(DatabaseUtilities.ConnectionString)
             End Using
         Catch ex As Exception
             CMMemberBase.log.Error("ExisteByMemberNameEng", ex)
-            Return False
+            Return True
         End Try
     End Function
 

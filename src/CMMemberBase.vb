@@ -3,8 +3,8 @@ Imports log4net
 
 ''' <summary>
 ''' Base for a member record: one instance holds one row and maps it to the CM*CMMember stored
-''' procedures. Every data method catches its own exceptions and logs them. Load and Remove
-''' then rethrow; the others report failure through their return value.
+''' procedures. Every data method catches its own exceptions and logs them. Existe, Load and
+''' Remove then rethrow; the others report failure through their return value.
 ''' </summary>
 Public MustInherit Class CMMemberBase
     
@@ -371,8 +371,8 @@ IsNew = False
     End Sub
     
     ''' <summary>
-    ''' Returns False both when no row matches and when the query fails, so False alone does not
-    ''' prove the member is absent. A result that converts to zero or less also counts as
+    ''' Returns False when no row matches; a failed query is logged and rethrown, so False means
+    ''' the member is absent. A result that converts to zero or less also counts as
     ''' absent.
     ''' </summary>
     Public Shared Function Existe(ByVal MemberID As String) As Boolean
@@ -396,7 +396,7 @@ IsNew = False
             Return result
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
     
@@ -498,12 +498,14 @@ IsNew = False
     End Sub
     
     ''' <summary>
-    ''' Chooses Insert or Update by IsNew alone. IsNew is not cleared after a successful insert,
-    ''' so a second Save on the same object calls Insert again.
+    ''' Chooses Insert or Update by IsNew alone. IsNew is cleared after a successful insert,
+    ''' so a second Save on the same object calls Update.
     ''' </summary>
     Public Function Save() As Boolean
         If IsNew Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then IsNew = False
+            Return inserted
         Else
             Return Update()
         End If

@@ -93,7 +93,7 @@ Public Class CMMemberType
     End Function
 
     ''' <summary>
-    ''' Returns False both when nothing matches and when the call fails.
+    ''' Returns False when nothing matches and True when the call fails.
     ''' </summary>
     Public Shared Function ExisteByTypeCode(ByVal TypeID As String, ByVal TypeCode As String) _
            As Boolean
@@ -105,13 +105,13 @@ Public Class CMMemberType
                     cmd.Parameters.AddWithValue("@TypeID", TypeID)
                     cmd.Parameters.AddWithValue("@TypeCode", TypeCode)
                     ' A missing result converts to 0 and gives False. A DBNull result throws
-                    ' and is also returned as False.
+                    ' and is returned as True.
                     Return Convert.ToInt32(cmd.ExecuteScalar) > 0
                 End Using
             End Using
         Catch ex As Exception
             log.Error("ExisteByTypeCode", ex)
-            Return False
+            Return True
         End Try
 
     End Function
@@ -155,7 +155,7 @@ Public Class CMMemberType
                     cmd.Parameters.AddWithValue("@TypeID", TypeID)
 
                     ' Only the name is trimmed, so "Gold " is checked as "Gold". A Nothing
-                    ' name throws here and the method returns False.
+                    ' name throws here and the method returns True.
                     cmd.Parameters.AddWithValue("@TypeName", TypeName.Trim())
                     Dim res = cmd.ExecuteScalar
                     ' Nothing and DBNull are both treated as no match.
@@ -168,7 +168,7 @@ Public Class CMMemberType
             End Using
         Catch ex As Exception
             log.Error("ExisteByTypeName", ex)
-            Return False
+            Return True
         End Try
 
     End Function
@@ -193,7 +193,7 @@ Public Class CMMemberType
             End Using
         Catch ex As Exception
             log.Error("ExisteByTypeNameEng", ex)
-            Return False
+            Return True
         End Try
 
     End Function
@@ -229,7 +229,7 @@ Public Class CMMemberType
             End Using
         Catch ex As Exception
             log.Error("UsedTypeID", ex)
-            Return False
+            Return True
         End Try
 
     End Function

@@ -3,8 +3,8 @@ Imports System.Data
 
 ''' <summary>
 ''' Base class for one membership-type row. Every database call opens its own connection and
-''' runs a stored procedure. Failures are logged and returned as False, Nothing or an unchanged
-''' object; they are not thrown.
+''' runs a stored procedure. Failures are logged; Existe, Load and Remove then rethrow them,
+''' and the other calls return False or Nothing.
 ''' </summary>
 Public MustInherit Class CMMemberTypeBase
 
@@ -215,8 +215,8 @@ Public MustInherit Class CMMemberTypeBase
 
     ''' <summary>
     ''' Returns True only when the procedure's scalar is greater than zero. A null result
-    ''' converts to 0 and gives False. Any error is logged and also gives False, so False does
-    ''' not prove the row is absent.
+    ''' converts to 0 and gives False. Any error is logged and rethrown, so False means the row
+    ''' is absent.
     ''' </summary>
     Public Shared Function Existe(ByVal TypeID As String) As Boolean
         Try
@@ -233,7 +233,7 @@ Public MustInherit Class CMMemberTypeBase
             End Using
         Catch ex As System.Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function '" Existe "
 
@@ -268,9 +268,9 @@ Public MustInherit Class CMMemberTypeBase
     End Function '" GetAllCMMemberType "
 
     ''' <summary>
-    ''' Fills this object from the row with the given TypeID. If no row comes back, or an error
-    ''' is logged, the properties keep their earlier values, so the caller cannot tell not-found
-    ''' from failure. IsNew is left unchanged.
+    ''' Fills this object from the row with the given TypeID. If no row comes back, the
+    ''' properties keep their earlier values; an error is logged and rethrown, so the caller can
+    ''' tell not-found from failure. IsNew is left unchanged.
     ''' </summary>
     Public Overridable Sub Load(ByVal TypeID As String)
 
@@ -315,6 +315,7 @@ Public MustInherit Class CMMemberTypeBase
             End Using
         Catch ex As System.Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub '" Load "
 
@@ -323,12 +324,14 @@ Public MustInherit Class CMMemberTypeBase
 #Region " Public Methods "
 
     ''' <summary>
-    ''' IsNew alone chooses the procedure, and neither path changes it afterwards. Repeated Save
-    ''' calls therefore keep running the same procedure.
+    ''' IsNew alone chooses the procedure. A successful insert clears it, so a later Save on
+    ''' the same object runs the update procedure.
     ''' </summary>
     Public Function Save() As Boolean
         If IsNew Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then IsNew = False
+            Return inserted
         Else
             Return Update()
         End If
@@ -416,7 +419,7 @@ Public MustInherit Class CMMemberTypeBase
     End Function '" Update "
 
     ''' <summary>
-    ''' Errors are logged and swallowed, so the caller gets no signal whether anything was
+    ''' Errors are logged and rethrown. The caller still gets no signal whether anything was
     ''' deleted.
     ''' </summary>
     Public Shared Sub Remove(ByVal TypeID As String)
@@ -434,6 +437,7 @@ Public MustInherit Class CMMemberTypeBase
             End Using
         Catch ex As System.Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub '" Remove "
 

@@ -6,8 +6,9 @@ Imports log4net
 ''' places, costing, member and vendor terms, product defaults, till screen flags, e-mail and
 ''' messaging settings and e-receipt handling. Each data method opens its own connection, calls
 ''' one stored procedure and closes the connection before it returns. Failures are written to
-''' the one shared logger, which is named after this base class for every derived type. They do
-''' not reach the caller, who sees only False, Nothing or an unchanged object.
+''' the one shared logger, which is named after this base class for every derived type. Existe,
+''' Load and Remove then rethrow them; from the other methods the caller sees only False or
+''' Nothing.
 ''' </summary>
 Public MustInherit Class CMOptionBase
 
@@ -950,9 +951,9 @@ Public MustInherit Class CMOptionBase
 #Region "CRUD Methods"
 
     ''' <summary>
-    ''' Returns True when the procedure's scalar result converts to a number above zero. A False
-    ''' result has several causes that look the same to the caller: no matching row, an error
-    ''' while connecting or running, or a result that cannot be converted.
+    ''' Returns True when the procedure's scalar result converts to a number above zero, and
+    ''' False when no row matches. An error while connecting or running, or a result that cannot
+    ''' be converted, is logged and rethrown.
     ''' </summary>
     Public Shared Function Existe(ByVal OptionID As String) As Boolean
 
@@ -974,7 +975,7 @@ Public MustInherit Class CMOptionBase
             ' The error is logged under the method name only. The OptionID is not written to
             ' the log.
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
 
     End Function
@@ -1151,10 +1152,12 @@ Public MustInherit Class CMOptionBase
     ''' </summary>
     Public Function Save() As Boolean
 
-        ' IsNew is not reset after a successful Insert. A second Save on the same object calls
-        ' Insert again unless the caller clears the flag.
+        ' IsNew is reset after a successful Insert. A second Save on the same object calls
+        ' Update.
         If IsNew Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then IsNew = False
+            Return inserted
         Else
             Return Me.Update()
         End If
@@ -1390,8 +1393,8 @@ Public MustInherit Class CMOptionBase
     End Function
 
     ''' <summary>
-    ''' Deletes the row for OptionID. There is no return value, and errors are only logged, so
-    ''' the caller cannot tell a deleted row from a missing one or from a failed call.
+    ''' Deletes the row for OptionID. There is no return value, so the caller cannot tell a
+    ''' deleted row from a missing one. Errors are logged and rethrown.
     ''' </summary>
     Public Shared Sub Remove(ByVal OptionID As String)
 
@@ -1409,8 +1412,9 @@ Public MustInherit Class CMOptionBase
             End Using
 
         Catch ex As Exception
-            ' The failure stops here. Nothing is rethrown to the caller.
+            ' The failure is logged and rethrown to the caller.
             log.Error("Remove", ex)
+            Throw
         End Try
 
     End Sub

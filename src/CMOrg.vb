@@ -110,14 +110,14 @@ Public Class CMOrg
                        objCommand.Parameters.AddWithValue("@OrgID", CType(OrgID, String))
                        objCommand.Parameters.AddWithValue("@OrgCode", CType(OrgCode, String))
                        ' Any positive count means the code is in use. A null scalar converts to 0
-                       ' (False). A DBNull result throws and is caught, so it also yields False.
+                       ' (False). A DBNull result throws and is caught, so it yields True.
                        Return (Convert.ToInt32(objCommand.ExecuteScalar()) > 0)
                    End Using
                End Using
            Catch ex As Exception
-               ' A failed query reports False, the same answer as an unused code.
+               ' A failed query reports True, so the code reads as taken.
                log.Error("ExisteByOrgCode", ex)
-               Return False
+               Return True
            End Try
        End Function
 

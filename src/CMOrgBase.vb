@@ -368,9 +368,8 @@ Public Shared Function Existe(OrgID As String) As Boolean
 		End Using
 	Catch ex As Exception
 		log.Error("Existe", ex)
-		' Nothing in a Boolean function is False. Any error therefore looks the same to the caller
-		' as "not found".
-		Return Nothing
+		' Any error is rethrown, so it does not look to the caller like "not found".
+		Throw
 	End Try
 
 End Function
@@ -426,7 +425,7 @@ Public Overridable Sub Load(OrgID As String)
 				Using reader As SqlDataReader = command.ExecuteReader()
 					If reader.Read() Then
 						' OrgID has no NULL check. A NULL here makes GetString throw, which is
-						' caught and logged, and the instance is left unchanged.
+						' logged and rethrown, and the instance is left unchanged.
 						Me.OrgID = reader.GetString(reader.GetOrdinal("OrgID"))
                         ' A NULL column becomes String.Empty. Because Save writes blank strings as
                         ' NULL, a value such as "   " comes back from a save and reload as "".
@@ -468,9 +467,10 @@ Public Overridable Sub Load(OrgID As String)
 			End Using
 		End Using
 	Catch ex As Exception
-		' Load has no return value. A failure is only logged, so the caller can't tell a failed
-		' load from a missing row.
+		' Load has no return value. A failure is logged and rethrown, so the caller can tell a
+		' failed load from a missing row.
 		log.Error("Load", ex)
+		Throw
 	End Try
 End Sub
 
@@ -479,10 +479,12 @@ End Sub
 #Region "Save Method"
 '" Insert or update the current instance based on the value of IsNew "
 Public Function Save() As Boolean
-	' IsNew is the only thing that chooses between insert and update. Neither path changes IsNew
-	' afterwards, so saving twice with IsNew True runs Insert both times.
+	' IsNew is the only thing that chooses between insert and update. A successful insert clears
+	' IsNew, so saving again runs Update.
 	If (Me.IsNew) Then
-		Return Insert()
+		Dim inserted As Boolean = Insert()
+		If inserted Then Me.IsNew = False
+		Return inserted
 	Else
 		Return Update()
 	End If
@@ -615,7 +617,7 @@ End Function
 'Deletes a CMOrg from the database
 '</summary>
 Public Shared Sub Remove(OrgID As String)
-	' No result reaches the caller. A failed delete is only logged.
+	' No result reaches the caller. A failed delete is logged and rethrown.
 	Try
 		Using connection As New SqlConnection(DatabaseUtilities.ConnectionString)
 			connection.Open()
@@ -627,6 +629,7 @@ Public Shared Sub Remove(OrgID As String)
 		End Using
 	Catch ex As Exception
 		log.Error("Remove", ex)
+		Throw
 	End Try
 End Sub
 

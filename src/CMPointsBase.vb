@@ -328,7 +328,9 @@ Public MustInherit Class CMPointsBase
 		' The constructor leaves IsNew False, so a record not yet stored must have IsNew set
 		' to True, or Save runs Update instead of Insert.
 		If Me.IsNew Then
-			Return Insert()
+			Dim inserted As Boolean = Insert()
+			If inserted Then Me.IsNew = False
+			Return inserted
 		Else
 			Return Update()
 		End If

@@ -177,7 +177,7 @@ As String
                     cm.CommandType = CommandType.StoredProcedure
                     cm.Parameters.AddWithValue("@ProductID", ProductID)
                     ' The name is trimmed before the check, so leading or trailing spaces do not
-                    ' hide a duplicate. A Nothing name throws at Trim and the catch returns False.
+                    ' hide a duplicate. A Nothing name throws at Trim and the catch returns True.
                     cm.Parameters.AddWithValue("@ProductName", ProductName.Trim)
 
                     Return Convert.ToInt32(cm.ExecuteScalar) > 0
@@ -185,7 +185,7 @@ As String
             End Using
         Catch ex As Exception
             log.Error("ExisteByProductName", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -205,7 +205,7 @@ As String
             End Using
         Catch ex As Exception
             log.Error("ExisteByProductNameEng", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -341,7 +341,7 @@ As String
             End Using
         Catch ex As Exception
             log.Error("ExisteByProductBarCode", ex)
-            Return False
+            Return True
         End Try
     End Function
 

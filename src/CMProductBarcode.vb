@@ -66,8 +66,9 @@ Public Class CMProductBarcode
                 End Using
             End Using
         Catch exp As Exception
-            ' Errors are only logged, so callers cannot tell whether any rows were deleted.
+            ' Errors are logged and rethrown, so callers can tell when the delete failed.
             log.Error("RemoveByProductID", exp)
+            Throw
         End Try
     End Sub
 End Class

@@ -51,8 +51,8 @@ Public MustInherit Class CMProductBarcodeBase
 			End Using
 		Catch ex As Exception
 			log.Error("Existe", ex)
-			' A database error returns False, the same result as "not found".
-			Return False
+			' A database error is rethrown, so False means only "not found".
+			Throw
 		End Try
 	End Function
 
@@ -82,7 +82,7 @@ Public MustInherit Class CMProductBarcodeBase
 	End Function
 
 	''' <summary>
-	''' Errors are logged and swallowed, so the caller cannot tell a failed load from a
+	''' Errors are logged and rethrown, so the caller can tell a failed load from a
 	''' successful one.
 	''' </summary>
 	Public Overridable Sub Load(BCID As String)
@@ -98,8 +98,8 @@ Public MustInherit Class CMProductBarcodeBase
 						' was missing.
 						If dr.Read() Then
 							' BCID is read without a null check. A NULL BCID throws, the
-							' exception is logged, and the fields assigned before it keep
-							' their new values.
+							' exception is logged and rethrown, and the fields assigned before
+							' it keep their new values.
 							Me.BCID = dr.GetString(dr.GetOrdinal("BCID"))
 							ProductID = If(dr.IsDBNull(dr.GetOrdinal("ProductID")), String.Empty, dr.GetString(dr.GetOrdinal("ProductID")))
 							BarCode = If(dr.IsDBNull(dr.GetOrdinal("BarCode")), String.Empty, dr.GetString(dr.GetOrdinal("BarCode")))
@@ -132,6 +132,7 @@ Public MustInherit Class CMProductBarcodeBase
 			End Using
 		Catch ex As Exception
 			log.Error("Load", ex)
+			Throw
 		End Try
 	End Sub
 
@@ -142,7 +143,9 @@ Public MustInherit Class CMProductBarcodeBase
 	''' </summary>
 	Public Function Save() As Boolean
 		If Me.IsNew Then
-			Return Insert()
+			Dim inserted As Boolean = Insert()
+			If inserted Then Me.IsNew = False
+			Return inserted
 		Else
 			Return Update()
 		End If
@@ -237,7 +240,7 @@ Public MustInherit Class CMProductBarcodeBase
 	End Function
 
 	''' <summary>
-	''' Errors are only logged. Callers get no result telling them whether a row was deleted.
+	''' Errors are logged and rethrown, so callers can tell when the delete failed.
 	''' </summary>
 	Public Shared Sub Remove(BCID As String)
 		Try
@@ -251,6 +254,7 @@ Public MustInherit Class CMProductBarcodeBase
 			End Using
 		Catch ex As Exception
 			log.Error("Remove", ex)
+			Throw
 		End Try
 	End Sub
 

@@ -8,8 +8,8 @@ Imports Microsoft.Data.SqlClient
 ''' <summary>
 ''' Base for product records. Properties map one to one onto columns of the product stored
 ''' procedures, and the Shared members work without an instance. Every database method opens its own
-''' connection and catches all exceptions, so failures appear only as False, Nothing, or unchanged
-''' values, never as thrown errors.
+''' connection and logs every exception. Existe, Load and Remove then rethrow it; the other methods
+''' report failure only as False or Nothing.
 ''' </summary>
 Public MustInherit Class CMProductBase
 
@@ -556,10 +556,10 @@ Public MustInherit Class CMProductBase
                 End Using
             End Using
         Catch ex As Exception
-            ' Every error, including a lost connection, is reported as False, the same value as
-            ' "not found". Do not read False as proof that the ProductID is free.
+            ' Every error, including a lost connection, is logged and rethrown, so False means
+            ' only "not found".
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
     ''' <summary>
@@ -596,8 +596,8 @@ Public MustInherit Class CMProductBase
     End Function
 
     ''' <summary>
-    ''' Errors are logged and swallowed, so a failed Load looks the same to the caller as a
-    ''' successful one. An exception partway through the row leaves earlier fields updated and later
+    ''' Errors are logged and rethrown, so the caller can tell a failed Load from a successful
+    ''' one. An exception partway through the row leaves earlier fields updated and later
     ''' fields unchanged, which can produce a mix of old and new values.
     ''' </summary>
     Public Overridable Overloads Sub Load(ByVal ProductID As String)
@@ -615,8 +615,8 @@ Public MustInherit Class CMProductBase
                             ' Me is required here because the parameter named ProductID shadows
                             ' the property. Without it, the value would be assigned to the
                             ' parameter and the object's ProductID would stay unchanged. ProductID
-                            ' has no DBNull check; a NULL throws, the Catch logs it, and fields
-                            ' from ProductCode onward keep their previous values.
+                            ' has no DBNull check; a NULL throws, the Catch logs and rethrows it,
+                            ' and fields from ProductCode onward keep their previous values.
                             Me.ProductID = reader.GetString(reader.GetOrdinal("ProductID"))
                             ProductCode = If(reader.IsDBNull(reader.GetOrdinal("ProductCode")), String.Empty, reader.GetString(reader.GetOrdinal("ProductCode")))
                             ProductName = If(reader.IsDBNull(reader.GetOrdinal("ProductName")), String.Empty, reader.GetString(reader.GetOrdinal("ProductName")))
@@ -676,6 +676,7 @@ Public MustInherit Class CMProductBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
     ''' <summary>
@@ -685,7 +686,9 @@ Public MustInherit Class CMProductBase
     Public Function Save() As Boolean
         If IsNew Then
             ' Insert is Private, so Save is the only way to add a product.
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then IsNew = False
+            Return inserted
         Else
             ' The Update branch is also reached for a new object whose IsNew flag was never set to
             ' True.
@@ -846,8 +849,8 @@ Public MustInherit Class CMProductBase
         End Try
     End Function
     ''' <summary>
-    ''' Errors are logged and swallowed, so the caller cannot tell whether a row was deleted, no row
-    ''' matched, or the call failed.
+    ''' Errors are logged and rethrown, so the caller can tell a failed call. A delete that matched
+    ''' no row still looks the same as one that deleted a row.
     ''' </summary>
     Public Shared Sub Remove(ByVal ProductID As String)
         Try
@@ -861,6 +864,7 @@ Public MustInherit Class CMProductBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
     ''' <summary>

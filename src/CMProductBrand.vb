@@ -3,8 +3,8 @@ Imports Microsoft.Data.SqlClient
 ''' <summary>
 ''' Static helpers over the brand stored procedures. Each call opens and closes its own
 ''' connection, so an existence check and a later Save run as separate round trips. Failures
-''' never reach the caller: they are logged and turned into 0, Nothing, an empty string or
-''' False.
+''' never reach the caller: they are logged and turned into 0, Nothing, an empty string, or
+''' True from the duplicate and in-use checks.
 ''' </summary>
 Public Class CMProductBrand
     Inherits CMProductBrandBase
@@ -123,13 +123,13 @@ Public Class CMProductBrand
                     cmd.Parameters.AddWithValue("@BrandCode", BrandCode)
 
                     ' A count above zero means the code is taken. A DBNull result makes
-                    ' Convert.ToInt32 throw, which is caught and reported as False.
+                    ' Convert.ToInt32 throw, which is caught and reported as True.
                     Return Convert.ToInt32(cmd.ExecuteScalar()) > 0
                 End Using
             End Using
         Catch ex As Exception
             log.Error("ExisteByBrandCode", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -179,7 +179,7 @@ Public Class CMProductBrand
 
                     cmd.Parameters.AddWithValue("@BrandID", BrandID)
                     ' Only the name is trimmed, so " ABC " is checked as "ABC". A Nothing name
-                    ' throws here, and the method returns False.
+                    ' throws here, and the method returns True.
                     cmd.Parameters.AddWithValue("@BrandName", BrandName.Trim())
 
                     Dim objResult As Object = cmd.ExecuteScalar()
@@ -194,7 +194,7 @@ Public Class CMProductBrand
             End Using
         Catch ex As Exception
             log.Error("ExisteByBrandName", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -225,7 +225,7 @@ Public Class CMProductBrand
             End Using
         Catch ex As Exception
             log.Error("ExisteByBrandNameEng", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -248,8 +248,8 @@ Public Class CMProductBrand
 
                     cmd.ExecuteNonQuery()
                     Dim obj As Object = cmd.Parameters("@HaveUsed").Value
-                    ' A NULL count and a failed call both return False, the same answer as an
-                    ' unused brand.
+                    ' A NULL count returns False, the same answer as an unused brand; a failed
+                    ' call returns True, so the brand reads as in use.
                     If obj IsNot DBNull.Value Then
                         Return Convert.ToInt64(obj) > 0
                     Else
@@ -259,7 +259,7 @@ Public Class CMProductBrand
             End Using
         Catch ex As Exception
             log.Error("UsedBrandID", ex)
-            Return False
+            Return True
         End Try
     End Function
 

@@ -173,14 +173,14 @@ Public MustInherit Class CMProductBrandBase
 
                     cmd.Parameters.AddWithValue("@BrandID", BrandID)
 
-                    ' No row gives 0 and so False. A DBNull scalar throws, is logged and also
-                    ' returns False.
+                    ' No row gives 0 and so False. A DBNull scalar throws, is logged and
+                    ' rethrown.
                     Return Convert.ToInt32(cmd.ExecuteScalar()) > 0
                 End Using
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 
@@ -271,10 +271,12 @@ Public MustInherit Class CMProductBrandBase
     ''' </summary>
     ''' <remarks></remarks>
     Public Function Save() As Boolean
-        ' IsNew is left unchanged after saving, so calling Save again on a new object runs
-        ' Insert again.
+        ' A successful insert clears IsNew, so calling Save again on a new object runs
+        ' Update.
         If Me.IsNew Then
-            Return Me.Insert()
+            Dim inserted As Boolean = Me.Insert()
+            If inserted Then Me.IsNew = False
+            Return inserted
         Else
             Return Me.Update()
         End If

@@ -95,7 +95,7 @@ Public Class CMProductCategory
             End Using
         Catch ex As Exception
             log.Error("ExisteByCategoryCode", ex)
-            Return False
+            Return True
         End Try
     End Function
     ''' <summary>
@@ -132,7 +132,7 @@ Public Class CMProductCategory
                 Using cmd As New SqlCommand("CMExistsCMProductCategory_ByCategoryName", conn)
                     cmd.CommandType = CommandType.StoredProcedure
                     cmd.Parameters.AddWithValue("@CategoryID", CategoryID)
-                    ' A Nothing name throws here and the check returns False. Surrounding spaces
+                    ' A Nothing name throws here and the check returns True. Surrounding spaces
                     ' are removed before comparing.
                     cmd.Parameters.AddWithValue("@CategoryName", CategoryName.Trim())
                     Dim ScalarValue As Object = cmd.ExecuteScalar()
@@ -145,7 +145,7 @@ Public Class CMProductCategory
             End Using
         Catch ex As Exception
             log.Error("ExisteByCategoryName", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -167,7 +167,7 @@ Public Class CMProductCategory
             End Using
         Catch ex As Exception
             log.Error("ExisteByCategoryNameEng", ex)
-            Return False
+            Return True
         End Try
     End Function
 

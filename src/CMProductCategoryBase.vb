@@ -5,8 +5,8 @@ Option Infer Off
 Imports Microsoft.Data.SqlClient
 
 ''' <summary>
-''' Base for a category record. Every method catches its own exceptions, logs them and returns a
-''' default instead of throwing, so callers see failure only through that default.
+''' Base for a category record. Every method catches its own exceptions and logs them. Existe, Load
+''' and Remove then rethrow; the others return a default, so callers see failure only through it.
 ''' </summary>
 Public MustInherit Class CMProductCategoryBase
 
@@ -64,8 +64,8 @@ Public MustInherit Class CMProductCategoryBase
     Public Property IsNew As Boolean
 
     ''' <summary>
-    ''' True when the procedure's scalar is above zero. A missing row and a failed query both return
-    ''' False. No row gives Nothing, which converts to 0; a DBNull scalar throws and is logged.
+    ''' True when the procedure's scalar is above zero. A missing row returns False; a failed query
+    ''' is logged and rethrown. No row gives Nothing, which converts to 0; a DBNull scalar throws.
     ''' </summary>
     Public Shared Function Existe(ByVal CategoryID As String) As Boolean
         Try
@@ -79,7 +79,7 @@ Public MustInherit Class CMProductCategoryBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 
@@ -108,9 +108,9 @@ Public MustInherit Class CMProductCategoryBase
 
 
     ''' <summary>
-    ''' If no row matches, every property keeps its current value. An error partway through leaves
-    ''' the earlier fields loaded and the later ones unchanged. The caller cannot tell either case
-    ''' from success.
+    ''' If no row matches, every property keeps its current value and the caller cannot tell this
+    ''' from success. An error partway through leaves the earlier fields loaded and the later ones
+    ''' unchanged; it is logged and rethrown.
     ''' </summary>
     Public Overridable Sub Load(ByVal CategoryID As String)
         Try
@@ -146,6 +146,7 @@ Public MustInherit Class CMProductCategoryBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 
@@ -154,7 +155,9 @@ Public MustInherit Class CMProductCategoryBase
     ''' </summary>
     Public Function Save() As Boolean
         If Me.IsNew Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then Me.IsNew = False
+            Return inserted
         Else
             Return Update()
         End If
@@ -227,7 +230,7 @@ Public MustInherit Class CMProductCategoryBase
     End Function
 
     ''' <summary>
-    ''' Errors are only logged. Nothing tells the caller whether a row was deleted.
+    ''' Errors are logged and rethrown, so the caller can tell when the delete failed.
     ''' </summary>
     Public Shared Sub Remove(ByVal CategoryID As String)
         Try
@@ -241,6 +244,7 @@ Public MustInherit Class CMProductCategoryBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
 

@@ -122,7 +122,7 @@ Public Class CMProductColor
     End Function
 
     ''' <summary>
-    ''' A failed call returns False, so an error reads the same as "no matching code".
+    ''' A failed call returns True, so an error reads as the code being taken.
     ''' </summary>
     Public Shared Function ExisteByColorCode(ByVal ColorID As String, ByVal ColorCode As String) As Boolean
 
@@ -145,7 +145,7 @@ Public Class CMProductColor
             End Using
         Catch ex As Exception
             log.Error("ExisteByColorCode", ex)
-            Return False
+            Return True
         End Try
 
     End Function
@@ -197,7 +197,7 @@ Public Class CMProductColor
 
                     cmd.Parameters.AddWithValue("@ColorID", ColorID)
                     ' The name is trimmed, so "Red " is checked as "Red". A Nothing name
-                    ' throws, is logged, and returns False.
+                    ' throws, is logged, and returns True.
                     cmd.Parameters.AddWithValue("@ColorName", ColorName.Trim())
 
                     Dim obj As Object = cmd.ExecuteScalar
@@ -213,7 +213,7 @@ Public Class CMProductColor
             End Using
         Catch ex As Exception
             log.Error("ExisteByColorName", ex)
-            Return False
+            Return True
         End Try
 
     End Function
@@ -243,14 +243,14 @@ Public Class CMProductColor
             End Using
         Catch ex As Exception
             log.Error("ExisteByColorNameEng", ex)
-            Return False
+            Return True
         End Try
 
     End Function
 
     ''' <summary>
     ''' Returns True when the procedure reports more than zero uses. A failed call returns
-    ''' False, which reads as "not in use".
+    ''' True, which reads as "in use".
     ''' </summary>
     Public Shared Function UsedColorID(ByVal ColorID As String) As Boolean
 
@@ -279,7 +279,7 @@ Public Class CMProductColor
 
         Catch ex As Exception
             log.Error("UsedColorID", ex)
-            Return False
+            Return True
         End Try
 
     End Function

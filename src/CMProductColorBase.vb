@@ -157,7 +157,7 @@ Public MustInherit Class CMProductColorBase
 
 
     ''' <summary>
-    ''' Returns False on error as well as when no record exists.
+    ''' Returns False when no record exists. Errors are logged and rethrown.
     ''' </summary>
     Public Shared Function Existe(ByVal ColorID As String) As Boolean
 
@@ -177,7 +177,7 @@ Public MustInherit Class CMProductColorBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
 
     End Function
@@ -220,7 +220,7 @@ Public MustInherit Class CMProductColorBase
 
     ''' <summary>
     ''' If no row matches, every property keeps its previous value and nothing signals the miss.
-    ''' Errors are logged, not raised. IsNew is not changed.
+    ''' Errors are logged and rethrown. IsNew is not changed.
     ''' </summary>
     Public Overridable Sub Load(ByVal ColorID As String)
 
@@ -259,18 +259,21 @@ Public MustInherit Class CMProductColorBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
 
     End Sub
 
 
     ''' <summary>
-    ''' Save does not clear IsNew, so calling it again on a new object runs Insert again.
+    ''' A successful insert clears IsNew, so calling Save again on a new object runs Update.
     ''' </summary>
     Public Function Save() As Boolean
 
         If IsNew Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then IsNew = False
+            Return inserted
         Else
             Return Update()
         End If
@@ -359,8 +362,8 @@ Public MustInherit Class CMProductColorBase
 
 
     ''' <summary>
-    ''' No result is returned and errors are only logged, so a caller cannot tell whether the
-    ''' delete happened.
+    ''' No result is returned; errors are logged and rethrown, so a caller can tell when the
+    ''' delete failed.
     ''' </summary>
     Public Shared Sub Remove(ByVal ColorID As String)
 
@@ -380,6 +383,7 @@ Public MustInherit Class CMProductColorBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
 
     End Sub

@@ -20,8 +20,8 @@ Public Class CMProductDescription
     End Function
 
     ''' <summary>
-    ''' Removes all descriptions for one product in a single procedure call. Failures are only
-    ''' logged, so the caller gets no signal that the delete failed.
+    ''' Removes all descriptions for one product in a single procedure call. Failures are logged
+    ''' and rethrown, so the caller can tell that the delete failed.
     ''' </summary>
     Public Shared Sub RemoveByProductID(ByVal ProductID As String)
 
@@ -41,6 +41,7 @@ Public Class CMProductDescription
             End Using
         Catch ex As Exception
             log.Error("RemoveByProductID", ex)
+            Throw
         End Try
 
     End Sub

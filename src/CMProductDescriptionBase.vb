@@ -4,8 +4,8 @@ Imports System.Data
 
 ''' <summary>
 ''' Base for one product-description row keyed by DTID. Every call opens its own connection and
-''' closes it before returning. Exceptions are logged and turned into a default result instead of
-''' being thrown.
+''' closes it before returning. Exceptions are logged. Existe, Load and Remove then rethrow them;
+''' the other methods turn them into a default result.
 ''' </summary>
 Public MustInherit Class CMProductDescriptionBase
 
@@ -84,7 +84,7 @@ Public MustInherit Class CMProductDescriptionBase
 
     ''' <summary>
     ''' Returns True only when the scalar is above zero. A null scalar converts to 0 and gives
-    ''' False. A failure is also logged and gives False, so "absent" and "could not check" look the
+    ''' False. A failure is logged and rethrown, so "absent" and "could not check" do not look the
     ''' same to the caller.
     ''' </summary>
     Public Shared Function Existe(ByVal DTID As String) As Boolean
@@ -99,7 +99,7 @@ Public MustInherit Class CMProductDescriptionBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 
@@ -133,7 +133,7 @@ Public MustInherit Class CMProductDescriptionBase
 
     ''' <summary>
     ''' Reads only the first row. If no row matches, or the call fails, the properties keep their
-    ''' earlier values. A failed Load is visible only in the log.
+    ''' earlier values. A failed Load is logged and rethrown.
     ''' </summary>
     Public Overridable Sub Load(ByVal DTID As String)
         Try
@@ -145,7 +145,7 @@ Public MustInherit Class CMProductDescriptionBase
                     Using reader As SqlDataReader = sqlCmd.ExecuteReader()
                         If reader.Read() Then
                             ' DTID is read without a null check, so a DBNull here throws and is
-                            ' logged.
+                            ' logged and rethrown.
                             Me.DTID = reader.GetString(reader.GetOrdinal("DTID"))
                             ' NULL columns map to the constructor defaults. Save turns the empty
                             ' strings back into NULL, but ListNo 0 is written as 0.
@@ -158,16 +158,19 @@ Public MustInherit Class CMProductDescriptionBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 
     ''' <summary>
-    ''' Returns False when the write fails. IsNew is not cleared after a successful insert, so a
-    ''' second Save on the same object inserts again.
+    ''' Returns False when the write fails. IsNew is cleared after a successful insert, so a
+    ''' second Save on the same object updates.
     ''' </summary>
     Public Function Save() As Boolean
         If IsNew Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then IsNew = False
+            Return inserted
         Else
             Return Update()
         End If
@@ -224,7 +227,7 @@ Public MustInherit Class CMProductDescriptionBase
     End Function
 
     ''' <summary>
-    ''' Failures are only logged; the caller gets no sign of whether a row was deleted.
+    ''' Failures are logged and rethrown, so the caller can tell when the delete failed.
     ''' </summary>
     Public Shared Sub Remove(ByVal DTID As String)
         Try
@@ -238,6 +241,7 @@ Public MustInherit Class CMProductDescriptionBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
 

@@ -297,7 +297,9 @@ Public MustInherit Class CMProductGroupBase
   Public Function Save() As boolean
 
     If Me.IsNew Then
-      return Insert()
+      Dim inserted As Boolean = Insert()
+      If inserted Then Me.IsNew = False
+      Return inserted
     Else
       return Update()
     End If

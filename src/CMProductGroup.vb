@@ -3,7 +3,7 @@ Imports Microsoft.Data.SqlClient
 
 ''' <summary>
 ''' Shared lookups for product groups. Each call uses its own connection and logs any exception. It
-''' then returns a default (0, False, empty string or Nothing) instead of throwing.
+''' then returns a default (0, True, empty string or Nothing) instead of throwing.
 ''' </summary>
 Public Class CMProductGroup
     Inherits CMProductGroupBase
@@ -87,8 +87,8 @@ Public Class CMProductGroup
 
 
     ''' <summary>
-    ''' Returns True only for a scalar above zero. A null scalar converts to 0, and a failure also
-    ''' returns False.
+    ''' Returns True for a scalar above zero. A null scalar converts to 0, and a failure returns
+    ''' True, so the code reads as taken.
     ''' </summary>
     Public Shared Function ExisteByGroupCode(ByVal GroupID As String, ByVal GroupCode As String) As Boolean
         Try
@@ -103,7 +103,7 @@ Public Class CMProductGroup
             End Using
         Catch ex As Exception
             log.Error("ExisteByGroupCode", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -141,7 +141,7 @@ Public Class CMProductGroup
                     sqlCmd.CommandType = CommandType.StoredProcedure
                     sqlCmd.Parameters.AddWithValue("@GroupID", GroupID)
                     ' The name is trimmed first, so " A " and "A" are looked up the same way. A
-                    ' Nothing name throws at Trim, which is logged and returns False.
+                    ' Nothing name throws at Trim, which is logged and returns True.
                     sqlCmd.Parameters.AddWithValue("@GroupName", GroupName.Trim())
                     Dim obj As Object = sqlCmd.ExecuteScalar()
                     ' ExecuteScalar gives Nothing when the procedure returns no rows. That case
@@ -155,7 +155,7 @@ Public Class CMProductGroup
             End Using
         Catch ex As Exception
             log.Error("ExisteByGroupName", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -177,13 +177,13 @@ Public Class CMProductGroup
             End Using
         Catch ex As Exception
             log.Error("ExisteByGroupNameEng", ex)
-            Return False
+            Return True
         End Try
     End Function
 
     ''' <summary>
-    ''' Returns True when the procedure reports a usage count above zero. DBNull or a failure
-    ''' returns False, the same value as "not used".
+    ''' Returns True when the procedure reports a usage count above zero. DBNull returns False,
+    ''' the same value as "not used"; a failure returns True, so it reads as in use.
     ''' </summary>
     Public Shared Function UsedGroupID(ByVal GroupID As String) As Boolean
         Try
@@ -207,7 +207,7 @@ Public Class CMProductGroup
             End Using
         Catch ex As Exception
             log.Error("UsedGroupID", ex)
-            Return False
+            Return True
         End Try
     End Function
 

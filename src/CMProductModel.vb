@@ -115,7 +115,7 @@ Public Class CMProductModel
 #Region " Existe "
 
   ''' <summary>
-  ''' Sends the model id together with the code. A DBNull scalar or any error gives False.
+  ''' Sends the model id together with the code. A DBNull scalar or any error gives True.
   ''' </summary>
   Public Shared Function ExisteByModelCode(ByVal ModelID As String, ByVal ModelCode As String) As Boolean
 
@@ -135,7 +135,7 @@ Public Class CMProductModel
     Catch ex As Exception
       log.Error("ExisteByModelCode", ex)
 
-      Return False
+      Return True
 
     End Try
 
@@ -180,7 +180,7 @@ Public Class CMProductModel
 
   ''' <summary>
   ''' The name is trimmed before comparing, but codes in the ModelCode checks are not. A Nothing
-  ''' ModelName throws on Trim and is caught as False.
+  ''' ModelName throws on Trim and is caught as True.
   ''' </summary>
   Public Shared Function ExisteByModelName(ByVal ModelID As String, ByVal ModelName As String) As Boolean
 
@@ -203,7 +203,7 @@ Public Class CMProductModel
     Catch ex As Exception
       log.Error("ExisteByModelName", ex)
 
-      Return False
+      Return True
 
     End Try
 
@@ -232,7 +232,7 @@ Public Class CMProductModel
     Catch ex As Exception
       log.Error("ExisteByModelNameEng", ex)
 
-      Return False
+      Return True
 
     End Try
 
@@ -243,8 +243,8 @@ Public Class CMProductModel
 #Region " Used "
 
   ''' <summary>
-  ''' True only when the procedure reports a usage count above 0. A NULL output or any error returns
-  ''' False, so a failed check reads as "not used".
+  ''' True only when the procedure reports a usage count above 0. A NULL output returns False; any
+  ''' error returns True, so a failed check reads as "used".
   ''' </summary>
   Public Shared Function UsedModelID(ByVal ModelID As String) As Boolean
 
@@ -271,7 +271,7 @@ Public Class CMProductModel
     Catch ex As Exception
       log.Error("UsedModelID", ex)
 
-      Return False
+      Return True
 
     End Try
 

@@ -237,12 +237,14 @@ Public MustInherit Class CMProductModelBase
         End Try
     End Sub
     ''' <summary>
-    ''' Chooses insert or update only from IsNew. Nothing here clears IsNew after a successful
-    ''' insert, so calling Save again on the same object runs Insert again.
+    ''' Chooses insert or update only from IsNew. IsNew is cleared after a successful insert, so
+    ''' calling Save again on the same object runs Update.
     ''' </summary>
     Public Function Save() As Boolean
         If Me.IsNew Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then Me.IsNew = False
+            Return inserted
         Else
             Return Update()
         End If

@@ -104,8 +104,8 @@ Public Class CMProductSize
 
     ''' <summary>
     ''' Returns True only for a count greater than zero. A DBNull scalar throws inside the Try,
-    ''' so it returns False the same way any error does, and a failed query reads as "no
-    ''' duplicate". The code is sent untrimmed, unlike the name checks below.
+    ''' so it returns True the same way any error does, and a failed query reads as a
+    ''' duplicate. The code is sent untrimmed, unlike the name checks below.
     ''' </summary>
     Public Shared Function ExisteBySizeCode(ByVal SizeID As String, ByVal SizeCode As String) As Boolean
         Try
@@ -125,7 +125,7 @@ Public Class CMProductSize
             End Using
         Catch ex As Exception
             log.Error("ExisteBySizeCode", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -173,7 +173,7 @@ Public Class CMProductSize
                     command.Parameters.AddWithValue("@SizeID", SizeID)
                     ' The name is trimmed before the lookup, so " M " is checked as "M". A
                     ' SizeName of Nothing throws here, and the method logs it and returns
-                    ' False.
+                    ' True.
                     command.Parameters.AddWithValue("@SizeName", SizeName.Trim())
 
                     Dim obj As Object = command.ExecuteScalar()
@@ -190,7 +190,7 @@ Public Class CMProductSize
             End Using
         Catch ex As Exception
             log.Error("ExisteBySizeName", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -217,13 +217,13 @@ Public Class CMProductSize
             End Using
         Catch ex As Exception
             log.Error("ExisteBySizeNameEng", ex)
-            Return False
+            Return True
         End Try
     End Function
 
     ''' <summary>
-    ''' Returns True when the BigInt output count is greater than zero. A NULL output or any
-    ''' error returns False, so a failed check reports the size as unused.
+    ''' Returns True when the BigInt output count is greater than zero. A NULL output returns
+    ''' False; any error returns True, so a failed check reports the size as used.
     ''' </summary>
     Public Shared Function UsedSizeID(SizeID As String) As Boolean
         Try
@@ -251,7 +251,7 @@ Public Class CMProductSize
             End Using
         Catch ex As Exception
             log.Error("UsedSizeID", ex)
-            Return False
+            Return True
         End Try
     End Function
 

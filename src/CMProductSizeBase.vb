@@ -5,9 +5,9 @@ Imports System.Data
 
 ''' <summary>
 ''' Base for a product size record. It holds the columns, and loads, saves and removes them
-''' through stored procedures. Every database failure is logged and swallowed, and the method
-''' returns False, Nothing or leaves the object as it was, so callers cannot tell a failure from
-''' an empty result.
+''' through stored procedures. Every database failure is logged. Existe, Load and Remove then
+''' rethrow; the other methods return False or Nothing, so callers cannot tell a failure from an
+''' empty result.
 ''' </summary>
 Public MustInherit Class CMProductSizeBase
 
@@ -141,7 +141,7 @@ Public MustInherit Class CMProductSizeBase
 
     ''' <summary>
     ''' True only when the procedure returns a count above zero. A connection or procedure
-    ''' failure also returns False, so False does not prove the size is absent.
+    ''' failure is logged and rethrown.
     ''' </summary>
     Public Shared Function Existe(ByVal SizeID As String) As Boolean
         Try
@@ -155,15 +155,15 @@ Public MustInherit Class CMProductSizeBase
                     cmdGet.Parameters.AddWithValue("@SizeID", SizeID)
 
                     ' When no row comes back, ExecuteScalar gives Nothing and Convert.ToInt32
-                    ' turns that into 0, so the result is False. A NULL count throws and is
-                    ' caught, which also gives False.
+                    ' turns that into 0, so the result is False. A NULL count throws, which is
+                    ' logged and rethrown.
                     Return Convert.ToInt32(cmdGet.ExecuteScalar()) > 0
                 End Using
             End Using
 
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 
@@ -236,15 +236,17 @@ Public MustInherit Class CMProductSizeBase
 
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 
     ' Updates or Inserts the current object to the database.
     Public Function Save() As Boolean
-        ' Neither Insert nor Update changes IsNew, so after a successful insert the caller
-        ' must clear it, or the next Save inserts again.
+        ' IsNew is cleared after a successful insert, so the next Save runs Update.
         If Me.IsNew Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then Me.IsNew = False
+            Return inserted
         Else
             Return Update()
         End If
@@ -328,7 +330,7 @@ Public MustInherit Class CMProductSizeBase
     End Function
 
     ''' <summary>
-    ''' Failures are only logged, so the caller cannot tell whether a row was deleted.
+    ''' Failures are logged and rethrown to the caller.
     ''' </summary>
     Public Shared Sub Remove(ByVal SizeID As String)
         Try
@@ -345,6 +347,7 @@ Public MustInherit Class CMProductSizeBase
 
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
 

@@ -3,8 +3,8 @@ Imports System.Data
 
 ''' <summary>
 ''' Unit record with shared helpers for search screens, duplicate checks and an in-use test.
-''' Each helper logs failures and returns 0, Nothing, an empty string or False, the same value
-''' it returns for "none found".
+''' Each helper logs failures and returns 0, Nothing or an empty string, the same value it
+''' returns for "none found"; the duplicate and in-use checks return True instead.
 ''' </summary>
 Public Class CMProductUnit
     Inherits CMProductUnitBase
@@ -121,7 +121,7 @@ Public Class CMProductUnit
 
     ''' <summary>
     ''' The code is sent untrimmed, unlike the name checks below. A zero or missing count gives
-    ''' False, and so does a failure.
+    ''' False; a failure gives True.
     ''' </summary>
     Public Shared Function ExisteByUnitCode(ByVal UnitID As String, ByVal UnitCode As String) As Boolean
         Try
@@ -137,7 +137,7 @@ Public Class CMProductUnit
             End Using
         Catch ex As Exception
             log.Error("ExisteByUnitCode", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -172,7 +172,7 @@ Public Class CMProductUnit
 
     ''' <summary>
     ''' The name is trimmed first, so " Box " is checked as "Box". A Nothing name throws inside
-    ''' the Try and returns False.
+    ''' the Try and returns True.
     ''' </summary>
     Public Shared Function ExisteByUnitName(ByVal UnitID As String, ByVal UnitName As String) As Boolean
         Try
@@ -194,7 +194,7 @@ Public Class CMProductUnit
             End Using
         Catch ex As Exception
             log.Error("ExisteByUnitName", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -216,14 +216,14 @@ Public Class CMProductUnit
             End Using
         Catch ex As Exception
             log.Error("ExisteByUnitNameEng", ex)
-            Return False
+            Return True
         End Try
     End Function
 
 
     ''' <summary>
-    ''' True when the procedure reports one or more uses. A NULL result or a failure also
-    ''' returns False, so False does not prove the unit is unused.
+    ''' True when the procedure reports one or more uses. A NULL result returns False; a failure
+    ''' returns True, so the unit is treated as in use.
     ''' </summary>
     Public Shared Function UsedUnitID(ByVal UnitID As String) As Boolean
         Try
@@ -247,7 +247,7 @@ Public Class CMProductUnit
             End Using
         Catch ex As Exception
             log.Error("UsedUnitID", ex)
-            Return False
+            Return True
         End Try
     End Function
 

@@ -3,8 +3,8 @@ Imports log4net
 
 ''' <summary>
 ''' Holds one product unit of measure and its audit fields. Every database call here catches its
-''' own exceptions and logs them. Existe and Load then rethrow; the other calls see failures only
-''' as return values.
+''' own exceptions and logs them. Existe, Load and Remove then rethrow; the other calls see
+''' failures only as return values.
 ''' </summary>
 Public MustInherit Class CMProductUnitBase
     Public Property UnitID As String
@@ -148,7 +148,9 @@ Public MustInherit Class CMProductUnitBase
         ' The IsNew flag alone decides between insert and update. Nothing is checked against
         ' the database first.
         If Me.IsNew Then
-            Return Me.Insert()
+            Dim inserted As Boolean = Me.Insert()
+            If inserted Then Me.IsNew = False
+            Return inserted
         Else
             Return Me.Update()
         End If
@@ -225,7 +227,7 @@ Public MustInherit Class CMProductUnitBase
 #Region "Delete"
 
     ''' <summary>
-    ''' Errors are logged and swallowed, so the caller gets no signal that a delete failed.
+    ''' Errors are logged and rethrown, so the caller learns that a delete failed.
     ''' </summary>
     Public Shared Sub Remove(ByVal UnitID As String)
         Try
@@ -239,6 +241,7 @@ Public MustInherit Class CMProductUnitBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
 

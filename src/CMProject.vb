@@ -3,7 +3,7 @@ Imports Microsoft.Data.SqlClient
 
 ''' <summary>
 ''' Project lookups and uniqueness checks. On an error each method logs and returns a neutral
-''' value: 0, Nothing, an empty string or False.
+''' value: 0, Nothing or an empty string; the uniqueness and in-use checks return True.
 ''' </summary>
 Public Class CMProject
     Inherits CMProjectBase
@@ -99,7 +99,7 @@ Public Class CMProject
             End Using
         Catch ex As Exception
             log.Error("ExisteByProjectCode", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -139,7 +139,7 @@ Public Class CMProject
                     cmd.CommandType = CommandType.StoredProcedure
                     cmd.Parameters.AddWithValue("@ProjectID", ProjectID)
                     ' The name is trimmed before the check. A null ProjectName throws here,
-                    ' and the method returns False.
+                    ' and the method returns True.
                     cmd.Parameters.AddWithValue("@ProjectName", ProjectName.Trim())
                     Dim count As Object = cmd.ExecuteScalar()
                     ' ExecuteScalar returns Nothing when there are no rows and DBNull when the
@@ -153,7 +153,7 @@ Public Class CMProject
             End Using
         Catch ex As Exception
             log.Error("ExisteByProjectName", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -176,7 +176,7 @@ Public Class CMProject
             End Using
         Catch ex As Exception
             log.Error("ExisteByProjectNameEng", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -203,7 +203,7 @@ Public Class CMProject
             End Using
         Catch ex As Exception
             log.Error("UsedProjectID", ex)
-            Return False
+            Return True
         End Try
     End Function
 

@@ -1,8 +1,8 @@
 Imports Microsoft.Data.SqlClient
 
 ''' <summary>
-''' Base for project records. Every database call opens its own connection and logs and swallows its
-''' own exceptions, so callers see failures only as a False, Nothing or default return.
+''' Base for project records. Every database call opens its own connection and logs its own
+''' exceptions. Existe, Load and Remove rethrow them; the others return False or Nothing.
 ''' </summary>
 Public MustInherit Class CMProjectBase
 
@@ -38,8 +38,7 @@ Public MustInherit Class CMProjectBase
 	End Sub
 
 	''' <summary>
-	''' Returns False both when no row matches and when the query fails, so the two cases cannot be
-	''' told apart.
+	''' Returns False when no row matches. A failed query is logged and rethrown.
 	''' </summary>
 	Public Shared Function Existe(ByVal [ProjectID] As String) As Boolean
 		Try
@@ -48,13 +47,13 @@ Public MustInherit Class CMProjectBase
 				Using command As SqlCommand = New SqlCommand("CMExistsCMProject", connection)
 					command.CommandType = CommandType.StoredProcedure
 					command.Parameters.AddWithValue("@ProjectID", [ProjectID])
-					' A NULL scalar throws here and is caught, giving False.
+					' A NULL scalar throws here and is logged and rethrown.
 					Return Convert.ToInt32(command.ExecuteScalar()) > 0
 				End Using
 			End Using
 		Catch ex As Exception
 			log.Error("Existe", ex)
-			Return False
+			Throw
 		End Try
 	End Function
 
@@ -96,7 +95,7 @@ Public MustInherit Class CMProjectBase
 						' is raised.
 						If reader.Read() Then
 							' ProjectID is cast directly, so a NULL there throws and the method
-							' returns with nothing set.
+							' rethrows with nothing set.
 							Me.ProjectID = DirectCast(reader("ProjectID"), String)
 							Me.ProjectCode = If(reader.IsDBNull(reader.GetOrdinal("ProjectCode")), String.Empty, reader.GetString(reader.GetOrdinal("ProjectCode")))
 							Me.ProjectName = If(reader.IsDBNull(reader.GetOrdinal("ProjectName")), String.Empty, reader.GetString(reader.GetOrdinal("ProjectName")))
@@ -113,13 +112,16 @@ Public MustInherit Class CMProjectBase
 			End Using
 		Catch ex As Exception
 			log.Error("Load", ex)
+			Throw
 		End Try
 	End Sub
 
 	Public Function Save() As Boolean
-		' IsNew is not cleared after a successful insert, so a second Save inserts again.
+		' IsNew is cleared after a successful insert, so a second Save updates.
 		If IsNew Then
-			Return Insert()
+			Dim inserted As Boolean = Insert()
+			If inserted Then IsNew = False
+			Return inserted
 		Else
 			Return Update()
 		End If
@@ -186,12 +188,13 @@ Public MustInherit Class CMProjectBase
 				Using command As SqlCommand = New SqlCommand("CMDeleteCMProject", connection)
 					command.CommandType = CommandType.StoredProcedure
 					command.Parameters.AddWithValue("@ProjectID", [ProjectID])
-					' Nothing is returned. A failed delete is only logged.
+					' Nothing is returned. A failed delete is logged and rethrown.
 					command.ExecuteNonQuery()
 				End Using
 			End Using
 		Catch ex As Exception
 			log.Error("Remove", ex)
+			Throw
 		End Try
 	End Sub
 

@@ -4,7 +4,7 @@ Imports log4net
 
 ''' <summary>
 ''' Base for one document-numbering settings row. Every database call goes through a stored
-''' procedure on its own connection, and failures are logged and swallowed rather than thrown.
+''' procedure on its own connection, and failures are logged; Existe, Load and Remove rethrow them.
 ''' </summary>
 Public MustInherit Class CMRunningBase
 
@@ -190,8 +190,8 @@ Public MustInherit Class CMRunningBase
 Protected Shared ReadOnly log As ILog = LogManager.GetLogger(GetType(CMRunningBase))
 #Region "Shared Methods"
 	''' <summary>
-	''' A connection or procedure failure is logged and also returns False, so False does not
-	''' prove the row is absent.
+	''' A connection or procedure failure is logged and rethrown, so False means the row is
+	''' absent.
 	''' </summary>
 	Public Overloads Shared Function Existe(RunningID as Integer) As Boolean
 		Try
@@ -201,13 +201,13 @@ Protected Shared ReadOnly log As ILog = LogManager.GetLogger(GetType(CMRunningBa
 					cmd.CommandType = CommandType.StoredProcedure
 					cmd.Parameters.AddWithValue("@RunningID", RunningID)
 					' An empty result gives Nothing, which converts to 0 and so counts as not
-					' found. A NULL scalar throws and is caught, giving False.
+					' found. A NULL scalar throws, which is logged and rethrown.
 					Return Convert.ToInt32(cmd.ExecuteScalar()) > 0
 				End Using
 			End Using
 		Catch ex as Exception
 			log.Error("Existe", ex)
-			Return False
+			Throw
 		End Try
 	End Function
 
@@ -251,8 +251,8 @@ Protected Shared ReadOnly log As ILog = LogManager.GetLogger(GetType(CMRunningBa
 					cmd.Parameters.AddWithValue("@RunningID", RunningID)
 					Using rdr as SqlDataReader = cmd.ExecuteReader
 						If rdr.Read() Then
-							' RunningID has no NULL check, so a NULL there throws and is only
-							' logged.
+							' RunningID has no NULL check, so a NULL there throws and is logged
+							' and rethrown.
 							Me.RunningID = rdr.GetInt32(rdr.GetOrdinal("RunningID"))
 							' NULL strings become empty and NULL integers become 0, matching
 							' the constructor defaults.
@@ -277,16 +277,18 @@ Protected Shared ReadOnly log As ILog = LogManager.GetLogger(GetType(CMRunningBa
 			End Using
 		Catch ex as Exception
 			log.Error("Load", ex)
+			Throw
 		End Try
 	End Sub
 
 	''' <summary>
-	''' IsNew is never reset here or in Insert, so the caller must clear it after a successful
-	''' insert to avoid inserting again.
+	''' IsNew is cleared after a successful insert, so a later Save runs Update.
 	''' </summary>
 	Public Overloads Function Save() As Boolean
 		If IsNew Then
-			Return Insert()
+			Dim inserted As Boolean = Insert()
+			If inserted Then IsNew = False
+			Return inserted
 		Else
 			Return Update()
 		End If
@@ -365,7 +367,7 @@ Protected Shared ReadOnly log As ILog = LogManager.GetLogger(GetType(CMRunningBa
 	End Function
 
 	''' <summary>
-	''' Gives the caller no result. A failed delete is only logged.
+	''' Gives the caller no result. A failed delete is logged and rethrown.
 	''' </summary>
 	Public Overloads Shared Sub Remove(RunningID as Integer)
 		Try
@@ -379,6 +381,7 @@ Protected Shared ReadOnly log As ILog = LogManager.GetLogger(GetType(CMRunningBa
 			End Using
 		Catch ex as Exception
 			log.Error("Remove", ex)
+			Throw
 		End Try
 	End Sub
 

@@ -3,7 +3,8 @@ Imports System.Data
 
 ''' <summary>
 ''' Shared lookups over transport records. Each call opens its own connection and returns a
-''' neutral value (0, False, empty or Nothing) on failure after logging.
+''' neutral value (0, empty or Nothing) on failure after logging; the duplicate and in-use
+''' checks return True.
 ''' </summary>
 Public Class CMTransport
   Inherits CMTransportBase
@@ -101,14 +102,14 @@ Public Class CMTransport
           cmd.CommandType = CommandType.StoredProcedure
           cmd.Parameters.AddWithValue("@TransportID", TransportID)
           cmd.Parameters.AddWithValue("@TransportCode", TransportCode)
-          ' A NULL scalar throws in Convert and is caught, so it yields False just like an empty
+          ' A NULL scalar throws in Convert and is caught, so it yields True, unlike an empty
           ' result.
           Return Convert.ToInt32(cmd.ExecuteScalar()) > 0
         End Using
       End Using
     Catch ex As Exception
       log.Error("ExisteByTransportCode", ex)
-      Return False
+      Return True
     End Try
   End Function
 
@@ -146,7 +147,7 @@ Public Class CMTransport
         Using cmd As SqlCommand = New SqlCommand("CMExistsCMTransport_ByTransportName", conn)
           cmd.CommandType = CommandType.StoredProcedure
           cmd.Parameters.AddWithValue("@TransportID", TransportID)
-          ' A Nothing name throws here, inside the Try, so it is logged and returns False.
+          ' A Nothing name throws here, inside the Try, so it is logged and returns True.
           cmd.Parameters.AddWithValue("@TransportName", TransportName.Trim)
           Dim oValue As Object = cmd.ExecuteScalar()
           ' ExecuteScalar gives Nothing for no row and DBNull for a NULL value. Both count as
@@ -160,7 +161,7 @@ Public Class CMTransport
       End Using
     Catch ex As Exception
       log.Error("ExisteByTransportName", ex)
-      Return False
+      Return True
     End Try
   End Function
 
@@ -183,7 +184,7 @@ Public Class CMTransport
       End Using
     Catch ex As Exception
       log.Error("ExisteByTransportNameEng", ex)
-      Return False
+      Return True
     End Try
   End Function
 
@@ -198,7 +199,7 @@ Public Class CMTransport
           cmd.Parameters.Add("@HaveUsed", SqlDbType.BigInt).Direction = ParameterDirection.Output
           cmd.ExecuteNonQuery()
           Dim oValue As Object = cmd.Parameters("@HaveUsed").Value
-          ' NULL, 0 and any failure all return False, which reads as not in use.
+          ' NULL and 0 return False, which reads as not in use; any failure returns True.
           If (oValue IsNot DBNull.Value) Then
             Return Convert.ToInt64(oValue) > 0
           Else
@@ -208,7 +209,7 @@ Public Class CMTransport
       End Using
     Catch ex As Exception
       log.Error("UsedTransportID", ex)
-      Return False
+      Return True
     End Try
   End Function
 

@@ -4,7 +4,7 @@ Imports Microsoft.Data.SqlClient
 
 ''' <summary>
 ''' Base for one transport-type row. Each database call opens and closes its own connection.
-''' Failures are logged and swallowed, so callers only see False, Nothing or an unchanged object.
+''' Failures are logged; Existe, Load and Remove rethrow them, the others return False or Nothing.
 ''' </summary>
 Public MustInherit Class CMTransportBase
     Protected Shared ReadOnly log As log4net.ILog = log4net.LogManager.GetLogger(GetType(CMTransportBase))
@@ -20,8 +20,8 @@ Public MustInherit Class CMTransportBase
     Private _IsNew As Boolean
 
     ''' <summary>
-    ''' Returns True when the procedure reports at least one row for TransportID. A failed call also
-    ''' returns False, so "not found" and "lookup failed" look the same to the caller.
+    ''' Returns True when the procedure reports at least one row for TransportID. A failed call is
+    ''' logged and rethrown, so "not found" and "lookup failed" stay apart.
     ''' </summary>
     Shared Function Existe(TransportID As String) As Boolean
         Try
@@ -39,7 +39,7 @@ Public MustInherit Class CMTransportBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 
@@ -166,8 +166,8 @@ Public MustInherit Class CMTransportBase
     End Property
 
     ''' <summary>
-    ''' Overwrites the properties only when a row is found. If there is no match or the call fails,
-    ''' the object keeps its earlier values. IsNew is never changed here.
+    ''' Overwrites the properties only when a row is found. If there is no match, the object keeps
+    ''' its earlier values; a failed call is logged and rethrown. IsNew is never changed here.
     ''' </summary>
     Public Overridable Sub Load(TransportID As String)
         Try
@@ -198,6 +198,7 @@ Public MustInherit Class CMTransportBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 
@@ -208,7 +209,9 @@ Public MustInherit Class CMTransportBase
     Public Function Save() As Boolean
 
         If Me.IsNew Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then Me.IsNew = False
+            Return inserted
         Else
             Return Update()
         End If
@@ -282,7 +285,7 @@ Public MustInherit Class CMTransportBase
     End Function
 
     ''' <summary>
-    ''' Errors are only logged, so the caller gets no signal whether the row was deleted.
+    ''' Errors are logged and rethrown, so the caller learns that the delete failed.
     ''' </summary>
     Public Shared Sub Remove(TransportID As String)
         Try
@@ -297,6 +300,7 @@ Public MustInherit Class CMTransportBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
 
@@ -314,7 +318,8 @@ Public MustInherit Class CMTransportBase
 
 End Class
 ''' <summary>
-''' Shared vendor lookups. Each one opens its own connection and returns False, 0 or "" on failure.
+''' Shared vendor lookups. Each one opens its own connection and returns 0 or "" on failure; the
+''' duplicate and in-use checks return True.
 ''' </summary>
 Public Class CMVendor
     Inherits CMVendorBase
@@ -415,7 +420,7 @@ Public Class CMVendor
         End Try
     End Function
     ''' <summary>
-    ''' Converts the scalar directly. A failed call returns False, which reads as "code is free".
+    ''' Converts the scalar directly. A failed call returns True, which reads as "code is taken".
     ''' </summary>
     Public Shared Function ExisteByVendorCode(VendorID As String, VendorCode As String) As Boolean
         Try
@@ -434,7 +439,7 @@ Public Class CMVendor
             End Using
         Catch ex As Exception
             log.Error("ExisteByVendorCode", ex)
-            Return False
+            Return True
         End Try
     End Function
     ''' <summary>
@@ -466,7 +471,7 @@ Public Class CMVendor
     End Function
     ''' <summary>
     ''' The name is trimmed before comparing, so "Acme " and "Acme" are checked as the same name. A
-    ''' Nothing name makes Trim throw, which is logged and returns False.
+    ''' Nothing name makes Trim throw, which is logged and returns True.
     ''' </summary>
     Public Shared Function ExisteByVendorName(VendorID As String, VendorName As String) As Boolean
         Try
@@ -488,7 +493,7 @@ Public Class CMVendor
             End Using
         Catch ex As Exception
             log.Error("ExisteByVendorName", ex)
-            Return False
+            Return True
         End Try
     End Function
     Public Shared Function ExisteByVendorNameEng(VendorID As String, VendorName As String) As Boolean
@@ -510,7 +515,7 @@ Public Class CMVendor
             End Using
         Catch ex As Exception
             log.Error("ExisteByVendorNameEng", ex)
-            Return False
+            Return True
         End Try
     End Function
     ''' <summary>
@@ -545,7 +550,7 @@ Public Class CMVendor
             End Using
         Catch ex As Exception
             log.Error("ExisteByVendorTaxID", ex)
-            Return False
+            Return True
         End Try
     End Function
     ''' <summary>
@@ -572,7 +577,7 @@ Public Class CMVendor
             End Using
         Catch ex As Exception
             log.Error("ExisteByVendorCardID", ex)
-            Return False
+            Return True
         End Try
     End Function
     Public Shared Function UsedVendorID(ByVal VendorID As String) As Boolean
@@ -596,7 +601,7 @@ Public Class CMVendor
             End Using
         Catch ex As Exception
             log.Error("UsedVendorID", ex)
-            Return False
+            Return True
         End Try
     End Function
 End Class

@@ -8,8 +8,8 @@ Imports Microsoft.Data.SqlClient
 #Region "CMVendorBase Class"
 ''' <summary>
 ''' Base record for one supplier row, to be subclassed. Every database call runs a stored
-''' procedure on its own short-lived connection. Failures are logged and, except in Load, not
-''' thrown, so callers see only False or Nothing.
+''' procedure on its own short-lived connection. Failures are logged and, except in Existe, Load
+''' and Remove, not thrown, so callers see only False or Nothing.
 ''' </summary>
 Public MustInherit Class CMVendorBase
 
@@ -341,8 +341,8 @@ Public MustInherit Class CMVendorBase
         IsNew = False
     End Sub
     ''' <summary>
-    ''' Returns True only when the procedure's scalar is greater than zero. A failed call also
-    ''' returns False, so "absent" and "could not check" cannot be told apart.
+    ''' Returns True only when the procedure's scalar is greater than zero. A failed call is logged
+    ''' and rethrown, so "absent" and "could not check" stay apart.
     ''' </summary>
     Public Shared Function Existe(VendorID As String) As Boolean
         Try
@@ -357,13 +357,13 @@ Public MustInherit Class CMVendorBase
                     command.Parameters.AddWithValue("@VendorID", VendorID)
                     ' ExecuteScalar gives Nothing when no row comes back, and Convert.ToInt32
                     ' turns that into 0, giving False. A DBNull result makes Convert throw,
-                    ' and the catch block also returns False.
+                    ' and the catch block logs and rethrows it.
                     Return Convert.ToInt32(command.ExecuteScalar()) > 0
                 End Using
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 
@@ -465,7 +465,9 @@ Public MustInherit Class CMVendorBase
     ''' </summary>
     Public Function Save() As Boolean
         If Me.IsNew Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then Me.IsNew = False
+            Return inserted
         Else
             Return Update()
         End If
@@ -589,8 +591,7 @@ Public MustInherit Class CMVendorBase
         End Try
     End Function
     ''' <summary>
-    ''' Returns nothing and logs any failure. Callers cannot tell whether a row was deleted;
-    ''' Existe can confirm afterwards.
+    ''' Returns nothing; any failure is logged and rethrown to the caller.
     ''' </summary>
     Public Shared Sub Remove(VendorID As String)
         Try
@@ -603,9 +604,9 @@ Public MustInherit Class CMVendorBase
                 End Using
             End Using
         Catch ex As Exception
-            ' Delete failures, including a lost connection, leave no trace apart from this log
-            ' entry.
+            ' Delete failures, including a lost connection, are logged here and rethrown.
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
 

@@ -183,7 +183,7 @@ Public MustInherit Class CMVendorContactBase
 					cmd.CommandType = CommandType.StoredProcedure
 					cmd.Parameters.AddWithValue("@ContactID", ContactID)
 					' No row gives Nothing, which converts to 0 and so False. A NULL scalar throws
-					' on conversion and is caught, so it also gives False, as does any failure.
+					' on conversion; it and any other failure are logged and rethrown.
 					Result = (Convert.ToInt32(cmd.ExecuteScalar()) > 0)
 				End Using
 
@@ -192,6 +192,7 @@ Public MustInherit Class CMVendorContactBase
 		Catch ex As Exception
 			log.Error("Existe", ex)
 			Result = False
+			Throw
 		End Try
 
 		Return Result
@@ -381,7 +382,7 @@ Public MustInherit Class CMVendorContactBase
 	''' <param name="ContactID">A CMVendorContact ContactID</param>
 	Public Shared Sub Remove(ByVal ContactID As String)
 
-		' Errors are logged and swallowed, so the caller gets no signal that the delete failed.
+		' Errors are logged and rethrown, so the caller learns that the delete failed.
 		Try
 
 			Using conn As SqlConnection = New SqlConnection(DatabaseUtilities.ConnectionString)
@@ -397,6 +398,7 @@ Public MustInherit Class CMVendorContactBase
 
 		Catch ex As Exception
 			log.Error("Remove", ex)
+			Throw
 		End Try
 
 	End Sub

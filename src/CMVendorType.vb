@@ -134,7 +134,7 @@ Public Class CMVendorType
 					cmd.Parameters.AddWithValue("@TypeID", TypeID)
 					cmd.Parameters.AddWithValue("@TypeCode", TypeCode)
 					' A NULL scalar throws on conversion and a failure is caught, so both read
-					' as "code not taken". TypeCode is passed untrimmed, unlike the name
+					' as "code taken". TypeCode is passed untrimmed, unlike the name
 					' checks.
 					Result = (Convert.ToInt32(cmd.ExecuteScalar()) > 0)
 				End Using
@@ -143,7 +143,7 @@ Public Class CMVendorType
 
 		Catch ex As Exception
 			log.Error("ExisteByTypeCode", ex)
-			Result = False
+			Result = True
 		End Try
 
 		Return Result
@@ -198,7 +198,7 @@ Public Class CMVendorType
 					cmd.CommandType = CommandType.StoredProcedure
 					cmd.Parameters.AddWithValue("@TypeID", TypeID)
 					' The name is trimmed, so " Steel " is checked as "Steel". A Nothing name
-					' throws here and the method returns False.
+					' throws here and the method returns True.
 					cmd.Parameters.AddWithValue("@TypeName", TypeName.Trim)
 					Dim value As Object = cmd.ExecuteScalar()
 					' With no row ExecuteScalar yields Nothing, and both that and DBNull count
@@ -212,7 +212,7 @@ Public Class CMVendorType
 			End Using
 		Catch ex As Exception
 			log.Error("ExisteByTypeName", ex)
-			Result = False
+			Result = True
 		End Try
 
 		Return Result
@@ -240,7 +240,7 @@ Public Class CMVendorType
 			End Using
 		Catch ex As Exception
 			log.Error("ExisteByTypeNameEng", ex)
-			Result = False
+			Result = True
 		End Try
 
 		Return Result
@@ -263,8 +263,8 @@ Public Class CMVendorType
 
 					Dim TempValue = cmd.Parameters("@HaveUsed").Value
 					If (TempValue IsNot DBNull.Value) Then
-						' Any count above zero marks the type as in use. A NULL count or a
-						' failure returns False.
+						' Any count above zero marks the type as in use. A NULL count returns
+						' False; a failure returns True.
 						Result = (Convert.ToInt64(TempValue) > 0)
 					Else
 						Result = False
@@ -274,7 +274,7 @@ Public Class CMVendorType
 
 		Catch ex As Exception
 			log.Error("UsedTypeID", ex)
-			Result = False
+			Result = True
 		End Try
 
 		Return Result

@@ -7,8 +7,9 @@ Imports System.Data
 Imports Microsoft.Data.SqlClient
 
 ''' <summary>
-''' Data access for vendor-type records through stored procedures. Every member logs failures and
-''' returns False, Nothing or no result instead of throwing, so callers must check what comes back.
+''' Data access for vendor-type records through stored procedures. Every member logs failures;
+''' Existe, Load and Remove rethrow them, the others return False or Nothing, so callers must
+''' check what comes back.
 ''' </summary>
 Public MustInherit Class CMVendorTypeBase
 
@@ -139,8 +140,7 @@ Public MustInherit Class CMVendorTypeBase
 
 #Region "Existe"
     ''' <summary>
-    ''' Returns False both when no row matches and when the call fails, so False does not prove the
-    ''' ID is free.
+    ''' Returns False when no row matches. A failed call is logged and rethrown.
     ''' </summary>
     Public Shared Function Existe(ByVal TypeID As String) As Boolean
         Try
@@ -156,7 +156,7 @@ Public MustInherit Class CMVendorTypeBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 #End Region
@@ -192,8 +192,8 @@ Public MustInherit Class CMVendorTypeBase
 
 #Region "Load(ByVal TypeID As String)"	    
     ''' <summary>
-    ''' Only the first row is read. With no matching row, or on error, the properties keep their
-    ''' previous values, and IsNew is never changed here.
+    ''' Only the first row is read. With no matching row the properties keep their previous
+    ''' values; an error is logged and rethrown. IsNew is never changed here.
     ''' </summary>
     Public Overridable Sub Load(ByVal TypeID As String)
         Try
@@ -223,6 +223,7 @@ Public MustInherit Class CMVendorTypeBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 #End Region
@@ -306,7 +307,7 @@ Public MustInherit Class CMVendorTypeBase
 
 #Region "Remove(...)"
 	''' <summary>
-	''' Failures are only logged. The caller gets no signal whether a row was deleted.
+	''' Failures are logged and rethrown to the caller.
 	''' </summary>
 	Public Shared Sub Remove(ByVal TypeID As String)
 		Try
@@ -320,6 +321,7 @@ Public MustInherit Class CMVendorTypeBase
 			End Using
 		Catch ex As Exception
 			log.Error("Remove", ex)
+			Throw
 		End Try
 	End Sub
 #End Region

@@ -7,8 +7,8 @@ Imports System.Data
 Imports Microsoft.Data.SqlClient
 
 ''' <summary>
-''' Data access for database-version records through stored procedures. Failures are logged and
-''' reported as False, Nothing or not at all; they are never thrown.
+''' Data access for database-version records through stored procedures. Failures are logged;
+''' Existe, Load and Remove rethrow them, the others report them as False or Nothing.
 ''' </summary>
 Public MustInherit Class CMVersionBase
 
@@ -61,7 +61,7 @@ Public MustInherit Class CMVersionBase
 
 #Region "Existe"
     ''' <summary>
-    ''' False means either that no row matches or that the call failed.
+    ''' False means that no row matches; a failed call is logged and rethrown.
     ''' </summary>
     Public Shared Function Existe(ByVal VerID As String) As Boolean
         Try
@@ -76,7 +76,7 @@ Public MustInherit Class CMVersionBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 #End Region
@@ -109,8 +109,8 @@ Public MustInherit Class CMVersionBase
 
 #Region "Load(ByVal VerID As String)"	    
     ''' <summary>
-    ''' Only the first row is read. With no match, or on error, VerID and DBVersion keep their
-    ''' previous values.
+    ''' Only the first row is read. With no match, VerID and DBVersion keep their previous
+    ''' values; an error is logged and rethrown.
     ''' </summary>
     Public Overridable Sub Load(ByVal VerID As String)
         Try
@@ -129,6 +129,7 @@ Public MustInherit Class CMVersionBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 #End Region
@@ -196,7 +197,7 @@ Public MustInherit Class CMVersionBase
 
 #Region "Remove(...)"
 	''' <summary>
-	''' Errors are only logged. Callers cannot tell whether anything was deleted.
+	''' Errors are logged and rethrown to the caller.
 	''' </summary>
 	Public Shared Sub Remove(ByVal VerID As String)
 		Try
@@ -210,6 +211,7 @@ Public MustInherit Class CMVersionBase
 			End Using
 		Catch ex As Exception
 			log.Error("Remove", ex)
+			Throw
 		End Try
 	End Sub
 #End Region

@@ -1,7 +1,7 @@
 Imports Microsoft.Data.SqlClient
 ''' <summary>
 ''' Shared data access for vouchers. Each call opens and disposes its own connection. Errors are
-''' logged, then a default is returned instead of rethrown.
+''' logged, then a fallback value is returned instead of rethrown.
 ''' </summary>
 Public Class CMVoucher : Inherits CMVoucherBase
 
@@ -82,7 +82,7 @@ Public Class CMVoucher : Inherits CMVoucherBase
 	End Function
 
 	''' <summary>
-	''' A False result can mean "not taken" or "query failed", since both return False.
+	''' A failed query returns True, so the code is treated as taken.
 	''' </summary>
 	Public Shared Function ExisteByVoucherCode(ByVal VoucherID As String, ByVal VoucherCode As String) As Boolean
 		Try
@@ -93,13 +93,13 @@ Public Class CMVoucher : Inherits CMVoucherBase
 					cmd.Parameters.AddWithValue("@VoucherID", VoucherID)
 					cmd.Parameters.AddWithValue("@VoucherCode", VoucherCode)
 					' Convert.ToInt32 turns a Nothing scalar into 0, giving False. A DBNull scalar
-					' throws and is also caught as False.
+					' throws and is caught as True.
 					Return Convert.ToInt32(cmd.ExecuteScalar()) > 0
 				End Using
 			End Using
 		Catch ex As Exception
 			log.Error("ExisteByVoucherCode", ex)
-			Return False
+			Return True
 		End Try
 	End Function
 
@@ -135,7 +135,7 @@ Public Class CMVoucher : Inherits CMVoucherBase
 				Using cmd As New SqlCommand("CMExistsCMVoucher_ByVoucherName", conn)
 					cmd.CommandType = CommandType.StoredProcedure
 					cmd.Parameters.AddWithValue("@VoucherID", VoucherID)
-					' Trim() throws on a Nothing name, so that case logs and returns False. Names
+					' Trim() throws on a Nothing name, so that case logs and returns True. Names
 					' that differ only by outer spaces are checked as the same name.
 					cmd.Parameters.AddWithValue("@VoucherName", VoucherName.Trim())
 					Dim obj as Object = cmd.ExecuteScalar()
@@ -148,7 +148,7 @@ Public Class CMVoucher : Inherits CMVoucherBase
 			End Using
 		Catch ex as Exception
 			log.Error("ExisteByVoucherName", ex)
-			Return False
+			Return True
 		End Try
 	End Function
 	Public Shared Function ExisteByVoucherNameEng(ByVal VoucherID As String, ByVal VoucherName As String) As Boolean
@@ -169,7 +169,7 @@ Public Class CMVoucher : Inherits CMVoucherBase
 			End Using
 		Catch ex As Exception
 			log.Error("ExisteByVoucherNameEng", ex)
-			Return False
+			Return True
 		End Try
 	End Function
 	Public Shared Function UsedVoucherID(ByVal VoucherID as String) As Boolean
@@ -192,7 +192,7 @@ Public Class CMVoucher : Inherits CMVoucherBase
 			End Using
 		Catch ex As Exception
 			log.Error("UsedVoucherID", ex)
-			Return False
+			Return True
 		End Try
 	End Function
 #End Region

@@ -195,7 +195,7 @@ Public MustInherit Class CMVoucherBase
 	''' <summary>
 	''' Returns True only when the procedure's scalar converts to a number above zero. A null scalar
 	''' converts to 0, giving False. Any failure, including an unset connection string, is logged
-	''' and also gives False, so False does not prove the voucher is absent.
+	''' and rethrown rather than read as a missing voucher.
 	''' </summary>
 	Public Shared Function Existe(ByVal VoucherID As String) As Boolean
 
@@ -216,6 +216,7 @@ Public MustInherit Class CMVoucherBase
 		Catch ex As Exception
 			log.Error("Existe", ex)
 			returnValue = False
+			Throw
 		End Try
 
 
@@ -261,8 +262,8 @@ Public MustInherit Class CMVoucherBase
 	End Function
 
 	''' <summary>
-	''' Fills this instance from the first row only. If no row matches or an error is logged, the
-	''' properties keep their previous values, and nothing tells the caller which happened.
+	''' Fills this instance from the first row only. If no row matches, the properties keep their
+	''' previous values and nothing tells the caller. An error is logged and rethrown.
 	''' </summary>
 	Public Overridable Sub Load(ByVal VoucherID As String)
 
@@ -280,7 +281,7 @@ Public MustInherit Class CMVoucherBase
 
 						If (reader.Read()) Then
 							' VoucherID has no null check, unlike the other columns; a NULL here
-							' throws, and the error is logged with the fields left as they were.
+							' throws, and the error is logged and rethrown with the fields left as they were.
 							Me.VoucherID = reader.GetString(reader.GetOrdinal("VoucherID"))
 
 							Me.VoucherCode = If(reader.IsDBNull(reader.GetOrdinal("VoucherCode")), String.Empty, reader.GetString(reader.GetOrdinal("VoucherCode")))
@@ -325,18 +326,21 @@ Public MustInherit Class CMVoucherBase
 			End Using
 		Catch ex As Exception
 			log.Error("Load", ex)
+			Throw
 		End Try
 
 	End Sub
 
 	''' <summary>
-	''' IsNew chooses the procedure. Insert does not clear IsNew, so a second Save on the same
-	''' object calls Insert again.
+	''' IsNew chooses the procedure. A successful Insert clears IsNew, so a second Save on the same
+	''' object calls Update.
 	''' </summary>
 	Public Function Save() As Boolean
 
 		If (IsNew) Then
-			Return Insert()
+			Dim inserted As Boolean = Insert()
+			If inserted Then IsNew = False
+			Return inserted
 		Else
 			Return Update()
 		End If
@@ -441,7 +445,7 @@ Public MustInherit Class CMVoucherBase
 	End Function
 
 	''' <summary>
-	''' Errors are logged and swallowed, so the caller gets no signal whether anything was deleted.
+	''' Errors are logged and rethrown, so the caller is told when the delete fails.
 	''' </summary>
 	Public Shared Sub Remove(ByVal VoucherID As String)
 
@@ -461,6 +465,7 @@ Public MustInherit Class CMVoucherBase
 			End Using
 		Catch ex As Exception
 			log.Error("Remove", ex)
+			Throw
 		End Try
 
 	End Sub
