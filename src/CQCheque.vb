@@ -30,6 +30,7 @@ Public Class CQCheque
             End Using
         Catch ex As Exception
             log.Error("RemoveByDocID", ex)
+            Throw
         End Try
     End Sub
 

@@ -2,8 +2,9 @@ Imports Microsoft.Data.SqlClient
 Imports log4net
 
 ''' <summary>
-''' Base for cheque records kept through stored procedures. Every database failure is logged and
-''' swallowed, so callers only see False, Nothing or properties left unchanged.
+''' Base for cheque records kept through stored procedures. Every database failure is logged.
+''' Existe, Load and Remove then rethrow it; the others swallow it, so their callers only see False
+''' or Nothing.
 ''' </summary>
 Public MustInherit Class CQChequeBase
     ''' <summary>
@@ -42,8 +43,8 @@ Public MustInherit Class CQChequeBase
 
     ''' <summary>
     ''' True only when the procedure's scalar converts to a number above zero. No row converts
-    ''' to 0 and gives False. A DBNull result throws, is caught, and also gives False. A failed
-    ''' query therefore cannot be told apart from a missing cheque.
+    ''' to 0 and gives False. A DBNull result throws, is logged and rethrown, so a failed query is
+    ''' not taken for a missing cheque.
     ''' </summary>
     Public Shared Function Existe(ByVal CQID As String) As Boolean
         Try
@@ -60,7 +61,7 @@ Public MustInherit Class CQChequeBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 
@@ -119,7 +120,7 @@ Public MustInherit Class CQChequeBase
                         If reader.Read Then
 
                             ' CQID is read without a DBNull check, so a NULL CQID throws and
-                            ' only gets logged.
+                            ' is logged and rethrown.
                             Me.CQID = reader.GetString(reader.GetOrdinal("CQID"))
                             DocID = If(reader.IsDBNull(reader.GetOrdinal("DocID")), String.Empty, reader.GetString(reader.GetOrdinal("DocID")))
                             CustID = If(reader.IsDBNull(reader.GetOrdinal("CustID")), String.Empty, reader.GetString(reader.GetOrdinal("CustID")))
@@ -138,7 +139,7 @@ Public MustInherit Class CQChequeBase
                             AmtPay = If(reader.IsDBNull(reader.GetOrdinal("AmtPay")), 0D, reader.GetDecimal(reader.GetOrdinal("AmtPay")))
                             Remark = If(reader.IsDBNull(reader.GetOrdinal("Remark")), String.Empty, reader.GetString(reader.GetOrdinal("Remark")))
                             ' GetInt16 needs a smallint column. Any other column type throws
-                            ' an InvalidCastException, which is caught here.
+                            ' an InvalidCastException, which is logged and rethrown.
                             ListNo = If(reader.IsDBNull(reader.GetOrdinal("ListNo")), 0S, reader.GetInt16(reader.GetOrdinal("ListNo")))
 
                         End If
@@ -147,17 +148,18 @@ Public MustInherit Class CQChequeBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 
     ''' <summary>
-    ''' Insert does not clear IsNew. Repeated Saves keep calling Insert until the caller resets
-    ''' the flag.
+    ''' A successful Insert clears IsNew, so a later Save calls Update.
     ''' </summary>
     Public Function Save() As Boolean
         Dim result As Boolean
 
         result = If(IsNew, Insert(), Update())
+        If IsNew AndAlso result Then IsNew = False
 
         Return result
     End Function
@@ -244,7 +246,7 @@ Public MustInherit Class CQChequeBase
     End Function
 
     ''' <summary>
-    ''' Gives no result. Neither a failure nor a missing CQID is reported to the caller.
+    ''' Gives no result. A missing CQID is not reported; a failure is logged and rethrown.
     ''' </summary>
     Public Shared Sub Remove(ByVal CQID As String)
         Try
@@ -261,6 +263,7 @@ Public MustInherit Class CQChequeBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
 

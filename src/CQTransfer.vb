@@ -12,7 +12,7 @@ Public Class CQTransfer
     End Function
 
     ''' <summary>
-    ''' Deletes every transfer for the document. Errors are logged and not rethrown.
+    ''' Deletes every transfer for the document. Errors are logged and rethrown.
     ''' </summary>
     Public Shared Sub RemoveByDocID(ByVal DocID As String)
         Try
@@ -29,6 +29,7 @@ Public Class CQTransfer
             End Using
         Catch ex As Exception
             log.Error("RemoveByDocID", ex)
+            Throw
         End Try
     End Sub
 

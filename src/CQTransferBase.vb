@@ -167,8 +167,7 @@ Public MustInherit Class CQTransferBase
     ''' <returns>True or False</returns>
     Public Shared Function Existe(TFID As String) As Boolean
 
-        ' False means either that no match was found or that the call failed. Check the log to
-        ' tell the two apart.
+        ' False means that no match was found. A failed call is logged and rethrown.
         Try
 
             Using cn As New SqlConnection(DatabaseUtilities.ConnectionString)
@@ -180,7 +179,7 @@ Public MustInherit Class CQTransferBase
 
                     ' If no row comes back, ExecuteScalar returns Nothing and Convert.ToInt32
                     ' turns that into 0, giving False. A DBNull result throws instead, which is
-                    ' caught and also gives False.
+                    ' logged and rethrown.
                     Return (Convert.ToInt32(cmd.ExecuteScalar) > 0)
                 End Using
 
@@ -188,7 +187,7 @@ Public MustInherit Class CQTransferBase
 
         Catch e As Exception
             log.Error("Existe", e)
-            Return (False)
+            Throw
         End Try
 
     End Function
@@ -286,10 +285,11 @@ Public MustInherit Class CQTransferBase
     ''' </summary>
     ''' <returns>Returns True if saved successfully.</returns>
     Public Function Save() As Boolean
-        ' Nothing here clears IsNew after a successful insert, so the caller decides when later
-        ' saves become updates.
+        ' A successful insert clears IsNew, so later saves become updates.
         If (IsNew) Then
-            Return (Insert())
+            Dim inserted As Boolean = Insert()
+            If inserted Then IsNew = False
+            Return inserted
         Else
             Return (Update())
         End If
