@@ -1,7 +1,7 @@
 Imports Microsoft.Data.SqlClient
 
 ''' <summary>
-''' Shared lookups for inventory adjustment documents. Failures are logged and return 0, False,
+''' Shared lookups for inventory adjustment documents. Failures are logged and return 0, True,
 ''' Nothing or an empty string.
 ''' </summary>
 Public Class ICAdjust
@@ -70,7 +70,7 @@ Public Class ICAdjust
       End Using
     Catch ex As Exception
       log.Error("ExisteByDocCode", ex)
-      ExisteByDocCode = False
+      ExisteByDocCode = True
     End Try
   End Function
 

@@ -24,7 +24,7 @@ Public Class ICAdjustDT
   End Function
 
   ''' <summary>
-  ''' Errors are logged and swallowed, so callers cannot tell whether the detail lines were
+  ''' Errors are logged and rethrown, so callers are told when the detail lines were not
   ''' removed.
   ''' </summary>
   Public Shared Sub RemoveByDocID(ByVal DocID As String)
@@ -43,6 +43,7 @@ Public Class ICAdjustDT
 
     Catch ex As Exception
       log.Error("RemoveByDocID", ex)
+      Throw
     End Try
   End Sub
 

@@ -6,8 +6,8 @@ Imports log4net
 ''' </summary>
 Public MustInherit Class ICAdjustDTBase
     ''' <summary>
-    ''' Every method logs failures through this shared logger and swallows them, so callers only
-    ''' ever see False, Nothing, 0 or an empty string, never an exception.
+    ''' Every method logs failures through this shared logger. Existe, Load and Remove then rethrow
+    ''' them; the others swallow them, so their callers only see False or Nothing.
     ''' </summary>
     Protected Shared ReadOnly log As ILog = LogManager.GetLogger(GetType(ICAdjustDTBase))
 
@@ -61,15 +61,15 @@ Public MustInherit Class ICAdjustDTBase
 
                     comm.Parameters.AddWithValue("@DTID", DTID)
 
-                    ' Any count above zero means the row exists. Because errors also return
-                    ' False, False does not prove the row is absent.
+                    ' Any count above zero means the row exists. Errors are logged and
+                    ' rethrown, so False means the row is absent.
                     Dim exists As Integer = Convert.ToInt32(comm.ExecuteScalar())
                     Return exists > 0
                 End Using
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 
@@ -122,7 +122,7 @@ Public MustInherit Class ICAdjustDTBase
                         ' its previous value and nothing is logged.
                         If reader.Read() Then
                             ' DTID has no DBNull check. A NULL key throws here, and the error
-                            ' is logged.
+                            ' is logged and rethrown.
                             Me.DTID = reader.GetString(reader.GetOrdinal("DTID"))
                             Me.DocID = If(reader.IsDBNull(reader.GetOrdinal("DocID")), String.Empty, reader.GetString(reader.GetOrdinal("DocID")))
                             Me.ProductID = If(reader.IsDBNull(reader.GetOrdinal("ProductID")), String.Empty, reader.GetString(reader.GetOrdinal("ProductID")))
@@ -142,6 +142,7 @@ Public MustInherit Class ICAdjustDTBase
         Catch ex As Exception
             ' On failure, fields already assigned above keep their new values.
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 
@@ -153,7 +154,9 @@ Public MustInherit Class ICAdjustDTBase
         ' IsNew defaults to False and Load never sets it, so a fresh instance is updated
         ' rather than inserted unless IsNew is set to True first.
         If IsNew Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then IsNew = False
+            Return inserted
         Else
             Return Update()
         End If
@@ -273,8 +276,9 @@ Public MustInherit Class ICAdjustDTBase
                 End Using
             End Using
         Catch ex As Exception
-            ' The caller gets no signal that the delete failed.
+            ' The error is logged and rethrown, so the caller is told the delete failed.
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
 

@@ -29,8 +29,8 @@ Public MustInherit Class ICBeginBase
     Public Property ModifyDate As DateTime = New DateTime(1900, 1, 1)
 
     ''' <summary>
-    ''' Save reads this flag to choose between insert and update. Neither path changes it, so the
-    ''' caller must set it before each Save.
+    ''' Save reads this flag to choose between insert and update. A successful insert clears it;
+    ''' otherwise the caller must set it before Save.
     ''' </summary>
     Public Property IsNew As Boolean = False
     Protected Shared ReadOnly log As ILog = LogManager.GetLogger(GetType(ICBeginBase))
@@ -40,8 +40,8 @@ Public MustInherit Class ICBeginBase
 #Region "Shared Methods"
 
     ''' <summary>
-    ''' Returns False both when no document matches and when the query fails, so False does not
-    ''' prove the DocID is free.
+    ''' Returns False when no document matches. A failed query is logged and rethrown, so False
+    ''' means the DocID is free.
     ''' </summary>
     Public Shared Function Existe(DocID As String) As Boolean
         Try
@@ -55,7 +55,7 @@ Public MustInherit Class ICBeginBase
                     cmd.Parameters.AddWithValue("@DocID", DocID)
 
                     ' A null scalar converts to 0 and gives False. A DBNull scalar throws here, is
-                    ' logged, and also gives False.
+                    ' logged, and is rethrown.
                     Return Convert.ToInt32(cmd.ExecuteScalar()) > 0
 
                 End Using
@@ -63,7 +63,7 @@ Public MustInherit Class ICBeginBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 
@@ -150,7 +150,9 @@ Public MustInherit Class ICBeginBase
     Public Function Save() As Boolean
 
         If IsNew Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then IsNew = False
+            Return inserted
         Else
             Return Update()
         End If

@@ -20,7 +20,7 @@ Public Class ICBeginDT
 #Region "Shared Delete Methods"
 
     ''' <summary>
-    ''' Removes every detail line of one document. Failures are logged, not raised.
+    ''' Removes every detail line of one document. Failures are logged and raised.
     ''' </summary>
     Public Shared Sub RemoveByDocID(DocID As String)
         Try
@@ -39,6 +39,7 @@ Public Class ICBeginDT
             ' success exit
         Catch ex As Exception
             log.Error("RemoveByDocID", ex)
+            Throw
         End Try
 
     End Sub

@@ -6,8 +6,8 @@ Imports log4net
 
 ''' <summary>
 ''' Base for one detail line of an opening-stock document. Every database call opens its own
-''' connection and logs and swallows its errors, so callers learn of a failure only from the
-''' return value, or not at all.
+''' connection and logs its errors. Existe, Load and Remove then rethrow them; the others swallow
+''' them, so their callers learn of a failure only from the return value.
 ''' </summary>
 Public MustInherit Class ICBeginDTBase
 
@@ -154,8 +154,8 @@ Public MustInherit Class ICBeginDTBase
   End Sub
 
   ''' <summary>
-  ''' Returns False both when no row matches and when the call fails, so a False result does not
-  ''' prove the DTID is free.
+  ''' Returns False when no row matches. A failed call is logged and rethrown, so a False result
+  ''' means the DTID is free.
   ''' </summary>
   Public Shared Function Existe(ByVal DTID As String) As Boolean
       Try
@@ -171,7 +171,7 @@ Public MustInherit Class ICBeginDTBase
         End Using
       Catch ex As Exception
         log.Error("Existe", ex)
-        Return False
+        Throw
       End Try
   End Function
 
@@ -202,8 +202,8 @@ Public MustInherit Class ICBeginDTBase
   End Function
 
   ''' <summary>
-  ''' Leaves the current field values untouched when no row matches or the read fails, so a
-  ''' caller cannot tell "not found" from "loaded" by the object alone.
+  ''' Leaves the current field values untouched when no row matches, so a caller cannot tell
+  ''' "not found" from "loaded" by the object alone. A failed read is logged and rethrown.
   ''' </summary>
   Public Overridable Sub Load(ByVal DTID As String)
       Try
@@ -236,16 +236,19 @@ Public MustInherit Class ICBeginDTBase
         End Using
       Catch ex As Exception
         log.Error("Load", ex)
+        Throw
       End Try
   End Sub
 
   ''' <summary>
-  ''' IsNew alone picks insert or update. Save does not change IsNew, so each later Save repeats
-  ''' the same choice.
+  ''' IsNew alone picks insert or update. A successful insert clears IsNew, so a later Save
+  ''' runs an update.
   ''' </summary>
   Public Function Save() As Boolean
       If (IsNew) Then
-         Return (Insert())
+         Dim inserted As Boolean = Insert()
+         If inserted Then IsNew = False
+         Return inserted
       Else
          Return (Update())
       End If
@@ -336,7 +339,7 @@ Public MustInherit Class ICBeginDTBase
   End Function
 
   ''' <summary>
-  ''' Reports neither success nor the number of rows deleted. Failures only reach the log.
+  ''' Reports neither success nor the number of rows deleted. Failures are logged and rethrown.
   ''' </summary>
   Public Shared Sub Remove(ByVal DTID As String)
       Try
@@ -351,6 +354,7 @@ Public MustInherit Class ICBeginDTBase
         End Using
       Catch ex As Exception
         log.Error("Remove", ex)
+        Throw
       End Try
   End Sub
 

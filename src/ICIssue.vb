@@ -56,7 +56,7 @@ Public Class ICIssue
    End Function
 
    ''' <summary>
-   ''' Returns False on failure as well as on no match.
+   ''' Returns False on no match. A failure returns True, so the code is treated as taken.
    ''' </summary>
    Public Shared Function ExisteByDocCode(ByVal DocID As String, ByVal DocCode As String) As Boolean
       Try
@@ -71,7 +71,7 @@ Public Class ICIssue
          End Using
       Catch ex As Exception
          log.Error("ExisteByDocCode", ex)
-         Return False
+         Return True
       End Try
    End Function
 

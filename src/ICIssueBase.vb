@@ -30,8 +30,8 @@ Public MustInherit Class ICIssueBase
 	''' </summary>
 	Private _IsNew As Boolean
 	''' <summary>
-	''' Every data method logs through this logger. Load then rethrows; the others swallow the
-	''' exception, so callers learn of a failure only from a False or Nothing result, and not at all for Remove.
+	''' Every data method logs through this logger. Existe, Load and Remove then rethrow; the others
+	''' swallow the exception, so callers learn of a failure only from a False or Nothing result.
 	''' </summary>
 	Protected Shared ReadOnly log As ILog = LogManager.GetLogger(GetType(ICIssueBase))
 	#End Region
@@ -203,13 +203,13 @@ Public MustInherit Class ICIssueBase
 					command.Parameters.AddWithValue("@DocID", DocID)
 					
 					' A missing scalar converts to 0, so no matching row gives False. A database
-					' error also gives False, so False does not prove the issue is absent.
+					' error is logged and rethrown, so False means the issue is absent.
 					Return Convert.ToInt32(command.ExecuteScalar()) > 0
 				End Using
 			End Using
 		Catch ex As Exception
 			log.Error("Existe", ex)
-			Return False
+			Throw
 		End Try
 	End Function
 
@@ -298,10 +298,12 @@ Public MustInherit Class ICIssueBase
 	''' Save
 	''' </summary>
 	Public Function Save() As Boolean
-		' Insert does not reset IsNew, so calling Save again on the same object repeats the
-		' insert.
+		' A successful Insert resets IsNew, so calling Save again on the same object runs the
+		' update.
 		If IsNew Then
-			Return Insert()
+			Dim inserted As Boolean = Insert()
+			If inserted Then IsNew = False
+			Return inserted
 		Else
 			Return Update()
 		End If
@@ -389,8 +391,8 @@ Public MustInherit Class ICIssueBase
 				connection.Open()
 				Using command As New SqlCommand("ICDeleteICIssue", connection)
 					command.CommandType = CommandType.StoredProcedure
-					' Errors are logged and swallowed, so the caller cannot tell whether the
-					' delete ran.
+					' Errors are logged and rethrown, so the caller is told when the
+					' delete fails.
 					command.Parameters.AddWithValue("@DocID", DocID)
 
 					command.ExecuteNonQuery()
@@ -398,6 +400,7 @@ Public MustInherit Class ICIssueBase
 			End Using
 		Catch ex As Exception
 			log.Error("Remove", ex)
+			Throw
 		End Try
 	End Sub
 

@@ -125,7 +125,7 @@ Public MustInherit Class ICIssueDTBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
     Public Shared Function GetAllICIssueDT() As DataTable

@@ -3,7 +3,8 @@ Imports System.Data.Common
 
 ''' <summary>
 ''' Base record for one receipt header, with shared static data-access helpers. Every database
-''' failure is logged and turned into a return value (False, Nothing or no change), never rethrown.
+''' failure is logged. Existe, Load and Remove rethrow it; the others turn it into a return value
+''' (False or Nothing).
 ''' </summary>
 Public MustInherit Class ICReceiptBase
 
@@ -180,8 +181,8 @@ Public MustInherit Class ICReceiptBase
 #Region " Existe "
 
 	''' <summary>
-	''' Returns True only when the procedure's scalar is above 0. A connection or SQL failure also
-	''' returns False, so False does not prove the receipt is absent.
+	''' Returns True only when the procedure's scalar is above 0. A connection or SQL failure is
+	''' logged and rethrown, so False means the receipt is absent.
 	''' </summary>
 	Public Shared Function Existe(ByVal DocID As String) As Boolean
 		Try
@@ -197,7 +198,7 @@ Public MustInherit Class ICReceiptBase
 			End Using
 		Catch ex As Exception
 			log.Error("Existe", ex)
-			Return False
+			Throw
 		End Try
 	End Function
 
@@ -274,6 +275,7 @@ Public MustInherit Class ICReceiptBase
 			End Using
 		Catch ex As Exception
 			log.Error("Load", ex)
+			Throw
 		End Try
 	End Sub
 
@@ -287,7 +289,9 @@ Public MustInherit Class ICReceiptBase
 	''' </summary>
 	Public Function Save() As Boolean
 		If IsNew Then
-			Return Insert()
+			Dim inserted As Boolean = Insert()
+			If inserted Then IsNew = False
+			Return inserted
 		Else
 			Return Update()
 		End If
@@ -374,8 +378,8 @@ Public MustInherit Class ICReceiptBase
 
 	''' <summary>
 	''' Deletes through the header procedure only. Detail lines are removed separately by
-	''' ICReceiptDT.RemoveByDocID. Failures are logged and swallowed, so the caller cannot tell
-	''' whether the delete happened.
+	''' ICReceiptDT.RemoveByDocID. Failures are logged and rethrown, so the caller is told when
+	''' the delete fails.
 	''' </summary>
 	Public Shared Sub Remove(ByVal DocID As String)
 		Try
@@ -389,6 +393,7 @@ Public MustInherit Class ICReceiptBase
 			End Using
 		Catch ex As Exception
 			log.Error("Remove", ex)
+			Throw
 		End Try
 	End Sub
 

@@ -22,7 +22,7 @@ Public Class ICReceiptDT
 
 	''' <summary>
 	''' Deletes every detail line with this DocID. No match is not an error. Failures are logged and
-	''' not rethrown.
+	''' rethrown.
 	''' </summary>
 	Public Shared Sub RemoveByDocID(ByVal DocID As String)
 		Try
@@ -36,6 +36,7 @@ Public Class ICReceiptDT
 			End Using
 		Catch ex As Exception
 			log.Error("RemoveByDocID", ex)
+			Throw
 		End Try
 	End Sub
 

@@ -172,8 +172,8 @@ Public MustInherit Class ICReceiptDTBase
 #Region "Shared methods"
 
   ''' <summary>
-  ''' A Nothing scalar converts to 0 and gives False. Errors are logged and also give False, so
-  ''' callers cannot tell a missing row from a failed query.
+  ''' A Nothing scalar converts to 0 and gives False. Errors are logged and rethrown, so callers
+  ''' can tell a missing row from a failed query.
   ''' </summary>
   Public Shared Function Existe(ByVal DTID As String) As Boolean
 
@@ -189,7 +189,7 @@ Public MustInherit Class ICReceiptDTBase
       End Using
     Catch ex As Exception
       log.Error("Existe", ex)
-      Return False
+      Throw
     End Try
 
   End Function
@@ -243,7 +243,7 @@ Public MustInherit Class ICReceiptDTBase
           Using reader As SqlDataReader = command.ExecuteReader
             If reader.Read() Then
               ' DTID has no null check. A null key makes GetString throw before anything is
-              ' assigned, and the error is logged.
+              ' assigned, and the error is logged and rethrown.
               Me.DTID = reader.GetString(reader.GetOrdinal("DTID"))
               Me.DocID = If(reader.IsDBNull(reader.GetOrdinal("DocID")), String.Empty, reader.GetString(reader.GetOrdinal("DocID")))
               Me.ProductID = If(reader.IsDBNull(reader.GetOrdinal("ProductID")), String.Empty, reader.GetString(reader.GetOrdinal("ProductID")))
@@ -252,8 +252,8 @@ Public MustInherit Class ICReceiptDTBase
               Me.WHID = If(reader.IsDBNull(reader.GetOrdinal("WHID")), String.Empty, reader.GetString(reader.GetOrdinal("WHID")))
               Me.ShelfID = If(reader.IsDBNull(reader.GetOrdinal("ShelfID")), String.Empty, reader.GetString(reader.GetOrdinal("ShelfID")))
               ' The typed getters do not convert. The amounts must come back as decimal and ListNo
-              ' as a 32-bit int, or an InvalidCastException is logged and loading stops at that
-              ' column.
+              ' as a 32-bit int, or an InvalidCastException is logged and rethrown and loading
+              ' stops at that column.
               Me.AmtQty = If(reader.IsDBNull(reader.GetOrdinal("AmtQty")), 0D, reader.GetDecimal(reader.GetOrdinal("AmtQty")))
               Me.AmtPrice = If(reader.IsDBNull(reader.GetOrdinal("AmtPrice")), 0D, reader.GetDecimal(reader.GetOrdinal("AmtPrice")))
               Me.AmtTotal = If(reader.IsDBNull(reader.GetOrdinal("AmtTotal")), 0D, reader.GetDecimal(reader.GetOrdinal("AmtTotal")))
@@ -264,6 +264,7 @@ Public MustInherit Class ICReceiptDTBase
       End Using
     Catch ex As Exception
       log.Error("Load", ex)
+      Throw
     End Try
 
   End Sub
@@ -274,7 +275,9 @@ Public MustInherit Class ICReceiptDTBase
   Public Function Save() As Boolean
 
     If Me.IsNew Then
-      Return Me.Insert
+      Dim inserted As Boolean = Me.Insert
+      If inserted Then Me.IsNew = False
+      Return inserted
     Else
       Return Me.Update
     End If
@@ -358,7 +361,7 @@ Public MustInherit Class ICReceiptDTBase
   End Function
 
   ''' <summary>
-  ''' Failures are only logged. The caller gets no sign of whether a row was deleted.
+  ''' Failures are logged and rethrown to the caller.
   ''' </summary>
   Public Shared Sub Remove(ByVal DTID As String)
 
@@ -373,6 +376,7 @@ Public MustInherit Class ICReceiptDTBase
       End Using
     Catch ex As Exception
       log.Error("Remove", ex)
+      Throw
     End Try
 
   End Sub

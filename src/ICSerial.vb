@@ -24,8 +24,8 @@ Public Class ICSerial
   End Function
 
   ''' <summary>
-  ''' Deletes every serial row for the document. Errors are logged under ICSerialBase and not
-  ''' raised.
+  ''' Deletes every serial row for the document. Errors are logged under ICSerialBase and
+  ''' raised again.
   ''' </summary>
   Public Overloads Shared Sub RemoveByDocID(ByVal DocID As String)
 
@@ -40,6 +40,7 @@ Public Class ICSerial
       End Using
     Catch ex As Exception
       log.Error("RemoveByDocID", ex)
+      Throw
     End Try
 
   End Sub

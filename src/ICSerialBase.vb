@@ -123,7 +123,7 @@ Public MustInherit Class ICSerialBase
 #Region "Shared methods"
 
   ''' <summary>
-  ''' Returns False both for a missing row and for any failure, and the error is only logged.
+  ''' Returns False for a missing row. Any failure is logged and rethrown.
   ''' </summary>
   Public Shared Function Existe(ByVal DTID As String) As Boolean
 
@@ -139,7 +139,7 @@ Public MustInherit Class ICSerialBase
       End Using
     Catch ex As Exception
       log.Error("Existe", ex)
-      Return False
+      Throw
     End Try
 
   End Function
@@ -195,8 +195,8 @@ Public MustInherit Class ICSerialBase
               ' cultures, matching the constructor default.
               Me.ExpireDate = If(reader.IsDBNull(reader.GetOrdinal("ExpireDate")), Date.Parse("01/01/1900"), reader.GetDateTime(reader.GetOrdinal("ExpireDate")))
               Me.Remark = If(reader.IsDBNull(reader.GetOrdinal("Remark")), String.Empty, reader.GetString(reader.GetOrdinal("Remark")))
-              ' GetInt16 needs a smallint column. A wider integer type throws and is logged,
-              ' leaving ListNo unchanged.
+              ' GetInt16 needs a smallint column. A wider integer type throws and is logged and
+              ' rethrown, leaving ListNo unchanged.
               Me.ListNo = If(reader.IsDBNull(reader.GetOrdinal("ListNo")), 0S, reader.GetInt16(reader.GetOrdinal("ListNo")))
             End If
           End Using
@@ -204,6 +204,7 @@ Public MustInherit Class ICSerialBase
       End Using
     Catch ex As Exception
       log.Error("Load", ex)
+      Throw
     End Try
 
   End Sub
@@ -291,7 +292,7 @@ Public MustInherit Class ICSerialBase
   End Function
 
   ''' <summary>
-  ''' Errors are only logged, so callers cannot tell whether anything was deleted.
+  ''' Errors are logged and rethrown, so callers are told when the delete fails.
   ''' </summary>
   Public Shared Sub Remove(ByVal DTID As String)
 
@@ -306,6 +307,7 @@ Public MustInherit Class ICSerialBase
       End Using
     Catch ex As Exception
       log.Error("Remove", ex)
+      Throw
     End Try
 
   End Sub

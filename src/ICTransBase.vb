@@ -35,7 +35,7 @@ Public MustInherit Class ICTransBase
     End Sub
 
     ''' <summary>
-    ''' Returns False both when no row matches and when the check fails, so False does not prove the
+    ''' Returns False when no row matches. A failed check is logged and rethrown, so False means the
     ''' document is absent.
     ''' </summary>
     Public Shared Function Existe(ByVal DocID As String) As Boolean
@@ -47,14 +47,14 @@ Public MustInherit Class ICTransBase
                     command.Parameters.AddWithValue("@DocID", DocID)
 
                     ' A Nothing scalar converts to 0 and gives False. A DBNull scalar throws, is
-                    ' caught, and also gives False.
+                    ' logged, and is rethrown.
                     Dim count As Integer = Convert.ToInt32(command.ExecuteScalar())
                     Return (count > 0)
                 End Using
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
     ''' <summary>
@@ -85,8 +85,8 @@ Public MustInherit Class ICTransBase
         End Try
     End Function
     ''' <summary>
-    ''' If no row matches, every property keeps its prior value. A failure part way through is only
-    ''' logged, so the object may be left partly filled.
+    ''' If no row matches, every property keeps its prior value. A failure part way through is
+    ''' logged and rethrown, and the object may be left partly filled.
     ''' </summary>
     Public Overridable Sub Load(ByVal DocID As String)
         Try
@@ -126,11 +126,14 @@ Public MustInherit Class ICTransBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
     Public Function Save() As Boolean
         If (Me.IsNew) Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then Me.IsNew = False
+            Return inserted
         Else
             Return Update()
         End If
@@ -205,7 +208,7 @@ Public MustInherit Class ICTransBase
         End Try
     End Function
     ''' <summary>
-    ''' Failures are only logged, and the caller gets no sign of whether the delete ran.
+    ''' Failures are logged and rethrown, so the caller is told when the delete fails.
     ''' </summary>
     Public Shared Sub Remove(ByVal DocID As String)
         Try
@@ -220,6 +223,7 @@ Public MustInherit Class ICTransBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
     ''' <summary>

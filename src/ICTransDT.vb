@@ -10,8 +10,8 @@ Public Class ICTransDT
     End Function
 
     ''' <summary>
-    ''' Deletes every detail line of one document in a single procedure call. Failures are only
-    ''' logged, so lines may remain.
+    ''' Deletes every detail line of one document in a single procedure call. Failures are logged
+    ''' and passed on to the caller.
     ''' </summary>
     Public Shared Sub RemoveByDocID(ByVal DocID As String)
         Try
@@ -26,6 +26,7 @@ Public Class ICTransDT
             End Using
         Catch ex As Exception
             log.Error("RemoveByDocID", ex)
+            Throw
         End Try
     End Sub
 

@@ -5,8 +5,8 @@ Imports log4net
 
 ''' <summary>
 ''' Base for one inventory transaction detail line, keyed by DTID. Each database call opens its
-''' own connection, and failures are logged rather than thrown, so callers see only return
-''' values.
+''' own connection, and failures are logged; Existe, Load and Remove then rethrow them, the
+''' other methods report them only through return values.
 ''' </summary>
 Public MustInherit Class ICTransDTBase
 
@@ -174,8 +174,8 @@ Public MustInherit Class ICTransDTBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            ' Any failure is logged and reported as False, the same answer as a missing line.
-            Return False
+            ' Any failure is logged and rethrown, so False always means a missing line.
+            Throw
         End Try
 
     End Function
@@ -211,8 +211,8 @@ Public MustInherit Class ICTransDTBase
 
     ''' <summary>Fills the class properties with data from a record in the database.</summary>
     Public Overridable Sub Load(ByVal DTID As String)
-        ' On failure or when no row matches, fields keep their earlier values, so a reused
-        ' instance can still hold an older line. IsNew is never changed here.
+        ' When no row matches, fields keep their earlier values, so a reused instance can
+        ' still hold an older line. Failures are logged and rethrown. IsNew is never changed here.
         Try
             Using conn As New SqlConnection(DatabaseUtilities.ConnectionString)
                 conn.Open()
@@ -244,6 +244,7 @@ Public MustInherit Class ICTransDTBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
     Public Function Save() As Boolean
@@ -333,7 +334,7 @@ Public MustInherit Class ICTransDTBase
 
     ''' <summary>Removes a record from the database.</summary>
     Public Shared Sub Remove(ByVal DTID As String)
-        ' Errors are only logged, so callers get no sign that the delete failed.
+        ' Errors are logged and rethrown, so callers see a failed delete.
         Try
             Using conn As New SqlConnection(DatabaseUtilities.ConnectionString)
                 conn.Open()
@@ -347,6 +348,7 @@ Public MustInherit Class ICTransDTBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
     ''' <summary>
