@@ -68,6 +68,7 @@ Public Class POSMachine
             End Using
         Catch ex As Exception
             ' Any failure, including a failed Open, gives False.
+            log.Error("SetComputerActive", ex)
             Return False
         End Try
     End Function
@@ -117,7 +118,7 @@ Public Class POSMachine
             End Using
         Catch ex As Exception
             log.Error("ExisteByPOSCode", ex)
-            Return False
+            Return True
         End Try
     End Function
 
@@ -198,7 +199,7 @@ Public Class POSMachine
             End Using
         Catch ex As Exception
             log.Error("UsedPOSID", ex)
-            Return False
+            Return True
         End Try
     End Function
 

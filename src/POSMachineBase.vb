@@ -259,8 +259,8 @@ Public MustInherit Class POSMachineBase
     End Sub
 
     ''' <summary>
-    ''' Returns True when the procedure's count is above zero. A database error also returns
-    ''' False, so False alone does not show the till is missing.
+    ''' Returns True when the procedure's count is above zero. A database error is logged and
+    ''' thrown again, so False shows the till is missing.
     ''' </summary>
     Public Shared Function Existe(ByVal POSID As String) As Boolean
         Try
@@ -275,7 +275,7 @@ Public MustInherit Class POSMachineBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 
@@ -360,12 +360,14 @@ Public MustInherit Class POSMachineBase
     End Sub
 
     ''' <summary>
-    ''' Picks the procedure from IsNew alone. IsNew is not changed here or in Insert, so the
-    ''' caller controls which path the next Save takes.
+    ''' Picks the procedure from IsNew alone. A successful insert clears IsNew, so the next Save
+    ''' on the same object runs Update.
     ''' </summary>
     Public Function Save() As Boolean
         If (Me.IsNew) Then
-            Return Me.Insert()
+            Dim inserted As Boolean = Me.Insert()
+            If inserted Then Me.IsNew = False
+            Return inserted
         Else
             Return Me.Update()
         End If
@@ -467,8 +469,8 @@ Public MustInherit Class POSMachineBase
     End Function
 
     ''' <summary>
-    ''' Deletes the till through POSDeletePOSMachine. Errors are logged only, so the caller
-    ''' cannot tell whether the row was removed.
+    ''' Deletes the till through POSDeletePOSMachine. Errors are logged and then thrown again
+    ''' to the caller.
     ''' </summary>
     Public Shared Sub Remove(ByVal POSID As String)
         Try
@@ -482,6 +484,7 @@ Public MustInherit Class POSMachineBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
 

@@ -115,7 +115,7 @@ Public Class POSTouchPanel
                     cmd.Parameters.AddWithValue("@CategoryID", CategoryID)
 
                     ' Only the name is trimmed; the code checks pass their value as given. A
-                    ' Nothing name throws here and the method returns False.
+                    ' Nothing name throws here and the method returns True.
                     cmd.Parameters.AddWithValue("@CategoryName", CategoryName.Trim())
 
                     Dim _valuex = cmd.ExecuteScalar()
@@ -126,7 +126,7 @@ Public Class POSTouchPanel
             End Using
         Catch ex As Exception
             log.Error("ExisteByCategoryName", ex)
-            Return False
+            Return True
         End Try
     End Function
 

@@ -174,8 +174,8 @@ Public MustInherit Class POSTouchPanelBase
     End Sub
 
     ''' <summary>
-    ''' True only if the scalar is above zero. A database error also returns False, so failure
-    ''' and absence look alike.
+    ''' True only if the scalar is above zero. A database error is logged and thrown again to
+    ''' the caller, so failure and absence do not look alike.
     ''' </summary>
     Public Shared Function Existe(ByVal CategoryID As String) As Boolean
         Try
@@ -192,7 +192,7 @@ Public MustInherit Class POSTouchPanelBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 
@@ -277,7 +277,9 @@ Public MustInherit Class POSTouchPanelBase
     ''' </summary>
     Public Function Save() As Boolean
         If Me.IsNew Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then Me.IsNew = False
+            Return inserted
         Else
             Return Update()
         End If

@@ -12,8 +12,8 @@ Public Class POSTouchPanelDT
         End Function
 
         ''' <summary>
-        ''' Deletes every detail row for the CategoryID in one procedure call. Failures are only
-        ''' logged, and nothing reports how many rows were removed.
+        ''' Deletes every detail row for the CategoryID in one procedure call. Failures are logged
+        ''' and thrown again, and nothing reports how many rows were removed.
         ''' </summary>
         Public Shared Sub RemoveByCategoryID(ByVal CategoryID As String)
             Try
@@ -30,6 +30,7 @@ Public Class POSTouchPanelDT
                 End Using
             Catch ex As Exception
                 log.Error("RemoveByCategoryID", ex)
+                Throw
             End Try
         End Sub
 

@@ -3,8 +3,8 @@ Imports System.Data
 
 ''' <summary>
 ''' Base for one touch-panel button row, keyed by DTID. Every method opens its own connection
-''' and catches all exceptions. Errors are logged to log and a default is returned instead of
-''' throwing.
+''' and catches all exceptions. Existe, Load and Remove log an error and throw it again; the
+''' others log it and return a default instead of throwing.
 ''' </summary>
 Public MustInherit Class POSTouchPanelDTBase
 
@@ -95,7 +95,7 @@ Public MustInherit Class POSTouchPanelDTBase
 
     ''' <summary>
     ''' ExecuteScalar returns Nothing when the procedure yields no row, which converts to 0 and
-    ''' gives False. A failed call also gives False, so False does not prove the DTID is unused.
+    ''' gives False. A failed call is logged and thrown again, so False means the DTID is unused.
     ''' </summary>
     Public Overloads Shared Function Existe(ByVal DTID As String) As Boolean
         Dim result As Boolean
@@ -112,6 +112,7 @@ Public MustInherit Class POSTouchPanelDTBase
         Catch ex As Exception
             log.Error("Existe", ex)
             result = False
+            Throw
         Finally
         End Try
 
@@ -151,9 +152,9 @@ Public MustInherit Class POSTouchPanelDTBase
 #End Region
 
     ''' <summary>
-    ''' Fields change only when a row comes back. If none does, or the call fails, the object
-    ''' keeps its earlier values and the caller is not told. Fields are assigned one at a time,
-    ''' so a type error part way leaves the earlier ones already changed.
+    ''' Fields change only when a row comes back. If none does, the object keeps its earlier
+    ''' values and the caller is not told; a failed call is logged and thrown again. Fields are
+    ''' assigned one at a time, so a type error part way leaves the earlier ones already changed.
     ''' </summary>
     Public Overridable Sub Load(ByVal DTID As String)
         Try
@@ -165,7 +166,7 @@ Public MustInherit Class POSTouchPanelDTBase
                     Using dr As SqlDataReader = cmd.ExecuteReader()
                         If dr.Read Then
                             ' DTID is read without a null check, so a NULL key throws here and
-                            ' is only logged.
+                            ' is logged and thrown again.
                             Me.DTID = dr.GetString(dr.GetOrdinal("DTID"))
                             Me.CategoryID = If(dr.IsDBNull(dr.GetOrdinal("CategoryID")), String.Empty, dr.GetString(dr.GetOrdinal("CategoryID")))
                             Me.ProductID = If(dr.IsDBNull(dr.GetOrdinal("ProductID")), String.Empty, dr.GetString(dr.GetOrdinal("ProductID")))
@@ -176,18 +177,19 @@ Public MustInherit Class POSTouchPanelDTBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         Finally
         End Try
     End Sub
 
     ''' <summary>
-    ''' Neither branch changes IsNew. After a successful insert, a second Save runs Insert again
-    ''' unless the caller clears IsNew.
+    ''' A successful insert clears IsNew, so a second Save on the same object runs Update.
     ''' </summary>
     Public Function Save() As Boolean
         Dim result As Boolean
         If Me.IsNew Then
             result = Insert()
+            If result Then Me.IsNew = False
         Else
             result = Update()
         End If
@@ -257,7 +259,7 @@ Public MustInherit Class POSTouchPanelDTBase
 
 
     ''' <summary>
-    ''' Failures are only logged. The caller gets no sign of whether the row was deleted.
+    ''' Failures are logged and thrown again, so the caller learns the delete failed.
     ''' </summary>
     Public Overloads Shared Sub Remove(ByVal DTID As String)
         Try
@@ -272,6 +274,7 @@ Public MustInherit Class POSTouchPanelDTBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         Finally
         End Try
     End Sub

@@ -24,7 +24,8 @@ End Class
 
 ''' <summary>
 ''' Base for one money-transfer row, keyed by ID. Every method opens its own connection and
-''' catches all exceptions. Errors are logged and a default is returned instead of throwing.
+''' catches all exceptions. Existe, Load and Remove log an error and throw it again; the others
+''' log it and return a default instead of throwing.
 ''' </summary>
 Public MustInherit Class POSTransferMoneyBase
 
@@ -144,7 +145,7 @@ Public MustInherit Class POSTransferMoneyBase
 
     ''' <summary>
     ''' A missing row gives Nothing from ExecuteScalar, which converts to 0 and returns False. A
-    ''' failed call also returns False, so False does not prove the ID is free.
+    ''' failed call is logged and thrown again, so False means the ID is free.
     ''' </summary>
     Public Overloads Shared Function Existe(ByVal ID As String) As Boolean
         Dim result As Boolean
@@ -161,6 +162,7 @@ Public MustInherit Class POSTransferMoneyBase
         Catch ex As Exception
             log.Error("Existe", ex)
             result = False
+            Throw
         Finally
         End Try
 
@@ -200,9 +202,9 @@ Public MustInherit Class POSTransferMoneyBase
 #End Region
 
     ''' <summary>
-    ''' Fields change only when a row is found. With no row, or on failure, earlier values stay
-    ''' and nothing reports it. A type error part way leaves the fields already assigned
-    ''' changed.
+    ''' Fields change only when a row is found. With no row, earlier values stay and nothing
+    ''' reports it; a failure is logged and thrown again. A type error part way leaves the
+    ''' fields already assigned changed.
     ''' </summary>
     Public Overridable Sub Load(ByVal ID As String)
         Try
@@ -214,7 +216,7 @@ Public MustInherit Class POSTransferMoneyBase
                     Using dr As SqlDataReader = cmd.ExecuteReader()
                         If dr.Read Then
                             ' ID is read without a null check, so a NULL key throws and is
-                            ' only logged.
+                            ' logged and thrown again.
                             Me.ID = dr.GetString(dr.GetOrdinal("ID"))
                             Me.DocID = If(dr.IsDBNull(dr.GetOrdinal("DocID")), String.Empty, dr.GetString(dr.GetOrdinal("DocID")))
                             Me.BookID = If(dr.IsDBNull(dr.GetOrdinal("BookID")), String.Empty, dr.GetString(dr.GetOrdinal("BookID")))
@@ -230,18 +232,19 @@ Public MustInherit Class POSTransferMoneyBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         Finally
         End Try
     End Sub
 
     ''' <summary>
-    ''' Neither branch resets IsNew. A second Save after a successful insert calls Insert again
-    ''' unless the caller clears IsNew.
+    ''' A successful insert resets IsNew, so a second Save on the same object calls Update.
     ''' </summary>
     Public Function Save() As Boolean
         Dim result As Boolean
         If Me.IsNew Then
             result = Insert()
+            If result Then Me.IsNew = False
         Else
             result = Update()
         End If
@@ -322,7 +325,7 @@ Public MustInherit Class POSTransferMoneyBase
 
 
     ''' <summary>
-    ''' Failures are only logged. The caller cannot tell whether a row was removed.
+    ''' Failures are logged and thrown again, so the caller can tell the delete failed.
     ''' </summary>
     Public Overloads Shared Sub Remove(ByVal ID As String)
         Try
@@ -337,6 +340,7 @@ Public MustInherit Class POSTransferMoneyBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         Finally
         End Try
     End Sub

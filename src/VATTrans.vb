@@ -14,7 +14,7 @@ Public Class VATTrans
     End Function
 
     ''' <summary>
-    ''' Deletes all tax transactions of one document. Errors are only logged and not raised.
+    ''' Deletes all tax transactions of one document. Errors are logged and raised again.
     ''' </summary>
     Public Shared Sub RemoveByDocID(ByVal DocID As String)
 
@@ -36,6 +36,7 @@ Public Class VATTrans
 
         Catch ex As Exception
             log.Error("RemoveByDocID", ex)
+            Throw
         End Try
 
     End Sub

@@ -289,8 +289,8 @@ Public MustInherit Class VATTransBase
   End Sub
 
   ''' <summary>
-  ''' Nothing resets IsNew after a successful insert. Calling Save again on the same object runs
-  ''' Insert again unless the caller sets IsNew to False.
+  ''' A successful insert resets IsNew to False, so calling Save again on the same object runs
+  ''' Update.
   ''' </summary>
   Public Function Save() As Boolean
     '-----------------------------------------------------
@@ -299,6 +299,7 @@ Public MustInherit Class VATTransBase
     '-----------------------------------------------------
     If IsNew = True Then
       Save = Insert()
+      If Save Then IsNew = False
     Else
       Save = Update()
     End If
