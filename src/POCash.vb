@@ -74,7 +74,7 @@ Public Class POCash
 
     ''' <summary>
     ''' Both DocID and DocCode go to the procedure. True means its count was above 0, and a
-    ''' failed call also returns False.
+    ''' failed call also returns True, so the code reads as taken.
     ''' </summary>
     Public Overloads Shared Function ExisteByDocCode(ByVal DocID As String, ByVal DocCode As String) As Boolean
         Dim result As Boolean
@@ -91,7 +91,7 @@ Public Class POCash
             End Using
         Catch ex As Exception
             log.Error("ExisteByDocCode", ex)
-            result = False
+            result = True
         Finally
         End Try
 
@@ -132,8 +132,8 @@ Public Class POCash
     End Function
 
     ''' <summary>
-    ''' True only for a positive count. A NULL output and a failed call both give False, the
-    ''' same as unused.
+    ''' True for a positive count. A NULL output gives False, the same as unused; a failed
+    ''' call gives True, so the document reads as in use.
     ''' </summary>
     Public Overloads Shared Function UsedDocID(ByVal DocID As String) As Boolean
         Dim result As Boolean
@@ -157,7 +157,7 @@ Public Class POCash
             End Using
         Catch ex As Exception
             log.Error("UsedDocID", ex)
-            result = False
+            result = True
         Finally
         End Try
 

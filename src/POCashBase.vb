@@ -6,8 +6,8 @@ Imports log4net
 
 ''' <summary>
 ''' Base for cash purchase documents. Every database call opens its own connection, catches all
-''' exceptions, logs them and reports failure through its return value (False or Nothing), or not at
-''' all for Load and Remove, so callers never see an exception from these methods.
+''' exceptions, logs them and reports failure through its return value (False or Nothing), except
+''' Existe, Load and Remove, which rethrow them after logging.
 ''' </summary>
 Public MustInherit Class POCashBase
 
@@ -61,8 +61,8 @@ Public MustInherit Class POCashBase
     Private _ModifyBy As String
     Private _ModifyDate As Date
     ''' <summary>
-    ''' Decides whether Save inserts or updates. It is set only by the constructor (False) and by
-    ''' callers; Load and Insert never change it.
+    ''' Decides whether Save inserts or updates. It is set by the constructor (False), by callers
+    ''' and by Save, which clears it after a successful Insert; Load never changes it.
     ''' </summary>
     Private _IsNew As Boolean
 
@@ -484,8 +484,7 @@ Public MustInherit Class POCashBase
     ''' <summary>
     ''' Returns True only when the procedure's scalar is a number greater than zero. No row gives
     ''' Nothing, which Convert.ToInt32 turns into 0, so the result is False. A DBNull scalar or any
-    ''' database error is logged and also gives False, so False cannot tell "not found" from "lookup
-    ''' failed".
+    ''' database error is logged and rethrown, so False always means "not found".
     ''' </summary>
     Public Shared Function Existe(DocID As String) As Boolean
 
@@ -503,7 +502,7 @@ Public MustInherit Class POCashBase
 
         Catch ex As Exception
             log.[Error]("Existe", ex)
-            Return False
+            Throw
         End Try
 
     End Function
@@ -542,8 +541,8 @@ Public MustInherit Class POCashBase
     ''' <summary>
     ''' Fills this object from the first row only. If no row matches, every property keeps its
     ''' earlier value and nothing signals the miss. If an error occurs partway through, the
-    ''' properties already assigned keep their new values and the rest keep their old ones. IsNew is
-    ''' not touched.
+    ''' properties already assigned keep their new values and the rest keep their old ones, and the
+    ''' error is logged and rethrown. IsNew is not touched.
     ''' </summary>
     Public Overridable Sub Load(DocID As String)
 
@@ -618,19 +617,22 @@ Public MustInherit Class POCashBase
 
         Catch ex As Exception
             log.[Error]("Load", ex)
+            Throw
         End Try
 
     End Sub
 
     ''' <summary>
     ''' Chooses Insert when IsNew is True, otherwise Update. Because IsNew defaults to False, a new
-    ''' object goes to Update unless the caller sets IsNew first. Insert does not clear IsNew, so
-    ''' calling Save again on the same object runs the insert procedure again with the same DocID.
+    ''' object goes to Update unless the caller sets IsNew first. A successful Insert clears IsNew,
+    ''' so calling Save again on the same object runs Update.
     ''' </summary>
     Public Function Save() As Boolean
 
         If IsNew Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then IsNew = False
+            Return inserted
         Else
             Return Update()
         End If
@@ -787,9 +789,8 @@ Public MustInherit Class POCashBase
     End Function
 
     ''' <summary>
-    ''' Errors are logged and swallowed, and the method returns nothing. Callers cannot tell whether
-    ''' a row was deleted, whether none matched, or whether the call failed; Existe can check
-    ''' afterwards.
+    ''' Errors are logged and rethrown. Callers cannot tell whether a row was deleted or none
+    ''' matched; Existe can check afterwards.
     ''' </summary>
     Public Shared Sub Remove(DocID As String)
 
@@ -806,6 +807,7 @@ Public MustInherit Class POCashBase
 
         Catch ex As Exception
             log.[Error]("Remove", ex)
+            Throw
         End Try
 
     End Sub

@@ -11,7 +11,7 @@ Public Class POCashDT
     End Function
 
     ''' <summary>
-    ''' Deletes all line items of one document; failures are only logged, never raised.
+    ''' Deletes all line items of one document; failures are logged and then raised.
     ''' </summary>
     Public Shared Sub RemoveByDocID(DocID As String)
         Try
@@ -27,6 +27,7 @@ Public Class POCashDT
             End Using
         Catch ex As Exception
             log.[Error]("RemoveByDocID", ex)
+            Throw
         End Try
     End Sub
 End Class

@@ -1,8 +1,8 @@
 Imports Microsoft.Data.SqlClient
 Imports log4net
 ''' <summary>
-''' Line item of a cash purchase document. Every database call opens its own connection and logs and
-''' swallows exceptions, so callers see only a return value or unchanged fields.
+''' Line item of a cash purchase document. Every database call opens its own connection and logs
+''' exceptions; Existe, Load and Remove rethrow them, the others return a failure value.
 ''' </summary>
 Public MustInherit Class POCashDTBase
     ''' <summary>
@@ -53,8 +53,8 @@ Public MustInherit Class POCashDTBase
     End Sub
 
     ''' <summary>
-    ''' Returns False both when no row matches and when the query fails. A NULL scalar makes the
-    ''' conversion throw, which also ends in False.
+    ''' Returns False when no row matches. When the query fails, including a NULL scalar that
+    ''' makes the conversion throw, the error is logged and rethrown.
     ''' </summary>
     Public Shared Function Existe(DTID As String) As Boolean
         Try
@@ -70,7 +70,7 @@ Public MustInherit Class POCashDTBase
             End Using
         Catch ex As Exception
             log.[Error]("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 
@@ -103,8 +103,8 @@ Public MustInherit Class POCashDTBase
     End Function
 
     ''' <summary>
-    ''' Copies only the first row. If no row matches or the read fails, every field keeps its
-    ''' previous value, so a failed Load looks the same as a stale object.
+    ''' Copies only the first row. If no row matches, every field keeps its previous value. A
+    ''' failed read is logged and rethrown.
     ''' </summary>
     Public Overridable Sub Load(DTID As String)
         Try
@@ -119,7 +119,7 @@ Public MustInherit Class POCashDTBase
                     Using reader As SqlDataReader = cmd.ExecuteReader()
                         If reader.Read() Then
                             ' DTID is read without a null check; a NULL here throws before any
-                            ' field is set, and the error is only logged.
+                            ' field is set, and the error is logged and rethrown.
                             Me.DTID = reader.GetString(reader.GetOrdinal("DTID"))
                             ' NULL text columns become empty strings and NULL numbers become zero,
                             ' the same values Insert and Update send back as NULL.
@@ -145,6 +145,7 @@ Public MustInherit Class POCashDTBase
             End Using
         Catch ex As Exception
             log.[Error]("Load", ex)
+            Throw
         End Try
     End Sub
 
@@ -245,7 +246,7 @@ Public MustInherit Class POCashDTBase
     End Function
 
     ''' <summary>
-    ''' Failures are only logged, so the caller cannot tell whether a row was deleted.
+    ''' Failures are logged and passed on to the caller.
     ''' </summary>
     Public Shared Sub Remove(DTID As String)
         Try
@@ -262,6 +263,7 @@ Public MustInherit Class POCashDTBase
             End Using
         Catch ex As Exception
             log.[Error]("Remove", ex)
+            Throw
         End Try
     End Sub
 

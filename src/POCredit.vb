@@ -61,7 +61,7 @@ Public Class POCredit
     End Function
 
     ''' <summary>
-    ''' False on failure as well as when no match is found.
+    ''' False when no match is found; True on failure, so the code reads as taken.
     ''' </summary>
     Public Shared Function ExisteByDocCode(DocID As String, DocCode As String) As Boolean
         Try
@@ -78,7 +78,7 @@ Public Class POCredit
             End Using
         Catch ex As Exception
             log.[Error]("ExisteByDocCode", ex)
-            Return False
+            Return True
         End Try
     End Function
 

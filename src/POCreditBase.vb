@@ -5,8 +5,8 @@ Imports Microsoft.Data.SqlClient
 ''' <summary>
 ''' Base for purchase credit note records. Each instance carries one document's header fields and
 ''' reads or writes them through stored procedures keyed by DocID. Every data method catches its own
-''' exceptions and logs them, so no database error reaches the caller. Callers see only a False or
-''' Nothing result, or no effect at all.
+''' exceptions and logs them. Existe, Load and Remove then rethrow them; the other methods return
+''' False or Nothing.
 ''' </summary>
 Public MustInherit Class POCreditBase
 
@@ -416,8 +416,8 @@ Public MustInherit Class POCreditBase
 #Region "Loading"
 
     ''' <summary>
-    ''' Reports whether a credit note with this DocID exists. A failed query also returns False, so
-    ''' "not found" and "could not check" look the same to the caller.
+    ''' Reports whether a credit note with this DocID exists. A failed query is logged and rethrown,
+    ''' so False always means "not found".
     ''' </summary>
     Public Shared Function Existe(ByVal DocID As String) As Boolean
         Try
@@ -427,13 +427,13 @@ Public MustInherit Class POCreditBase
                     cmd.CommandType = CommandType.StoredProcedure
                     cmd.Parameters.AddWithValue("@DocID", DocID)
                     ' Convert.ToInt32 turns a Nothing scalar into 0, which gives False. A DBNull
-                    ' scalar throws instead, and the catch below also returns False.
+                    ' scalar throws instead, and the catch below logs and rethrows it.
                     Return Convert.ToInt32(cmd.ExecuteScalar()) > 0
                 End Using
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 
@@ -468,8 +468,8 @@ Public MustInherit Class POCreditBase
     End Function
 
     ''' <summary>
-    ''' Fills this instance from the row with the given DocID. If no row matches, or the read fails,
-    ''' the fields keep their earlier values. The method does not report which of these happened.
+    ''' Fills this instance from the row with the given DocID. If no row matches, the fields keep
+    ''' their earlier values. A failed read is logged and rethrown.
     ''' </summary>
     Public Overridable Sub Load(ByVal DocID As String)
 		Dim Command As String = "POGetPOCredit"
@@ -539,18 +539,21 @@ Public MustInherit Class POCreditBase
             ' An exception here can leave the instance partly filled, with fields before the
             ' failing column already overwritten.
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 
 #End Region
 
 	''' <summary>
-	''' Inserts or updates depending on IsNew. IsNew is not changed afterwards, so a second Save
-	''' after a successful insert will insert again unless the caller clears the flag.
+	''' Inserts or updates depending on IsNew. A successful insert clears IsNew, so a second Save
+	''' updates.
 	''' </summary>
 	Public Function Save() As Boolean
 		If IsNew Then
-			Return Insert()
+			Dim inserted As Boolean = Insert()
+			If inserted Then IsNew = False
+			Return inserted
 		Else
 			Return Update()
 		End If
@@ -688,8 +691,8 @@ Public MustInherit Class POCreditBase
     End Function
 
     ''' <summary>
-    ''' Deletes the credit note with this DocID. The method returns nothing and swallows errors, so
-    ''' the caller cannot tell whether a row was removed.
+    ''' Deletes the credit note with this DocID. The method returns nothing; errors are logged and
+    ''' rethrown to the caller.
     ''' </summary>
     Public Shared Sub Remove(ByVal DocID As String)
         Try
@@ -703,6 +706,7 @@ Public MustInherit Class POCreditBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
 

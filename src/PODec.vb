@@ -60,7 +60,7 @@ Public Class PODec
 
     ''' <summary>
     ''' Both DocID and DocCode go to the procedure. True when it returns a count above zero; a
-    ''' failed call also returns False.
+    ''' failed call also returns True, so the code reads as taken.
     ''' </summary>
     Public Shared Function ExisteByDocCode(ByVal DocID As String, ByVal DocCode As String) As Boolean
         Try
@@ -75,7 +75,7 @@ Public Class PODec
             End Using
         Catch ex As Exception
             log.Error("ExisteByDocCode", ex)
-            Return False
+            Return True
         End Try
     End Function
 

@@ -4,8 +4,8 @@ Imports Microsoft.Data.SqlClient
 
 ''' <summary>
 ''' Base record for purchase price-reduction documents, mapped column by column to stored
-''' procedures. Every database method catches its own exceptions and logs them, so failures show up
-''' only as return values or in the log.
+''' procedures. Every database method catches its own exceptions and logs them. Existe, Load and
+''' Remove then rethrow them; the others show failures only as return values.
 ''' </summary>
 Public MustInherit Class PODecBase
 
@@ -453,8 +453,7 @@ Public MustInherit Class PODecBase
   End Sub
 
   ''' <summary>
-  ''' Returns False both when the document is absent and when the query fails. Check the log to tell
-  ''' the two apart.
+  ''' Returns False when the document is absent. A failed query is logged and rethrown.
   ''' </summary>
   Public Shared Function Existe(ByVal DocID As String) As Boolean
     Try
@@ -465,13 +464,13 @@ Public MustInherit Class PODecBase
           cmd.Parameters.AddWithValue("@DocID", DocID)
 
           ' Any count above zero means the document exists. Convert.ToInt32 gives 0 for an empty
-          ' result, and a DBNull result throws, which lands in the catch.
+          ' result, and a DBNull result throws, which lands in the catch and is rethrown.
           Return Convert.ToInt32(cmd.ExecuteScalar()) > 0
         End Using
       End Using
     Catch ex As Exception
       log.Error("Existe", ex)
-      Return False
+      Throw
     End Try
   End Function
 
@@ -508,8 +507,8 @@ Public MustInherit Class PODecBase
   End Function
 
   ''' <summary>
-  ''' Loads one document by DocID into this object. Errors are logged and swallowed, so the caller
-  ''' cannot tell a failed load from a missing row. Overridable, so a derived record can read extra
+  ''' Loads one document by DocID into this object. Errors are logged and rethrown, so the caller
+  ''' can tell a failed load from a missing row. Overridable, so a derived record can read extra
   ''' columns after calling this one.
   ''' </summary>
   Public Overridable Sub Load(ByVal DocID As String)
@@ -572,18 +571,21 @@ Public MustInherit Class PODecBase
       End Using
     Catch ex As Exception
       log.Error("Load", ex)
+      Throw
     End Try
   End Sub
 
 #Region "Save, Insert and Commit"
 
   ''' <summary>
-  ''' IsNew alone picks Insert or Update. It is never changed here, so the caller must clear it
-  ''' after a successful insert, or the next Save inserts the same DocID again.
+  ''' IsNew alone picks Insert or Update. A successful insert clears it, so the next Save
+  ''' updates.
   ''' </summary>
   Public Function Save() As Boolean
     If IsNew Then
-      Return Insert()
+      Dim inserted As Boolean = Insert()
+      If inserted Then IsNew = False
+      Return inserted
     Else
       Return Update()
     End If
@@ -725,7 +727,7 @@ Public MustInherit Class PODecBase
   End Function
 
   ''' <summary>
-  ''' Errors are logged and not rethrown, so the caller gets no sign of whether the delete happened.
+  ''' Errors are logged and rethrown, so the caller sees a failed delete.
   ''' </summary>
   Public Shared Sub Remove(ByVal DocID As String)
     Try
@@ -740,6 +742,7 @@ Public MustInherit Class PODecBase
       End Using
     Catch ex As Exception
       log.Error("Remove", ex)
+      Throw
     End Try
   End Sub
 

@@ -41,8 +41,8 @@ Public Class POCreditDT
 End Class
 
 ''' <summary>
-''' Holds one credit line and saves, loads and deletes it through stored procedures. Load and Remove
-''' log errors and pass them on; the other methods log them and return False or Nothing.
+''' Holds one credit line and saves, loads and deletes it through stored procedures. Existe, Load and
+''' Remove log errors and pass them on; the other methods log them and return False or Nothing.
 ''' </summary>
 Public MustInherit Class POCreditDTBase
     ''' <summary>
@@ -121,7 +121,7 @@ Public MustInherit Class POCreditDTBase
 #Region " Shared Methods "
 
     ''' <summary>
-    ''' Also returns False when the call fails, so False does not prove the row is absent.
+    ''' A failed call is logged and passed on, so False means the row is absent.
     ''' </summary>
     Public Shared Function Existe(ByVal DTID As String) As Boolean
         Try
@@ -135,7 +135,7 @@ Public MustInherit Class POCreditDTBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 

@@ -186,8 +186,8 @@ Public MustInherit Class PODecDTBase
 
 
 	''' <summary>
-	''' Neither Load nor a successful Insert sets this flag. The caller owns it, and it alone
-	''' decides whether Save inserts or updates.
+	''' Load never sets this flag, and Save clears it after a successful Insert. Otherwise the
+	''' caller owns it, and it alone decides whether Save inserts or updates.
 	''' </summary>
 	Private _IsNew As Boolean
 	Public Property IsNew() As Boolean
@@ -221,8 +221,8 @@ Public MustInherit Class PODecDTBase
 
        ''' <summary>
        ''' True only when the procedure returns a count above zero. A Nothing result converts to 0
-       ''' and gives False. A connection or SQL error is logged and also gives False, so "absent"
-       ''' and "failed" look the same to the caller.
+       ''' and gives False. A connection or SQL error is logged and rethrown, so False always
+       ''' means "absent".
        ''' </summary>
        Public Overloads Shared Function Existe(ByVal DTID As String) As Boolean
            Try
@@ -237,7 +237,7 @@ Public MustInherit Class PODecDTBase
 			End Using
 		Catch ex As Exception
 			log.Error("Existe", ex)
-			Return False
+			Throw
 		End Try
 	End Function
 
@@ -269,8 +269,8 @@ Public MustInherit Class PODecDTBase
        End Function
 
        ''' <summary>
-       ''' Every property is left unchanged when no row matches or when reading fails. The caller
-       ''' cannot tell either case from a successful load.
+       ''' Every property is left unchanged when no row matches; the caller cannot tell this case
+       ''' from a successful load. A failed read is logged and rethrown.
        ''' </summary>
        Public Overridable Overloads Sub Load(ByVal DTID As String)
 		Try
@@ -282,7 +282,7 @@ Public MustInherit Class PODecDTBase
                        Using dr As SqlDataReader = cmdMan.ExecuteReader()
                            If dr.Read() Then
                                ' Unlike the columns below, DTID is read with no NULL check. A
-                               ' NULL here throws, stops the load part way, and is only logged.
+                               ' NULL here throws, stops the load part way, and is logged and rethrown.
                                Me.DTID = dr.GetString(dr.GetOrdinal("DTID"))
                                Me.DocID = If(dr.IsDBNull(dr.GetOrdinal("DocID")), String.Empty, dr.GetString(dr.GetOrdinal("DocID")))
                                Me.ProductID = If(dr.IsDBNull(dr.GetOrdinal("ProductID")), String.Empty, dr.GetString(dr.GetOrdinal("ProductID")))
@@ -310,6 +310,7 @@ Public MustInherit Class PODecDTBase
                End Using
            Catch ex As Exception
                log.Error("Load", ex)
+               Throw
            End Try
        End Sub
 
@@ -318,7 +319,9 @@ Public MustInherit Class PODecDTBase
        ''' </summary>
        Public Overloads Function Save() As Boolean
            If _IsNew Then
-               Return Insert()
+               Dim inserted As Boolean = Insert()
+               If inserted Then _IsNew = False
+               Return inserted
            Else
                Return Update()
            End If
@@ -400,7 +403,7 @@ Public MustInherit Class PODecDTBase
        End Function
 
        ''' <summary>
-       ''' Deletes by DTID. Errors are logged and not rethrown, and a missing row is not reported.
+       ''' Deletes by DTID. Errors are logged and rethrown, and a missing row is not reported.
        ''' </summary>
        Public Overloads Shared Sub Remove(
 		ByVal DTID As String)
@@ -415,6 +418,7 @@ Public MustInherit Class PODecDTBase
 			End Using
 		Catch ex As Exception
 			log.Error("Remove", ex)
+			Throw
 		End Try
 	End Sub
 

@@ -101,7 +101,7 @@ Public Class PODeposit
                End Using
            Catch ex As Exception
                log.Error("ExisteByDocCode", ex)
-               Return False
+               Return True
            End Try
        End Function
 
@@ -161,7 +161,7 @@ Public Class PODeposit
                End Using
            Catch ex As Exception
                log.Error("UsedDocID", ex)
-               Return False
+               Return True
            End Try
        End Function
 

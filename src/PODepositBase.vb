@@ -2,8 +2,8 @@ Imports Microsoft.Data.SqlClient
 
 ''' <summary>
 ''' Base for purchase-order deposit records. Each public method opens its own connection and
-''' calls one stored procedure. Failures are logged, then reported as False, Nothing or not at
-''' all, except in Existe and Load, which rethrow them after logging.
+''' calls one stored procedure. Failures are logged, then reported as False or Nothing, except
+''' in Existe, Load and Remove, which rethrow them after logging.
 ''' </summary>
 Public MustInherit Class PODepositBase
 
@@ -184,11 +184,12 @@ Public MustInherit Class PODepositBase
     End Sub
 
     Public Function Save() As Boolean
-        ' IsNew alone picks insert or update, and nothing in this class sets or clears it.
-        ' After a successful insert, calling Save again runs POAddPODeposit a second time
-        ' unless the caller sets IsNew to False.
+        ' IsNew alone picks insert or update. A successful insert clears it, so calling
+        ' Save again runs Update.
         If IsNew Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then IsNew = False
+            Return inserted
         End If
 
         Return Update()
@@ -320,8 +321,7 @@ Public MustInherit Class PODepositBase
     End Function
 
     ''' <summary>
-    ''' Errors are logged and swallowed, and no result is returned. Callers cannot tell whether
-    ''' a row was deleted.
+    ''' Errors are logged and rethrown. No result is returned, so a missing row is not reported.
     ''' </summary>
     Public Shared Sub Remove(ByVal DocID As String)
         Try
@@ -337,6 +337,7 @@ Public MustInherit Class PODepositBase
         Catch ex As Exception
 
             log.[Error]("Remove", ex)
+            Throw
         End Try
     End Sub
 

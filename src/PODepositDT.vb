@@ -8,8 +8,8 @@ Public Class PODepositDT
     End Function
 
     ''' <summary>
-    ''' Deletes every detail line with this DocID. Errors are only logged, so the caller cannot
-    ''' tell a failed delete from a successful one.
+    ''' Deletes every detail line with this DocID. Errors are logged and rethrown, so the caller
+    ''' can tell a failed delete from a successful one.
     ''' </summary>
     Public Shared Sub RemoveByDocID(ByVal DocID As String)
         Try
@@ -25,6 +25,7 @@ Public Class PODepositDT
             End Using
         Catch ex As Exception
             log.Error("RemoveByDocID", ex)
+            Throw
         End Try
     End Sub
 End Class

@@ -46,8 +46,8 @@ Public MustInherit Class PODepositDTBase
 #Region " Public Shared Methods "
 
     ''' <summary>
-    ''' Returns False both when no row matches and when the query fails, since errors are only
-    ''' logged. With no result row, ExecuteScalar gives Nothing, which converts to 0.
+    ''' Returns False when no row matches; a failed query is logged and rethrown. With no result
+    ''' row, ExecuteScalar gives Nothing, which converts to 0.
     ''' </summary>
     Public Shared Function Existe(ByVal DTID As String) As Boolean
         Try
@@ -62,7 +62,7 @@ Public MustInherit Class PODepositDTBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
 
@@ -98,8 +98,8 @@ Public MustInherit Class PODepositDTBase
 #Region " Public Methods "
 
     ''' <summary>
-    ''' When no row matches or the query fails, the object keeps its previous values. A failure
-    ''' partway leaves it partly loaded. IsNew is not changed.
+    ''' When no row matches, the object keeps its previous values. A failure partway leaves it
+    ''' partly loaded and is logged and rethrown. IsNew is not changed.
     ''' </summary>
     Public Overridable Sub Load(ByVal DTID As String)
         Try
@@ -124,6 +124,7 @@ Public MustInherit Class PODepositDTBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 
@@ -132,7 +133,9 @@ Public MustInherit Class PODepositDTBase
     ''' </summary>
     Public Function Save() As Boolean
         If Me.IsNew Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then Me.IsNew = False
+            Return inserted
         Else
             Return Update()
         End If
@@ -199,8 +202,8 @@ Public MustInherit Class PODepositDTBase
     End Function
 
     ''' <summary>
-    ''' A DTID with no row and a failed delete both end without any signal to the caller. Errors
-    ''' are only logged.
+    ''' A DTID with no row ends without any signal to the caller. Errors are logged and
+    ''' rethrown.
     ''' </summary>
     Public Shared Sub Remove(ByVal DTID As String)
         Try
@@ -215,6 +218,7 @@ Public MustInherit Class PODepositDTBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
 

@@ -4,7 +4,7 @@ Imports System.Data
 Imports log4net
 ''' <summary>
 ''' Base for a purchase-order description line. Every database call opens its own connection and
-''' catches its own errors, logging them instead of throwing.
+''' catches its own errors and logs them; Existe, Load and Remove then rethrow them.
 ''' </summary>
 Public MustInherit Class PODescriptionBase
 
@@ -38,8 +38,8 @@ Public MustInherit Class PODescriptionBase
 
 #Region "Static Methods"
     ''' <summary>
-    ''' Any positive scalar counts as existing. Errors are logged and also return False, the same
-    ''' answer as "not found".
+    ''' Any positive scalar counts as existing. Errors are logged and rethrown, so False always
+    ''' means "not found".
     ''' </summary>
     Public Shared Function Existe(ByVal DTID As String) As Boolean
         Try
@@ -55,7 +55,7 @@ Public MustInherit Class PODescriptionBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
     End Function
     Public Shared Function GetAllPODescription() As DataTable
@@ -86,8 +86,8 @@ Public MustInherit Class PODescriptionBase
 
 #Region "Methods"
     ''' <summary>
-    ''' If no row matches, nothing is assigned and the object keeps its earlier values. Errors are
-    ''' only logged, so the caller cannot tell either case from a successful load.
+    ''' If no row matches, nothing is assigned and the object keeps its earlier values, so the
+    ''' caller cannot tell this case from a successful load. Errors are logged and rethrown.
     ''' </summary>
     Public Overridable Sub Load(ByVal DTID As String)
         Try
@@ -99,7 +99,7 @@ Public MustInherit Class PODescriptionBase
                     Using dr As SqlDataReader = sqlCom.ExecuteReader()
                         If (dr.Read()) Then
                             ' DTID is read without a null check, so a NULL in that column throws
-                            ' and is logged.
+                            ' and is logged and rethrown.
                             Me.DTID = dr.GetString(dr.GetOrdinal("DTID"))
                             Me.DocID = If(dr.IsDBNull(dr.GetOrdinal("DocID")), String.Empty, dr.GetString(dr.GetOrdinal("DocID")))
                             Me.DTIDRef = If(dr.IsDBNull(dr.GetOrdinal("DTIDRef")), String.Empty, dr.GetString(dr.GetOrdinal("DTIDRef")))
@@ -112,6 +112,7 @@ Public MustInherit Class PODescriptionBase
             End Using
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
     End Sub
 
@@ -176,8 +177,8 @@ Public MustInherit Class PODescriptionBase
         End Try
     End Function
     ''' <summary>
-    ''' Shared, so it needs no loaded instance. Failures are logged only, and the caller gets no
-    ''' result.
+    ''' Shared, so it needs no loaded instance. Failures are logged and rethrown; otherwise the
+    ''' caller gets no result.
     ''' </summary>
     Public Shared Sub Remove(ByVal DTID As String)
         Try
@@ -191,6 +192,7 @@ Public MustInherit Class PODescriptionBase
             End Using
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
 #End Region

@@ -53,8 +53,8 @@ Public Class POOrder
         End Try
     End Function
     ''' <summary>
-    ''' True only for a positive count. A result with no rows converts to 0, and errors also give
-    ''' False.
+    ''' True for a positive count. A result with no rows converts to 0, and errors give True, so
+    ''' the code reads as taken.
     ''' </summary>
     Public Shared Function ExisteByDocCode(ByVal DocID As String, ByVal DocCode As String) As Boolean
         Try
@@ -71,7 +71,7 @@ Public Class POOrder
             End Using
         Catch ex As Exception
             log.Error("ExisteByDocCode", ex)
-            Return False
+            Return True
         End Try
     End Function
     ''' <summary>
@@ -121,7 +121,7 @@ Public Class POOrder
             End Using
         Catch ex As Exception
             log.Error("UsedDocID", ex)
-            Return False
+            Return True
         End Try
     End Function
     Public Shared Function GetAllPOOrderRemainSearch(ByVal VendorID As String, ByVal DocID As String) As DataTable

@@ -3,8 +3,8 @@ Imports log4net
 
 ''' <summary>
 ''' Base class for a purchase-order header record. It can't be created directly. Every database call
-''' opens its own connection, catches and logs all exceptions, and reports failure only through its
-''' return value.
+''' opens its own connection, catches and logs all exceptions, and reports failure through its
+''' return value, except Existe, Load and Remove, which rethrow them.
 ''' </summary>
 Public MustInherit Class POOrderBase
 
@@ -469,8 +469,8 @@ Public MustInherit Class POOrderBase
 	' 	Check if exists in database
 	' 	</summary>
 Public Shared Function Existe(ByVal DocID As [String]) As Boolean
-		' Returns True only when the procedure's scalar is greater than zero. A missing order and
-		' a failed query both return False, so callers can't tell them apart.
+		' Returns True only when the procedure's scalar is greater than zero. A missing order
+		' returns False, and a failed query is logged and rethrown.
 		Try
 				Using connection As New SqlConnection(DatabaseUtilities.ConnectionString)
 						connection.Open()
@@ -486,6 +486,7 @@ Public Shared Function Existe(ByVal DocID As [String]) As Boolean
 				End Using
 		Catch ex As Exception
 				log.Error("Existe", ex)
+				Throw
 		End Try
 
 		Return false
@@ -506,9 +507,9 @@ Public Shared Function GetAllPOOrder() As DataTable
 
 						 
 										Dim dataSet As New DataSet()
-										Dim dataAdapter As New SqlDataAdapter(command)
-
-										dataAdapter.Fill(dataSet)
+										Using dataAdapter As New SqlDataAdapter(command)
+												dataAdapter.Fill(dataSet)
+										End Using
 
 										' Only the first result set the procedure returns is used.
 										Dim table As DataTable = dataSet.Tables(0)
@@ -595,17 +596,20 @@ Public Overridable Sub Load(ByVal DocID As [String])
 				' partway. Properties already assigned keep their new values, while the rest keep
 				' their old ones.
 				log.Error("Load", ex)
+				Throw
 		End Try
 	End Sub
 	 
 
 	''' <summary>
-	''' IsNew alone chooses between Insert and Update. Neither clears IsNew on success, so calling
-	''' Save again after an insert runs Insert again.
+	''' IsNew alone chooses between Insert and Update. A successful Insert clears IsNew, so calling
+	''' Save again after an insert runs Update.
 	''' </summary>
 	Public Function Save() as Boolean
 		If IsNew Then
-				Return Insert()
+				Dim inserted As Boolean = Insert()
+				If inserted Then IsNew = False
+				Return inserted
 		Else
 				Return Update()
 		End If		
@@ -758,7 +762,7 @@ Public Overridable Sub Load(ByVal DocID As [String])
 	'Deletes a record from the database by its primary key.
 	'	</summary>
 Public Shared Sub Remove(ByVal DocID As [String])
-	' Nothing is returned, so a failed delete can only be seen in the log.
+	' Nothing is returned; a failed delete is logged and rethrown.
 	Try  
 				Using connection As New SqlConnection(DatabaseUtilities.ConnectionString)
 						connection.Open()
@@ -772,6 +776,7 @@ Public Shared Sub Remove(ByVal DocID As [String])
 				End Using
 		Catch ex As Exception
 				log.Error("Remove", ex)
+				Throw
 		End Try
 	End Sub
 ''' <summary>

@@ -398,9 +398,9 @@ Public MustInherit Class POPaymentBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            ' False also comes back on any connection or procedure error, so False does not prove
-            ' the DocID is absent.
-            Return False
+            ' Any connection or procedure error is logged and rethrown, so False means the DocID
+            ' is absent.
+            Throw
         End Try
     End Function
     Public Shared Function GetAllPOPayment() As DataTable

@@ -15,8 +15,7 @@ Public Class POPaymentDT
     End Function
 
     ''' <summary>
-    ''' Deletes every payment line of one document. Failures are only logged, so callers cannot tell
-    ''' whether anything was removed.
+    ''' Deletes every payment line of one document. Failures are logged and rethrown to the caller.
     ''' </summary>
     Public Shared Sub RemoveByDocID(ByVal DocID As String)
 
@@ -38,6 +37,7 @@ Public Class POPaymentDT
 
         Catch ex As Exception
             log.Error("RemoveByDocID", ex)
+            Throw
         End Try
 
     End Sub

@@ -52,15 +52,15 @@ Public MustInherit Class POPaymentDTBase
 
                     comm.Parameters.AddWithValue("@DTID", DTID)
 
-                    ' When no row comes back, Nothing converts to 0 and gives False. Errors also
-                    ' give False, so False does not separate "absent" from "failed".
+                    ' When no row comes back, Nothing converts to 0 and gives False. Errors are
+                    ' logged and rethrown, so False means "absent".
                     Return Convert.ToInt32(comm.ExecuteScalar()) > 0
                 End Using
             End Using
 
         Catch ex As Exception
             log.Error("Existe", ex)
-            Return False
+            Throw
         End Try
 
     End Function
@@ -101,8 +101,8 @@ Public MustInherit Class POPaymentDTBase
     End Function
 
     ''' <summary>
-    ''' If no row matches, the fields keep their previous values. Errors are only logged, so a
-    ''' caller cannot tell a miss or a failure from success.
+    ''' If no row matches, the fields keep their previous values, so a caller cannot tell a miss
+    ''' from success. Errors are logged and rethrown.
     ''' </summary>
     Public Overridable Sub Load(ByVal DTID As String)
 
@@ -120,14 +120,14 @@ Public MustInherit Class POPaymentDTBase
                     Using reader As SqlDataReader = comm.ExecuteReader()
                         If reader.Read Then
                             ' DTID is read without a DBNull check, so a NULL DTID throws here and
-                            ' is only logged.
+                            ' is logged and rethrown.
                             Me._DTID = reader.GetString(reader.GetOrdinal("DTID"))
                             Me._DocID = If(reader.IsDBNull(reader.GetOrdinal("DocID")), String.Empty, reader.GetString(reader.GetOrdinal("DocID")))
                             Me._DocIDDT = If(reader.IsDBNull(reader.GetOrdinal("DocIDDT")), String.Empty, reader.GetString(reader.GetOrdinal("DocIDDT")))
                             Me._AmtRemain = If(reader.IsDBNull(reader.GetOrdinal("AmtRemain")), 0, reader.GetDecimal(reader.GetOrdinal("AmtRemain")))
                             Me._AmtPayment = If(reader.IsDBNull(reader.GetOrdinal("AmtPayment")), 0, reader.GetDecimal(reader.GetOrdinal("AmtPayment")))
                             ' GetInt16 needs a smallint column to match the Short field, and any
-                            ' other column type throws and is logged.
+                            ' other column type throws and is logged and rethrown.
                             Me._ListNo = If(reader.IsDBNull(reader.GetOrdinal("ListNo")), 0S, reader.GetInt16(reader.GetOrdinal("ListNo")))
 
                         End If
@@ -138,6 +138,7 @@ Public MustInherit Class POPaymentDTBase
 
         Catch ex As Exception
             log.Error("Load", ex)
+            Throw
         End Try
 
     End Sub
@@ -147,7 +148,9 @@ Public MustInherit Class POPaymentDTBase
     ''' </summary>
     Public Function Save() As Boolean
         If _IsNew Then
-            Return Insert()
+            Dim inserted As Boolean = Insert()
+            If inserted Then _IsNew = False
+            Return inserted
         Else
             Return Update()
         End If
@@ -215,7 +218,7 @@ Public MustInherit Class POPaymentDTBase
     End Function
 
     ''' <summary>
-    ''' Errors are logged and swallowed, so the caller gets no signal of failure.
+    ''' Errors are logged and rethrown, so the caller gets a signal of failure.
     ''' </summary>
     Public Shared Sub Remove(ByVal DTID As String)
 
@@ -237,6 +240,7 @@ Public MustInherit Class POPaymentDTBase
 
         Catch ex As Exception
             log.Error("Remove", ex)
+            Throw
         End Try
     End Sub
 
