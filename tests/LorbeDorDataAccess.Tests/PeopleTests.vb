@@ -1,5 +1,5 @@
 ''' <summary>
-''' Customers, vendors and members (issue 6): each class's record life through the library's own
+''' Customers, vendors and members: each class's record life through the library's own
 ''' calls, plus the rules they branch on. Every test uses fresh ids and codes, and counts are
 ''' compared before and after, because all test classes share one database.
 ''' </summary>
