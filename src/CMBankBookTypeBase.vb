@@ -171,7 +171,6 @@ Public MustInherit Class CMBankBookTypeBase
             Throw
         Finally
         End Try
-        Return False
     End Function
 
     ''' <summary>

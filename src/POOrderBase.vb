@@ -488,8 +488,6 @@ Public Shared Function Existe(ByVal DocID As [String]) As Boolean
 				log.Error("Existe", ex)
 				Throw
 		End Try
-
-		Return false
 	End Function 
 
 '	<summary>
