@@ -132,11 +132,11 @@ Public Class AMUserGroup
                     ' The BigInt output is read as Int64 to match its type.
                     cmd.Parameters.Add("@HaveUsed", SqlDbType.BigInt).Direction = ParameterDirection.Output
                     cmd.ExecuteNonQuery()
-                    Dim XX As Object = cmd.Parameters("@HaveUsed").Value
+                    Dim haveUsed As Object = cmd.Parameters("@HaveUsed").Value
                     ' NULL means not used. Errors return True, so a failed check reads as "in
                     ' use".
-                    If XX IsNot DBNull.Value Then
-                        Return (Convert.ToInt64(XX) > 0)
+                    If haveUsed IsNot DBNull.Value Then
+                        Return (Convert.ToInt64(haveUsed) > 0)
                     Else
                         Return False
                     End If

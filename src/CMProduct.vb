@@ -64,16 +64,16 @@ Public Class CMProduct
                     cm.Parameters.AddWithValue("@PriceLevel", PriceLevel)
                     ' Precision 16 and scale 4 set how the output is received; a price with more
                     ' than four decimals comes back rounded to four.
-                    Dim iparameter As SqlParameter = cm.Parameters.Add("@Price", SqlDbType.Decimal)
-                    iparameter.Precision = 16
-                    iparameter.Scale = 4
-                    iparameter.Direction = ParameterDirection.Output
+                    Dim priceParameter As SqlParameter = cm.Parameters.Add("@Price", SqlDbType.Decimal)
+                    priceParameter.Precision = 16
+                    priceParameter.Scale = 4
+                    priceParameter.Direction = ParameterDirection.Output
 
                     cm.ExecuteNonQuery()
                     ' A null price, an unknown product and a failed call all return 0, so callers
                     ' cannot tell these from a real zero price.
-                    If iparameter.Value IsNot DBNull.Value Then
-                        Return Convert.ToDecimal(iparameter.Value)
+                    If priceParameter.Value IsNot DBNull.Value Then
+                        Return Convert.ToDecimal(priceParameter.Value)
                     Else
                         Return 0
                     End If
@@ -280,7 +280,7 @@ As String
                     cm.Parameters.AddWithValue("@Qty", Qty)
                     Dim stQty As Decimal = Qty
                     Dim nQty As Decimal
-                    Dim X As String = String.Empty
+                    Dim qtyText As String = String.Empty
                     Using dr As SqlDataReader = cm.ExecuteReader
                         If dr.Read Then
                             ' The query returns only units whose rate is at most Qty, largest
@@ -300,24 +300,24 @@ As String
                                 If stQty > 0 Then
                                     ' The "n0" format shows no decimals, so fractional quantities
                                     ' are shown rounded.
-                                    X = String.Format("{0} {1} {2} {3}", nQty.ToString("n0"),
+                                    qtyText = String.Format("{0} {1} {2} {3}", nQty.ToString("n0"),
                                                        dr("UnitName"), stQty.ToString("n0"), UnitName)
                                 Else
-                                    X = String.Format("{0} {1} ", nQty.ToString("n0"), dr("UnitName"))
+                                    qtyText = String.Format("{0} {1} ", nQty.ToString("n0"), dr("UnitName"))
                                 End If
                             Else
                                 ' A rate of 1 or less is no real packing unit, so the plain
                                 ' quantity is shown in the caller's unit.
-                                X = String.Format("{0} {1} ", Qty.ToString("n0"), UnitName)
+                                qtyText = String.Format("{0} {1} ", Qty.ToString("n0"), UnitName)
                             End If
                         Else
                             ' No multi-unit fits within Qty, including Qty below every rate or a
                             ' product with none, so the quantity is shown unsplit.
-                            X = String.Format("{0} {1} ", Qty.ToString("n0"), UnitName)
+                            qtyText = String.Format("{0} {1} ", Qty.ToString("n0"), UnitName)
                         End If
                     End Using
                     ' Trim removes the trailing space left by the single-unit formats.
-                    Return X.Trim
+                    Return qtyText.Trim
                 End Using
             End Using
         Catch ex As Exception
@@ -386,9 +386,9 @@ As String
                     cm.Parameters.Add("@HaveUsed", SqlDbType.BigInt).Direction = _
                         ParameterDirection.Output
                     cm.ExecuteNonQuery()
-                    Dim ivalue As Object = cm.Parameters("@HaveUsed").Value
-                    If ivalue IsNot DBNull.Value Then
-                        Return Convert.ToInt64(ivalue) > 0
+                    Dim haveUsed As Object = cm.Parameters("@HaveUsed").Value
+                    If haveUsed IsNot DBNull.Value Then
+                        Return Convert.ToInt64(haveUsed) > 0
                     Else
                         ' A null count is treated as not used; a failed call is treated as used.
                         Return False

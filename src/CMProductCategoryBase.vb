@@ -89,15 +89,15 @@ Public MustInherit Class CMProductCategoryBase
                 conn.Open()
                 Using cmd As New SqlCommand("CMGetAllCMProductCategory", conn)
                     cmd.CommandType = CommandType.StoredProcedure
-                    Dim dt As New DataSet
+                    Dim ds As New DataSet
                     Using da As New SqlDataAdapter(cmd)
-                        da.Fill(dt)
+                        da.Fill(ds)
                     End Using
-                    Dim dataTables As DataTable = dt.Tables(0)
+                    Dim dt As DataTable = ds.Tables(0)
                     ' The key lets callers use Rows.Find on CategoryID. Duplicate or null IDs make
                     ' this throw, and the method then returns Nothing.
-                    dataTables.PrimaryKey = New DataColumn() {dataTables.Columns("CategoryID")}
-                    Return dataTables
+                    dt.PrimaryKey = New DataColumn() {dt.Columns("CategoryID")}
+                    Return dt
                 End Using
             End Using
         Catch ex As Exception

@@ -591,9 +591,9 @@ Public Class CMVendor
                     ' could overflow on large counts.
                     cmd.Parameters.Add("@HaveUsed", SqlDbType.BigInt).Direction = ParameterDirection.Output
                     cmd.ExecuteNonQuery()
-                    Dim sum As Object = cmd.Parameters("@HaveUsed").Value
-                    If sum IsNot DBNull.Value Then
-                        Return Convert.ToInt64(sum) > 0
+                    Dim haveUsed As Object = cmd.Parameters("@HaveUsed").Value
+                    If haveUsed IsNot DBNull.Value Then
+                        Return Convert.ToInt64(haveUsed) > 0
                     Else
                         Return False
                     End If

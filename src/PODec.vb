@@ -117,9 +117,9 @@ Public Class PODec
                     ' ToInt32.
                     dbComm.Parameters.Add("@HaveUsed", SqlDbType.BigInt).Direction = ParameterDirection.Output
                     dbComm.ExecuteNonQuery()
-                    Dim no As Object = dbComm.Parameters("@HaveUsed").Value
-                    If no IsNot DBNull.Value Then
-                        Return Convert.ToInt64(no) > 0
+                    Dim haveUsed As Object = dbComm.Parameters("@HaveUsed").Value
+                    If haveUsed IsNot DBNull.Value Then
+                        Return Convert.ToInt64(haveUsed) > 0
                     End If
                     Return False
                 End Using

@@ -41,13 +41,13 @@ Public Class PODeposit
                    conMan.Open()
                    Using cmdMan As New SqlCommand("POGetAllPODepositSearch", conMan)
                        cmdMan.CommandType = CommandType.StoredProcedure
-                       Dim ds As DataTable = New DataTable()
+                       Dim dt As DataTable = New DataTable()
                        Using sqlDat As SqlDataAdapter = New SqlDataAdapter(cmdMan)
-                           sqlDat.Fill(ds)
+                           sqlDat.Fill(dt)
                        End Using
 
-                       ds.PrimaryKey = New DataColumn() {ds.Columns("DocID")}
-                       Return ds
+                       dt.PrimaryKey = New DataColumn() {dt.Columns("DocID")}
+                       Return dt
                    End Using
                End Using
            Catch ex As Exception
@@ -68,15 +68,15 @@ Public Class PODeposit
                        ' A blank or whitespace DocID is sent as the literal "N/A" rather than as
                        ' NULL or empty, so the procedure always receives a non-empty value.
                        cmdMan.Parameters.AddWithValue("@DocID", If(String.IsNullOrWhiteSpace(DocID), "N/A", DocID))
-                       Dim ds As DataTable = New DataTable()
+                       Dim dt As DataTable = New DataTable()
                        Using sqlDat As SqlDataAdapter = New SqlDataAdapter(cmdMan)
-                           sqlDat.Fill(ds)
+                           sqlDat.Fill(dt)
                        End Using
 
                        ' Duplicate DocIDs in the result make this throw, and the method then
                        ' returns Nothing.
-                       ds.PrimaryKey = New DataColumn() {ds.Columns("DocID")}
-                       Return ds
+                       dt.PrimaryKey = New DataColumn() {dt.Columns("DocID")}
+                       Return dt
                    End Using
                End Using
            Catch ex As Exception

@@ -118,10 +118,10 @@ Public Class POSTouchPanel
                     ' Nothing name throws here and the method returns True.
                     cmd.Parameters.AddWithValue("@CategoryName", CategoryName.Trim())
 
-                    Dim _valuex = cmd.ExecuteScalar()
+                    Dim count = cmd.ExecuteScalar()
                     ' ExecuteScalar gives Nothing when no row comes back and DBNull when the
                     ' value is NULL. Both count as not existing.
-                    Return If(_valuex IsNot Nothing AndAlso _valuex IsNot DBNull.Value AndAlso Convert.ToInt32(_valuex) > 0, True, False)
+                    Return If(count IsNot Nothing AndAlso count IsNot DBNull.Value AndAlso Convert.ToInt32(count) > 0, True, False)
                 End Using
             End Using
         Catch ex As Exception
@@ -145,10 +145,10 @@ Public Class POSTouchPanel
                     prmHaveUsed.Direction = ParameterDirection.Output
                     cmd.ExecuteNonQuery()
 
-                    Dim _haveused As Object = prmHaveUsed.Value
+                    Dim haveUsed As Object = prmHaveUsed.Value
 
-                    If _haveused IsNot DBNull.Value Then
-                        Return Convert.ToInt64(_haveused) > 0
+                    If haveUsed IsNot DBNull.Value Then
+                        Return Convert.ToInt64(haveUsed) > 0
                     End If
                     Return False
                 End Using

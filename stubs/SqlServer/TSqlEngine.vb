@@ -399,18 +399,18 @@ Public Class TSqlEngine
         Dim paren = False
         If q < t.Count AndAlso t(q).IsOp("(") Then paren = True : q += 1
         While q < t.Count AndAlso t(q).Kind = TokKind.Variable
-            Dim pp As New ProcParam With {.Name = t(q).Text}
+            Dim param As New ProcParam With {.Name = t(q).Text}
             q += 1
             If q < t.Count AndAlso t(q).IsWord("AS") Then q += 1
             Dim tp As New TSqlParser(t, q)
-            pp.TypeName = tp.ParseTypeName()
+            param.TypeName = tp.ParseTypeName()
             q = tp.P
             If q < t.Count AndAlso t(q).IsWord("VARYING") Then q += 1
             If q < t.Count AndAlso t(q).IsOp("=") Then
                 q += 1
                 Dim neg = False
                 If q < t.Count AndAlso (t(q).IsOp("-") OrElse t(q).IsOp("+")) Then neg = t(q).IsOp("-") : q += 1
-                If q >= t.Count Then Throw New TSqlException($"A default is missing for {pp.Name}.")
+                If q >= t.Count Then Throw New TSqlException($"A default is missing for {param.Name}.")
                 Dim d = t(q)
                 Dim v As Object
                 Select Case d.Kind
@@ -424,20 +424,20 @@ Public Class TSqlEngine
                             If neg Then v = -CLng(v)
                         End If
                     Case TokKind.Word
-                        If d.Upper <> "NULL" Then Throw New TSqlException($"The default of {pp.Name} must be a constant or NULL.")
+                        If d.Upper <> "NULL" Then Throw New TSqlException($"The default of {param.Name} must be a constant or NULL.")
                         v = DBNull.Value
                     Case Else
-                        Throw New TSqlException($"The default of {pp.Name} must be a constant or NULL.")
+                        Throw New TSqlException($"The default of {param.Name} must be a constant or NULL.")
                 End Select
                 q += 1
-                pp.HasDefault = True
-                pp.DefaultValue = TSqlTypes.ConvertVar(v, pp.TypeName)
+                param.HasDefault = True
+                param.DefaultValue = TSqlTypes.ConvertVar(v, param.TypeName)
             End If
             While q < t.Count AndAlso (t(q).IsWord("OUTPUT") OrElse t(q).IsWord("OUT") OrElse t(q).IsWord("READONLY"))
-                If Not t(q).IsWord("READONLY") Then pp.IsOutput = True
+                If Not t(q).IsWord("READONLY") Then param.IsOutput = True
                 q += 1
             End While
-            def.Params.Add(pp)
+            def.Params.Add(param)
             If q < t.Count AndAlso t(q).IsOp(",") Then q += 1 Else Exit While
         End While
         If paren Then
@@ -601,10 +601,10 @@ Public Class TSqlEngine
         Dim m = ex.Message
         Dim a = m.IndexOf("'"c), b = m.LastIndexOf("'"c)
         Dim inner = If(a >= 0 AndAlso b > a, m.Substring(a + 1, b - a - 1), m)
-        Const uq = "UNIQUE constraint failed: "
-        Const nn = "NOT NULL constraint failed: "
-        If inner.StartsWith(uq) Then
-            Dim first = inner.Substring(uq.Length).Split(","c)(0).Trim()
+        Const uniquePrefix = "UNIQUE constraint failed: "
+        Const notNullPrefix = "NOT NULL constraint failed: "
+        If inner.StartsWith(uniquePrefix) Then
+            Dim first = inner.Substring(uniquePrefix.Length).Split(","c)(0).Trim()
             Dim table = first.Split("."c)(0)
             Dim pk As String = Nothing
             If _pkNames.TryGetValue(table, pk) Then
@@ -612,9 +612,9 @@ Public Class TSqlEngine
             End If
             Return $"Violation of UNIQUE KEY constraint 'UQ_{table}'. Cannot insert duplicate key in object 'dbo.{table}'."
         End If
-        If inner.StartsWith(nn) Then
-            Dim tc = inner.Substring(nn.Length).Split("."c)
-            If tc.Length = 2 Then Return $"Cannot insert the value NULL into column '{tc(1)}', table 'LorbeDor.dbo.{tc(0)}'; column does not allow nulls. INSERT fails."
+        If inner.StartsWith(notNullPrefix) Then
+            Dim tableColumn = inner.Substring(notNullPrefix.Length).Split("."c)
+            If tableColumn.Length = 2 Then Return $"Cannot insert the value NULL into column '{tableColumn(1)}', table 'LorbeDor.dbo.{tableColumn(0)}'; column does not allow nulls. INSERT fails."
         End If
         If inner.StartsWith("no such table: ") Then Return $"Invalid object name '{inner.Substring(15)}'."
         If inner.StartsWith("no such column: ") Then Return $"Invalid column name '{inner.Substring(16)}'."

@@ -535,19 +535,19 @@ Friend Class TSqlParser
                 End If
                 listEnd += 1
             End While
-            Dim nt As New List(Of Tok)(Slice(s, q))
+            Dim tokens As New List(Of Tok)(Slice(s, q))
             Dim first = True
             For Each item In SplitTopLevel(t, q, listEnd)
                 If item.E - item.S < 3 OrElse t(item.S).Kind <> TokKind.Variable OrElse Not t(item.S + 1).IsOp("=") Then
                     Throw New TSqlException($"A SELECT that assigns a variable must assign in every item (line {t(item.S).Line}).")
                 End If
                 st.Names.Add(t(item.S).Text)
-                If Not first Then nt.Add(New Tok With {.Kind = TokKind.Op, .Text = ",", .Upper = ",", .Line = t(item.S).Line})
+                If Not first Then tokens.Add(New Tok With {.Kind = TokKind.Op, .Text = ",", .Upper = ",", .Line = t(item.S).Line})
                 first = False
-                nt.AddRange(Slice(item.S + 2, item.E))
+                tokens.AddRange(Slice(item.S + 2, item.E))
             Next
-            nt.AddRange(Slice(listEnd, e))
-            st.Query = New SqlFrag(nt)
+            tokens.AddRange(Slice(listEnd, e))
+            st.Query = New SqlFrag(tokens)
             P = e
             Return st
         End If

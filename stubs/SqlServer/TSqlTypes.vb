@@ -212,20 +212,20 @@ Friend Module TSqlTypes
     ''' <summary>A value assigned to a variable or parameter of a declared T-SQL type (Nothing: untyped).</summary>
     Public Function ConvertVar(v As Object, declType As String) As Object
         If v Is Nothing OrElse TypeOf v Is DBNull Then Return DBNull.Value
-        Dim rt = MapType(declType)
-        If rt Is Nothing Then Return v
+        Dim resultType = MapType(declType)
+        If resultType Is Nothing Then Return v
         Dim bn = BaseName(declType)
         If bn = "uniqueidentifier" Then
             Return If(TypeOf v Is Guid, v.ToString(), ToNet(v, "nvarchar"))
         End If
-        If rt = "datetime" AndAlso TypeOf v Is String AndAlso CStr(v).Trim() = "" Then Return New Date(1900, 1, 1)
-        Dim r = ToNet(v, rt)
+        If resultType = "datetime" AndAlso TypeOf v Is String AndAlso CStr(v).Trim() = "" Then Return New Date(1900, 1, 1)
+        Dim r = ToNet(v, resultType)
         If bn = "date" AndAlso TypeOf r Is Date Then r = CDate(r).Date
         If bn = "smalldatetime" AndAlso TypeOf r Is Date Then
             Dim d = CDate(r)
             r = New Date(d.Year, d.Month, d.Day, d.Hour, d.Minute, 0).AddMinutes(If(d.Second >= 30, 1, 0))
         End If
-        If rt = "nvarchar" AndAlso TypeOf r Is String Then
+        If resultType = "nvarchar" AndAlso TypeOf r Is String Then
             Dim a = TypeArgs(declType)
             Dim len = If(a.Count > 0, a(0), If(bn = "char" OrElse bn = "nchar" OrElse bn = "varchar" OrElse bn = "nvarchar", 1, -1))
             If len > 0 AndAlso CStr(r).Length > len Then r = CStr(r).Substring(0, len)

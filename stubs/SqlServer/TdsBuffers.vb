@@ -82,7 +82,7 @@ Friend Class TdsReader
         Return v
     End Function
 
-    ''' <summary>count UCS-2 characters.</summary>
+    ''' <summary>chars UCS-2 characters.</summary>
     Public Function ReadUnicode(chars As Integer) As String
         Need(chars * 2)
         Dim s = Encoding.Unicode.GetString(Data, Position, chars * 2)
