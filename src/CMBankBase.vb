@@ -324,6 +324,6 @@ Public MustInherit Class CMBankBase
     ''' When isNullValue is False the value is passed through unchanged as an Object.
     ''' </summary>
     Private Function SetNullValue(ByVal isNullValue As Boolean, ByVal value As Object) As Object
-        Return If(isNullValue, DBNull.Value, CType(value, Object))
+        Return If(isNullValue, DBNull.Value, value)
     End Function
 End Class

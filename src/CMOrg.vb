@@ -48,7 +48,7 @@ Public Class CMOrg
                    Using comm As New SqlCommand("SELECT ISNULL(OrgName,'') AS OrgName FROM CMOrg", conn)
                        Dim reader As SqlDataReader = comm.ExecuteReader()
                        If reader.Read() Then
-                           Return CType(reader.GetString(0), String)
+                           Return reader.GetString(0)
                        Else
                            ' "N/A" means no row was found, while "" means the row has no name.
                            Return "N/A"
@@ -68,7 +68,7 @@ Public Class CMOrg
                    Using comm As New SqlCommand("SELECT ISNULL(OrgNameEng,'') AS OrgNameEng FROM CMOrg", conn)
                        Dim reader As SqlDataReader = comm.ExecuteReader()
                        If reader.Read() Then
-                           Return CType(reader.GetString(0), String)
+                           Return reader.GetString(0)
                        Else
                            Return "N/A"
                        End If
@@ -87,7 +87,7 @@ Public Class CMOrg
                    Using comm As New SqlCommand("SELECT ISNULL(TaxID,'') AS TaxID FROM CMOrg", conn)
                        Dim reader As SqlDataReader = comm.ExecuteReader()
                        If reader.Read() Then
-                           Return CType(reader.GetString(0), String)
+                           Return reader.GetString(0)
                        Else
                            Return "N/A"
                        End If
@@ -107,8 +107,8 @@ Public Class CMOrg
                    objConnection.Open()
                    Using objCommand As New SqlCommand("CMExistsCMOrg_ByOrgCode", objConnection)
                        objCommand.CommandType = CommandType.StoredProcedure
-                       objCommand.Parameters.AddWithValue("@OrgID", CType(OrgID, String))
-                       objCommand.Parameters.AddWithValue("@OrgCode", CType(OrgCode, String))
+                       objCommand.Parameters.AddWithValue("@OrgID", OrgID)
+                       objCommand.Parameters.AddWithValue("@OrgCode", OrgCode)
                        ' Any positive count means the code is in use. A null scalar converts to 0
                        ' (False). A DBNull result throws and is caught, so it yields True.
                        Return (Convert.ToInt32(objCommand.ExecuteScalar()) > 0)
@@ -131,7 +131,7 @@ Public Class CMOrg
                        ' A varchar output parameter needs an explicit size. Values longer than 50
                        ' characters come back cut to 50.
                        comm.Parameters.Add("@OrgID", SqlDbType.VarChar, 50).Direction = ParameterDirection.Output
-                       comm.Parameters.AddWithValue("@OrgCode", CType(OrgCode, String))
+                       comm.Parameters.AddWithValue("@OrgCode", OrgCode)
 
                        comm.ExecuteNonQuery()
                        ' The procedure leaves @OrgID as DBNull when no organisation has this

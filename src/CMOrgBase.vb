@@ -359,7 +359,7 @@ Public Shared Function Existe(OrgID As String) As Boolean
 			connection.Open()
 			Using command As New SqlCommand("CMExistsCMOrg", connection)
 				command.CommandType = CommandType.StoredProcedure
-				command.Parameters.AddWithValue("@OrgID", DirectCast(OrgID , String))
+				command.Parameters.AddWithValue("@OrgID", OrgID)
 				' If the procedure returns no row, ExecuteScalar gives Nothing and Convert.ToInt32
 				' turns it into 0, so the result is False. A DBNull result can't be converted, so
 				' it throws and lands in the Catch below.
@@ -623,7 +623,7 @@ Public Shared Sub Remove(OrgID As String)
 			connection.Open()
 			Using command As New SqlCommand("CMDeleteCMOrg", connection)
 				command.CommandType = CommandType.StoredProcedure
-				command.Parameters.AddWithValue("@OrgID" , DirectCast(OrgID, String))
+				command.Parameters.AddWithValue("@OrgID" , OrgID)
 				command.ExecuteNonQuery()
 			End Using
 		End Using

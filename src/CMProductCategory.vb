@@ -66,7 +66,7 @@ Public Class CMProductCategory
                     ' A NULL output, such as an unknown ID, gives an empty string, as does an
                     ' error.
                     If Not cmd.Parameters("@CategoryName").Value Is DBNull.Value Then
-                        Return CType(cmd.Parameters("@CategoryName").Value.ToString, String)
+                        Return cmd.Parameters("@CategoryName").Value.ToString
                     Else
                         Return String.Empty
                     End If
@@ -114,7 +114,7 @@ Public Class CMProductCategory
                     cmd.Parameters.AddWithValue("@CategoryCode", CategoryCode)
                     cmd.ExecuteNonQuery()
                     If Not cmd.Parameters("@CategoryID").Value Is DBNull.Value Then
-                        Return CType(cmd.Parameters("@CategoryID").Value.ToString, String)
+                        Return cmd.Parameters("@CategoryID").Value.ToString
                     Else
                         Return String.Empty
                     End If

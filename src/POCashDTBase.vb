@@ -272,7 +272,7 @@ Public MustInherit Class POCashDTBase
     ''' the value on.
     ''' </summary>
     Private Function SetNullValue(isNullValue As Boolean, value As Object) As Object
-        Return If(isNullValue, CObj(DBNull.Value), value)
+        Return If(isNullValue, DBNull.Value, value)
     End Function
 
 End Class

@@ -410,7 +410,7 @@ Public MustInherit Class POSTouchPanelBase
     ''' evaluated before the call, so the value is read even when NULL is sent.
     ''' </summary>
     Private Function SetNullValue(ByVal isNullValue As Boolean, ByVal value As Object) As Object
-        Return If(isNullValue, DBNull.Value, DirectCast(value, Object))
+        Return If(isNullValue, DBNull.Value, value)
     End Function
 
 End Class
