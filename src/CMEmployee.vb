@@ -13,11 +13,7 @@ Public Class CMEmployee
     ''' characters in all.
     ''' </summary>
     Public Shared Function NewID() As String
-        Dim result As String
-        Dim g As Guid
-        g = Guid.NewGuid
-        result = g.ToString()
-        Return result
+        Return Guid.NewGuid.ToString()
     End Function
     Public Shared Function RowCount() As Integer
         Dim result As Integer

@@ -28,8 +28,7 @@ Public Class CMProductSize
                 Using command As New SqlCommand("CMRowCountCMProductSize", connection)
                     command.CommandType = CommandType.StoredProcedure
 
-                    Dim count As Integer = Convert.ToInt32(command.ExecuteScalar())
-                    Return count
+                    Return Convert.ToInt32(command.ExecuteScalar())
 
                 End Using
             End Using
@@ -88,8 +87,7 @@ Public Class CMProductSize
                     command.ExecuteNonQuery()
 
                     If Not command.Parameters("@SizeName").Value Is DBNull.Value Then
-                        Dim ret As String = command.Parameters("@SizeName").Value.ToString
-                        Return ret
+                        Return command.Parameters("@SizeName").Value.ToString
                     Else
                         Return String.Empty
                     End If
@@ -148,8 +146,7 @@ Public Class CMProductSize
                     command.ExecuteNonQuery()
 
                     If Not command.Parameters("@SizeID").Value Is DBNull.Value Then
-                        Dim ret As String = command.Parameters("@SizeID").Value.ToString
-                        Return ret
+                        Return command.Parameters("@SizeID").Value.ToString
                     Else
                         Return String.Empty
                     End If

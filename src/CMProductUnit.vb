@@ -27,8 +27,7 @@ Public Class CMProductUnit
                 Using cmdExists As New SqlCommand("CMRowCountCMProductUnit", ConnectionDB)
                     cmdExists.CommandType = CommandType.StoredProcedure
 
-                    Dim countrows As Integer = Convert.ToInt32(cmdExists.ExecuteScalar())
-                    Return countrows
+                    Return Convert.ToInt32(cmdExists.ExecuteScalar())
                 End Using
             End Using
         Catch ex As Exception

@@ -11,14 +11,12 @@ Public Class CMRunning
 	End Function
 
 	Public Shared Function RowCount() As Integer
-		Dim iResult As Integer
 		Try
 			Using connection As SqlConnection = New SqlConnection(DatabaseUtilities.ConnectionString)
 				connection.Open()
 				Using command As SqlCommand = New SqlCommand("CMRowCountCMRunning", connection)
 					command.CommandType = CommandType.StoredProcedure
-					iResult = Convert.ToInt32(command.ExecuteScalar())
-					Return iResult
+					Return Convert.ToInt32(command.ExecuteScalar())
 				End Using
 			End Using
 		Catch ex As Exception

@@ -49,12 +49,11 @@ Public Class CMTransport
           Using da As SqlDataAdapter = New SqlDataAdapter(cmd)
             da.Fill(dt)
           End Using
-          Dim dtCMTransport As DataTable = dt
           ' Keyed on TransportID so callers can use Rows.Find. Duplicate IDs make this throw and
           ' the method returns Nothing.
-          dtCMTransport.PrimaryKey = New DataColumn() {dtCMTransport.Columns("TransportID")}
+          dt.PrimaryKey = New DataColumn() {dt.Columns("TransportID")}
 
-          Return dtCMTransport
+          Return dt
         End Using
       End Using
     Catch ex As Exception

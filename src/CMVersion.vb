@@ -11,8 +11,7 @@ Public Class CMVersion
     ''' Default GUID text is 36 characters: 32 hex digits in 8-4-4-4-12 groups joined by hyphens.
     ''' </summary>
     Public Shared Function NewID() As String
-        Dim sNewID As String = Guid.NewGuid.ToString()
-        Return sNewID
+        Return Guid.NewGuid.ToString()
     End Function
 
     Public Shared Function GetDBVersion() As String

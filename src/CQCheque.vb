@@ -8,9 +8,7 @@ Public Class CQCheque
     ''' Need for advance optimization (may need to increase SQL table size by more default value is 2)
     ''' </summary>
     Public Shared Function NewID() As String
-        Dim g As Guid
-        g = Guid.NewGuid()
-        Return g.ToString()
+        Return Guid.NewGuid().ToString()
     End Function
 
 #Region "Custom Fx"

@@ -18,9 +18,7 @@ Public Class ICAdjustDT
   ''' </summary>
   Public Shared Function NewID() As String
 
-    Dim newGuid = Guid.NewGuid().ToString()
-
-    Return newGuid
+    Return Guid.NewGuid().ToString()
   End Function
 
   ''' <summary>

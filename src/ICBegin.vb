@@ -27,8 +27,7 @@ Public Class ICBegin
                     comm.CommandType = CommandType.StoredProcedure
 
                     ' A failure returns 0, which cannot be told apart from an empty table.
-                    Dim count As Integer = Convert.ToInt32(comm.ExecuteScalar())
-                    Return count
+                    Return Convert.ToInt32(comm.ExecuteScalar())
                 End Using
             End Using
         Catch ex As Exception

@@ -133,8 +133,7 @@ Public MustInherit Class ICSerialBase
         Using command As New SqlCommand("ICExistsICSerial", connection)
           command.CommandType = CommandType.StoredProcedure
           command.Parameters.AddWithValue("@DTID", DTID)
-          Dim result As Boolean = (Convert.ToInt32(command.ExecuteScalar) > 0)
-          Return result
+          Return (Convert.ToInt32(command.ExecuteScalar) > 0)
         End Using
       End Using
     Catch ex As Exception

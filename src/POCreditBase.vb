@@ -472,13 +472,11 @@ Public MustInherit Class POCreditBase
     ''' their earlier values. A failed read is logged and rethrown.
     ''' </summary>
     Public Overridable Sub Load(ByVal DocID As String)
-		Dim Command As String = "POGetPOCredit"
-
         Try
             Using conn As New SqlConnection(DatabaseUtilities.ConnectionString)
                 conn.Open()
 
-                Using cmd As New SqlCommand(Command, conn)
+                Using cmd As New SqlCommand("POGetPOCredit", conn)
                     cmd.CommandType = CommandType.StoredProcedure
                     cmd.Parameters.AddWithValue("@DocID", DocID)
 

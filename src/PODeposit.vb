@@ -21,8 +21,7 @@ Public Class PODeposit
                    conMan.Open()
                    Using cmdMan As New SqlCommand("PORowCountPODeposit", conMan)
                        cmdMan.CommandType = CommandType.StoredProcedure
-                       Dim iReturn As Int32 = Convert.ToInt32(cmdMan.ExecuteScalar())
-                       Return iReturn
+                       Return Convert.ToInt32(cmdMan.ExecuteScalar())
                    End Using
                End Using
            Catch ex As Exception
@@ -149,12 +148,7 @@ Public Class PODeposit
 					
 					Dim objData As Object = cmdMan.Parameters("@HaveUsed").Value
 					If objData IsNot DBNull.Value Then
-						Dim iVar As Int64 = Convert.ToInt64(objData)
-						If iVar > 0  Then
-							Return True
-						Else
-							Return False
-						End If
+						Return Convert.ToInt64(objData) > 0
 					End If
                        Return False
                    End Using

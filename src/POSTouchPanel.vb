@@ -121,7 +121,7 @@ Public Class POSTouchPanel
                     Dim count = cmd.ExecuteScalar()
                     ' ExecuteScalar gives Nothing when no row comes back and DBNull when the
                     ' value is NULL. Both count as not existing.
-                    Return If(count IsNot Nothing AndAlso count IsNot DBNull.Value AndAlso Convert.ToInt32(count) > 0, True, False)
+                    Return count IsNot Nothing AndAlso count IsNot DBNull.Value AndAlso Convert.ToInt32(count) > 0
                 End Using
             End Using
         Catch ex As Exception
