@@ -166,14 +166,14 @@ Friend Class TdsWriter
 
     Public Sub WriteBVarChar(s As String)
         s = If(s, "")
-        If s.Length > 255 Then s = s.Substring(0, 255)
+        If s.Length > Byte.MaxValue Then s = s.Substring(0, Byte.MaxValue)
         WriteByte(s.Length)
         WriteUnicode(s)
     End Sub
 
     Public Sub WriteUSVarChar(s As String)
         s = If(s, "")
-        If s.Length > 65535 Then s = s.Substring(0, 65535)
+        If s.Length > UShort.MaxValue Then s = s.Substring(0, UShort.MaxValue)
         WriteUInt16(s.Length)
         WriteUnicode(s)
     End Sub

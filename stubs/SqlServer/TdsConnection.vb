@@ -186,7 +186,6 @@ Friend Class TdsConnection
     End Function
 
     Private Function LoginReply(payload As Byte()) As Byte()
-        Dim r As New TdsReader(payload)
         Dim requestedSize = BitConverter.ToInt32(payload, 8)
         Dim optionFlags3 = payload(27)
         Dim dbOffset = BitConverter.ToUInt16(payload, 68), dbLength = BitConverter.ToUInt16(payload, 70)

@@ -228,7 +228,7 @@ Friend Class TdsType
 
     Private Shared Function DecodeDate(b As Byte()) As Date
         Dim days = CInt(b(0)) Or (CInt(b(1)) << 8) Or (CInt(b(2)) << 16)
-        Return New Date(1, 1, 1).AddDays(days)
+        Return Date.MinValue.AddDays(days)
     End Function
 
     Private Function DecodeTimeTypes(b As Byte()) As Object
@@ -363,7 +363,7 @@ Friend Class TdsType
 
     Private Shared Function ToText(v As Object) As String
         If TypeOf v Is String Then Return CStr(v)
-        If TypeOf v Is Date Then Return CDate(v).ToString("yyyy-MM-dd HH:mm:ss.fff", Globalization.CultureInfo.InvariantCulture)
+        If TypeOf v Is Date Then Return CDate(v).ToString(TSqlTypes.DateFormat, Globalization.CultureInfo.InvariantCulture)
         If TypeOf v Is Byte() Then Return Convert.ToHexString(CType(v, Byte()))
         If TypeOf v Is Boolean Then Return If(CBool(v), "1", "0")
         Return Convert.ToString(v, Globalization.CultureInfo.InvariantCulture)
@@ -544,7 +544,7 @@ Friend Class TdsType
     End Function
 
     Private Shared Sub WriteDays(w As TdsWriter, d As Date)
-        Dim days = CInt((d.Date - New Date(1, 1, 1)).TotalDays)
+        Dim days = CInt((d.Date - Date.MinValue).TotalDays)
         w.WriteByte(days And &HFF)
         w.WriteByte((days >> 8) And &HFF)
         w.WriteByte((days >> 16) And &HFF)
