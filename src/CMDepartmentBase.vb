@@ -143,7 +143,6 @@ Public MustInherit Class CMDepartmentBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            result = False
             Throw
         End Try
         Return result

@@ -191,7 +191,6 @@ Public MustInherit Class CMVendorContactBase
 
 		Catch ex As Exception
 			log.Error("Existe", ex)
-			Result = False
 			Throw
 		End Try
 

@@ -215,7 +215,6 @@ Public MustInherit Class CMVoucherBase
 			End Using
 		Catch ex As Exception
 			log.Error("Existe", ex)
-			returnValue = False
 			Throw
 		End Try
 

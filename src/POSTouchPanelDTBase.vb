@@ -111,7 +111,6 @@ Public MustInherit Class POSTouchPanelDTBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            result = False
             Throw
         Finally
         End Try

@@ -161,7 +161,6 @@ Public MustInherit Class POSTransferMoneyBase
             End Using
         Catch ex As Exception
             log.Error("Existe", ex)
-            result = False
             Throw
         Finally
         End Try

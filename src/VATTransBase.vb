@@ -212,7 +212,6 @@ Public MustInherit Class VATTransBase
       End Using
     Catch ex As Exception
       log.Error("Existe", ex)
-      Existe = False
       Throw
     End Try
 
