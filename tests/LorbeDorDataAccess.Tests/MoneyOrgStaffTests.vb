@@ -82,9 +82,12 @@ Public Class MoneyOrgStaffTests
     Public Sub BankBookType_RecordLife()
         Dim id = DatabaseFixture.NewKey(), code = NewCode("BT"), name = NewCode("Savings")
         Dim before = CMBankBookType.RowCount()
-        Assert.True(New CMBankBookType With {.TypeID = id, .TypeCode = code, .TypeName = name, .TypeNameEng = name & " E", .IsNew = True}.Save())
+        Dim created As New CMBankBookType With {.TypeID = id, .TypeCode = code, .TypeName = name, .TypeNameEng = name & " E", .IsNew = True}
+        Assert.True(created.Save())
+        ' Saved again, the same new object updates its row.
+        created.Remark = "first" : Assert.True(created.Save())
         Dim t As New CMBankBookType() : t.Load(id)
-        Assert.Equal(name, t.TypeName) : Assert.Equal("", t.Remark)
+        Assert.Equal(name, t.TypeName) : Assert.Equal("first", t.Remark)
         t.Remark = "current" : Assert.True(t.Save())
         t = New CMBankBookType() : t.Load(id) : Assert.Equal("current", t.Remark)
 

@@ -170,15 +170,20 @@ Public Class POCashTests
     Public Sub CashPurchaseWithLines_SaveLoadUpdateListSearchCheckRemove()
         Dim before = POCash.RowCount()
         Dim id = POCash.NewID(), code = NewCode("CA"), vendor = DatabaseFixture.NewKey()
-        Assert.True(New POCash With {.DocID = id, .DocCode = code, .DocDate = New Date(2026, 12, 2), .InvCode = "INV-1", .InvDate = New Date(2026, 12, 1),
+        Dim created As New POCash With {.DocID = id, .DocCode = code, .DocDate = New Date(2026, 12, 2), .InvCode = "INV-1", .InvDate = New Date(2026, 12, 1),
             .VendorID = vendor, .StockEffect = "Y", .Amt = 200D, .DepositAmt = 50D, .GrandTotal = 160.5D, .Cash = 100D, .Cheque = 60.5D,
-            .WithholdingTax = 1.5D, .TaxCode = " ", .IsNew = True}.Save())
+            .WithholdingTax = 1.5D, .TaxCode = " ", .IsNew = True}
+        Assert.True(created.Save())
+        ' Saved again, the same new object updates its row.
+        created.Remark = "first" : Assert.True(created.Save())
+        Assert.Equal(before + 1, POCash.RowCount())
         Dim lineID = POCashDT.NewID()
         Assert.True(New POCashDT With {.DTID = lineID, .DocID = id, .ProductID = "P1", .ProductName = "Rice", .UnitID = "KG", .AmtQty = 2.5D, .AmtPrice = 80D, .AmtTotal = 200D, .ListNo = 1, .IsNew = True}.Save())
 
         Dim loaded As New POCash
         loaded.Load(id)
         Assert.Equal(code, loaded.DocCode)
+        Assert.Equal("first", loaded.Remark)
         Assert.Equal("INV-1", loaded.InvCode)
         Assert.Equal(New Date(2026, 12, 1), loaded.InvDate)
         Assert.Equal(50D, loaded.DepositAmt)
