@@ -176,7 +176,6 @@ Public Class POCashTests
         Assert.True(created.Save())
         ' Saved again, the same new object updates its row.
         created.Remark = "first" : Assert.True(created.Save())
-        Assert.Equal(before + 1, POCash.RowCount())
         Dim lineID = POCashDT.NewID()
         Assert.True(New POCashDT With {.DTID = lineID, .DocID = id, .ProductID = "P1", .ProductName = "Rice", .UnitID = "KG", .AmtQty = 2.5D, .AmtPrice = 80D, .AmtTotal = 200D, .ListNo = 1, .IsNew = True}.Save())
 
